@@ -1,0 +1,4 @@
+Partial Class g_mainform
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,208 @@
+Imports System.Text
+Imports System.Net
+Imports System.IO
+Public Class sendsms
+    Public Nikname As String
+    Public UserName As String
+    Public Password As String
+    Private Function ConvertToUnicode(ByVal val As String) As String
+        Dim temp As String = String.Empty
+        Dim i As Integer
+        ' Each UTF-16 unit becomes four hex digits, so "Hi" becomes "00480069". A surrogate pair
+        ' becomes two groups.
+        For i = 0 To val.Length - 1
+            temp &= ConvertToUnicode(Convert.ToChar(val.Substring(i, 1)))
+        Next
+        Return temp
+    End Function
+    Private Function ConvertToUnicode(ByVal ch As Char) As String
+        Dim str As New UnicodeEncoding()
+        Dim bytes() As Byte = str.GetBytes(Convert.ToString(ch))
+        ' UnicodeEncoding's default is little-endian, so bytes(1) is the high byte and goes first.
+        ' For example, U+0627 gives bytes 27 06, which becomes "6" & "27" = "627" and is padded to
+        ' "0627".
+        Return fourDigits(bytes(1).ToString("X") & bytes(0).ToString("X2"))
+    End Function
+    ''' <summary>
+    ''' Only lengths 3 and 4 arrive from the caller above. Any other length returns an empty string.
+    ''' </summary>
+    Private Function fourDigits(ByVal val As String) As String
+        Dim result As String = String.Empty
+        Select Case val.Length
+            Case 1
+                result = "000" & val
+            Case 2
+                result = "00" & val
+            Case 3
+                result = "0" & val
+            Case 4
+                result = val
+        End Select
+        Return result
+    End Function
+    Private Sub GetBalance(ByVal username As String, ByVal password As String)
+        ' Every exception is swallowed and the next statement runs. A failed request leaves
+        ' respStr Nothing, so the balance label ends up blank.
+        On Error Resume Next
+        Dim respStr As String
+        Dim flag As Integer = 0
+        Dim req As HttpWebRequest = DirectCast(WebRequest.Create("https://www.mobily.ws/api/balance.php"), HttpWebRequest)
+        req.Method = "POST"
+        req.ContentType = "application/x-www-form-urlencoded"
+        Dim dataStr As String = "mobile=" & username & "&password=" & password
+        ' This matches the body size because the ASCII writer writes one byte per character.
+        req.ContentLength = dataStr.Length
+        Dim writer As New StreamWriter(req.GetRequestStream(), System.Text.Encoding.ASCII)
+        writer.Write(dataStr)
+        writer.Close()
+        Dim res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
+        Dim reader As New StreamReader(res.GetResponseStream())
+        respStr = reader.ReadToEnd()
+        reader.Close()
+        ' Replies "1" and "2" are error codes. Any other reply is shown as the balance.
+        Select Case respStr
+            Case "1"
+                MessageBox.Show("ÇáÌæÇá ÛíÑ ãæÌæÏ")
+                Exit Select
+            Case "2"
+                MessageBox.Show("ßáãÉ ÇáÓÑ ÎÇØÆÉ")
+                Exit Select
+            Case Else
+                Label3.Text = respStr
+                Exit Select
+        End Select
+    End Sub
+    ''' <summary>
+    ''' The credentials must be loaded before GetBalance runs, because it uses them. Single quotes
+    ''' are doubled to keep stor_id inside the SQL literal.
+    ''' </summary>
+    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Mod2.ComboBoxData2(temp1, "sms_temp", "temp_id", "temp_id like'%%'", "temp_id")
+        Nikname = Mod2.DLookup("g_send", "stors", "stor_id='" & CStr(My.Settings.stor_id).Replace("'", "''") & "'")
+        UserName = Mod2.DLookup("g_name", "stors", "stor_id='" & CStr(My.Settings.stor_id).Replace("'", "''") & "'")
+        Password = Mod2.DLookup("g_pass", "stors", "stor_id='" & CStr(My.Settings.stor_id).Replace("'", "''") & "'")
+        TxtSender.Text = Nikname
+        GetBalance(UserName, Password)
+    End Sub
+    ''' <summary>
+    ''' Returns True at the first character found in alphabet. Empty input returns False.
+    ''' </summary>
+    Private Function isArabic(ByVal val1 As String) As Boolean
+        Dim alphabet As String = "ÏÌÍÎåÚÛÝÞËÕÖØßãäÊÇáÈíÓÔÙÒæÉìáÇÑÄÁÆÅáÅÃáÃÂáÂ"
+        Dim i As Integer
+        For i = 0 To val1.Length - 1
+            If Not (alphabet.IndexOf(val1.Substring(i, 1)) = -1) Then
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+    ''' <summary>
+    ''' Posts one send request and returns the gateway's reply text unchanged, for ShowResult to
+    ''' interpret. There is no error handler here, so a failed request throws to the caller. msg
+    ''' must already be the hex string from ConvertToUnicode; numbers and sender go into the body as
+    ''' they are.
+    ''' </summary>
+    Public Function SendMessage(ByVal username As String, ByVal password As String, ByVal msg As String, ByVal sender As String, ByVal numbers As String) As String
+        Dim respStr As String
+        Dim req As HttpWebRequest = DirectCast(WebRequest.Create("https://www.mobily.ws/api/msgSend.php"), HttpWebRequest)
+        req.Method = "POST"
+        req.ContentType = "application/x-www-form-urlencoded"
+        Dim dataStr As String = "mobile=" + username + "&password=" + password + "&numbers=" + numbers + "&sender=" + sender + "&msg=" + msg + "&applicationType=24"
+        ' The length equals the byte count only because the ASCII writer emits one byte per
+        ' character.
+        req.ContentLength = dataStr.Length
+        Dim writer As New StreamWriter(req.GetRequestStream(), System.Text.Encoding.ASCII)
+        writer.Write(dataStr)
+        writer.Close()
+
+        Dim res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
+        Dim reader As New StreamReader(res.GetResponseStream())
+        respStr = reader.ReadToEnd()
+        reader.Close()
+        Return respStr
+    End Function
+    Private Sub ShowResult(ByVal res As String)
+        ' Only code "1" closes the form. Every other code leaves it open so the user can edit and
+        ' resend. Unlisted codes are shown raw.
+        Select Case res
+            Case "1"
+                MessageBox.Show("Êã ÅÑÓÇá ÇáÑÓÇáÉ ÈäÌÇÍ")
+                Me.Close()
+                Exit Select
+            Case "2"
+                MessageBox.Show("Åä ÑÕíÏß áÏì ãæÈÇíáí ÞÏ ÅäÊåì æáã íÚÏ Èå Ãí ÑÓÇÆá. (áÍá ÇáãÔßáÉ Þã ÈÔÍä ÑÕíÏß ãä ÇáÑÓÇÆá áÏì ãæÈÇíáí. áÔÍä ÑÕíÏß ÅÊÈÚ ÊÚáíãÇÊ ÔÍä ÇáÑÕíÏ)")
+                Exit Select
+            Case "3"
+                MessageBox.Show("Åä ÑÕíÏß ÇáÍÇáí áÇ íßÝí áÅÊãÇã ÚãáíÉ ÇáÅÑÓÇá. (áÍá ÇáãÔßáÉ Þã ÈÔÍä ÑÕíÏß ãä ÇáÑÓÇÆá áÏì ãæÈÇíáí. áÔÍä ÑÕíÏß ÅÊÈÚ ÊÚáíãÇÊ ÔÍä ÇáÑÕíÏ")
+                Exit Select
+            Case "4"
+                MessageBox.Show("Åä ÅÓã ÇáãÓÊÎÏã ÇáÐí ÅÓÊÎÏãÊå ááÏÎæá Åáì ÍÓÇÈ ÇáÑÓÇÆá ÛíÑ ÕÍíÍ (ÊÃßÏ ãä Ãä ÅÓã ÇáãÓÊÎÏã ÇáÐí ÅÓÊÎÏãÊå åæ äÝÓå ÇáÐí ÊÓÊÎÏãå ÚäÏ ÏÎæáß Åáì ãæÞÚ ãæÈÇíáí).")
+                Exit Select
+            Case "5"
+                MessageBox.Show("åäÇß ÎØÃ Ýí ßáãÉ ÇáãÑæÑ (ÊÃßÏ ãä Ãä ßáãÉ ÇáãÑæÑ ÇáÊí Êã ÅÓÊÎÏÇãåÇ åí äÝÓåÇ ÇáÊí ÊÓÊÎÏãåÇ ÚäÏ ÏÎæáß ãæÞÚ ãæÈÇíáí,ÅÐÇ äÓíÊ ßáãÉ ÇáãÑæÑ ÅÖÛØ Úáì ÑÇÈØ äÓíÊ ßáãÉ ÇáãÑæÑ áÊÕáß ÑÓÇáÉ Úáì ÌæÇáß ÈÑÞã ÇáãÑæÑ ÇáÎÇÕ Èß)")
+                Exit Select
+            Case "6"
+                MessageBox.Show("Åä ÕÝÍÉ ÇáÅÑÓÇá áÇÊÌíÈ Ýí ÇáæÞÊ ÇáÍÇáí (ÞÏ íßæä åäÇß ØáÈ ßÈíÑ Úáì ÇáÕÝÍÉ Ãæ ÊæÞÝ ãÄÞÊ ááÕÝÍÉ ÝÞØ ÍÇæá ãÑÉ ÃÎÑì Ãæ ÊæÇÕá ãÚ ÇáÏÚã ÇáÝäí ÅÐÇ ÅÓÊãÑ ÇáÎØÃ)")
+                Exit Select
+            Case "12"
+                MessageBox.Show("Åä ÍÓÇÈß ÈÍÇÌÉ Åáì ÊÍÏíË íÑÌì ãÑÇÌÚÉ ÇáÏÚã ÇáÝäí")
+                Exit Select
+            Case "13"
+                MessageBox.Show("Åä ÅÓã ÇáãÑÓá ÇáÐí ÅÓÊÎÏãÊå Ýí åÐå ÇáÑÓÇáÉ áã íÊã ÞÈæáå. (íÑÌì ÅÑÓÇá ÇáÑÓÇáÉ ÈÅÓã ãÑÓá ÂÎÑ Ãæ ÊÚÑíÝ ÅÓã ÇáãÑÓá áÏì ãæÈÇíáí)")
+                Exit Select
+            Case "14"
+                MessageBox.Show("Åä ÅÓã ÇáãÑÓá ÇáÐí ÅÓÊÎÏãÊå ÛíÑ ãÚÑÝ áÏì ãæÈÇíáí. (íãßäß ÊÚÑíÝ ÅÓã ÇáãÑÓá ãä ÎáÇá ÕÝÍÉ ÅÖÇÝÉ ÅÓã ãÑÓá)")
+                Exit Select
+            Case "15"
+                MessageBox.Show("íæÌÏ ÑÞã ÌæÇá ÎÇØÆ Ýí ÇáÃÑÞÇã ÇáÊí ÞãÊ ÈÇáÅÑÓÇá áåÇ. (ÊÃßÏ ãä ÕÍÉ ÇáÃÑÞÇã ÇáÊí ÊÑíÏ ÇáÅÑÓÇá áåÇ æÃäåÇ ÈÇáÕíÛÉ ÇáÏæáíÉ)")
+                Exit Select
+            Case "16"
+                MessageBox.Show("ÇáÑÓÇáÉ ÇáÊí ÞãÊ ÈÅÑÓÇáåÇ áÇ ÊÍÊæí Úáì ÅÓã ãÑÓá. (ÃÏÎá ÅÓã ãÑÓá ÚäÏ ÅÑÓÇáß ÇáÑÓÇáÉ)")
+                Exit Select
+            Case "17"
+                MessageBox.Show("áã íÊã ÇÑÓÇá äÕ ÇáÑÓÇáÉ. ÇáÑÌÇÁ ÇáÊÃßÏ ãä ÇÑÓÇá äÕ ÇáÑÓÇáÉ æÇáÊÃßÏ ãä ÊÍæíá ÇáÑÓÇáÉ Çáì íæäí ßæÏ (ÇáÑÌÇÁ ÇáÊÃßÏ ãä ÇÓÊÎÏÇã ÇáÏÇáÉ()")
+                Exit Select
+            Case "-1"
+                MessageBox.Show("áã íÊã ÇáÊæÇÕá ãÚ ÎÇÏã (Server) ÇáÅÑÓÇá ãæÈÇíáí ÈäÌÇÍ. (ÞÏ íßæä åäÇß ãÍÇæáÇÊ ÅÑÓÇá ßËíÑÉ ÊãÊ ãÚÇ , Ãæ ÞÏ íßæä åäÇß ÚØá ãÄÞÊ ØÑÃ Úáì ÇáÎÇÏã ÅÐÇ ÅÓÊãÑÊ ÇáãÔßáÉ íÑÌì ÇáÊæÇÕá ãÚ ÇáÏÚã ÇáÝäí)")
+                Exit Select
+            Case "-2"
+                MessageBox.Show("áã íÊã ÇáÑÈØ ãÚ ÞÇÚÏÉ ÇáÈíÇäÇÊ (Database) ÇáÊí ÊÍÊæí Úáì ÍÓÇÈß æÈíÇäÇÊß áÏì ãæÈÇíáí. (ÞÏ íßæä åäÇß ãÍÇæáÇÊ ÅÑÓÇá ßËíÑÉ ÊãÊ ãÚÇ , Ãæ ÞÏ íßæä åäÇß ÚØá ãÄÞÊ ØÑÃ Úáì ÇáÎÇÏã ÅÐÇ ÅÓÊãÑÊ ÇáãÔßáÉ íÑÌì ÇáÊæÇÕá ãÚ ÇáÏÚã ÇáÝäí)")
+                Exit Select
+            Case Else
+                MessageBox.Show(res.ToString())
+                Exit Select
+        End Select
+    End Sub
+    Private Sub SimpleButton1_Click(sender As System.Object, e As System.EventArgs)
+    End Sub
+
+    Private Sub txtMessage_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtMessage.TextChanged
+        nomber.Text = Len(txtMessage.Text) & "/70"
+        ' Examples: 0 to 68 characters count as 1 part, 69 to 137 as 2, and 138 as 3.
+        Label9.Text = Int(Len(txtMessage.Text) / 69) + 1
+    End Sub
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
+        ' The message is hex-encoded before sending. The sender comes from the disabled box that
+        ' Form1_Load fills.
+        Dim result = SendMessage(UserName, Password, ConvertToUnicode(txtMessage.Text), TxtSender.Text, txtNumbers.Text)
+        ShowResult(result)
+    End Sub
+
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
+        Me.Close()
+        MyBase.Dispose()
+    End Sub
+
+    Private Sub temp1_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles temp1.SelectionChangeCommitted
+        ' Quotes are doubled for the SQL literal. Setting txtMessage also refreshes the counters
+        ' through TextChanged.
+        If Not String.IsNullOrEmpty(temp1.SelectedValue.ToString()) Then
+            txtMessage.Text = Mod2.DLookup("temp_desc", "sms_temp", "temp_id= '" & temp1.SelectedValue.ToString().Replace("'", "''") & "'")
+        End If
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class userscontrol
+    Inherits System.Windows.Forms.Form
+
+End Class
