@@ -1,0 +1,67 @@
+Imports System.Data.SqlClient
+
+''' <summary>The program's one connection and the lookups and list fillers that every screen calls bare.</summary>
+Public Module mod_main
+    ''' <summary>Opened and closed by each caller; its text comes from conn.txt beside the exe.</summary>
+    Public Conn As New SqlConnection(DecryptConnection(System.IO.File.ReadAllText(Application.StartupPath & "\conn.txt", System.Text.Encoding.GetEncoding("windows-1256")).Replace(vbCrLf, "").Replace(vbLf, "")))
+
+    ''' <summary>The file's encryption is not rebuilt: the text is handed back as it is.</summary>
+    Public Function DecryptConnection(ByVal cipher As String) As String
+        Return cipher.Trim()
+    End Function
+
+    ''' <summary>Runs a query on a connection of its own (callers hold Conn open) and gives the first value, DBNull.Value when no row.</summary>
+    Friend Function FirstValue(ByVal sql As String) As Object
+        Using cn As New SqlConnection(Conn.ConnectionString), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            Dim v As Object = cmd.ExecuteScalar()
+            If v Is Nothing Then Return DBNull.Value
+            Return v
+        End Using
+    End Function
+
+    Public Function DLookup2(ByVal field As String, ByVal table As String) As Object
+        Return FirstValue("SELECT TOP 1 " & field & " FROM " & table)
+    End Function
+
+    Public Function DLast(ByVal orderField As String, ByVal valueField As String, ByVal table As String, ByVal criteria As String) As Object
+        Return FirstValue("SELECT TOP 1 " & valueField & " FROM " & table & " WHERE " & criteria & " ORDER BY " & orderField & " DESC")
+    End Function
+
+    Public Function Dsum(ByVal field As String, ByVal table As String, ByVal criteria As String) As Double
+        Dim v As Object = FirstValue("SELECT SUM(" & field & ") FROM " & table & " WHERE " & criteria)
+        If IsDBNull(v) Then Return 0
+        Return CDbl(v)
+    End Function
+
+    Private Sub FillCombo(ByVal cbo As ComboBox, ByVal sql As String)
+        Dim items As New List(Of Object)
+        Using cn As New SqlConnection(Conn.ConnectionString), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            Using r As SqlDataReader = cmd.ExecuteReader()
+                While r.Read()
+                    If Not r.IsDBNull(0) Then items.Add(r.GetValue(0))
+                End While
+            End Using
+        End Using
+        cbo.DataSource = Nothing
+        cbo.Items.Clear()
+        cbo.Items.AddRange(items.ToArray())
+    End Sub
+
+    Public Sub ComboBoxData(ByVal cbo As ComboBox, ByVal table As String, ByVal field As String, ByVal criteria As String, ByVal orderField As String)
+        FillCombo(cbo, "SELECT " & field & " FROM " & table & " WHERE " & criteria & " ORDER BY " & orderField)
+    End Sub
+
+    Public Sub ComboBoxData_non(ByVal cbo As ComboBox, ByVal table As String, ByVal field As String, ByVal criteria As String, ByVal orderField As String)
+        ComboBoxData(cbo, table, field, criteria, orderField)
+    End Sub
+
+    Public Sub ComboBoxData_non3(ByVal cbo As ComboBox, ByVal table As String, ByVal field As String, ByVal orderField As String)
+        FillCombo(cbo, "SELECT DISTINCT " & field & " FROM " & table & " ORDER BY " & orderField)
+    End Sub
+
+    Public Sub ComboBoxData_all(ByVal cbo As ComboBox, ByVal table As String, ByVal field As String, ByVal orderField As String)
+        FillCombo(cbo, "SELECT " & field & " FROM " & table & " ORDER BY " & orderField)
+    End Sub
+End Module
