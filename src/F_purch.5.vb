@@ -242,7 +242,7 @@ Partial Public Class f_purch
     Private Sub f_sale_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
         If e.KeyCode = Keys.F5 Then
-
+            Button12.PerformClick()
         End If
 
         If e.KeyCode = Keys.F3 Then

@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 Partial Public Class all_f_sale
     Inherits System.Windows.Forms.Form
 
-    Private Sub all_acounts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub all_acounts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only users at the "مستخدم" level are checked here, and they are refused only when all
         ' three of u_s01, u_s05 and u_s17 are off. Any other level always passes.
         If u_level = "مستخدم" And u_s01 = False And u_s05 = False And u_s17 = False Then
@@ -26,6 +26,7 @@ Partial Public Class all_f_sale
         mandop0.Text = ""
         user0.Text = ""
         ds = New DataSet()
+        reng.SelectedIndex = 4
 
         If tax_ok0 = True Then
             g_tax.Visible = True
@@ -34,7 +35,7 @@ Partial Public Class all_f_sale
             ' Columns are hidden by setting their width to zero rather than removing them, because
             ' code here addresses them by fixed index (10, 12, 19, 15). Reordering the columns
             ' would hide the wrong ones.
-            ListView1.Columns(10).Width = 0
+            ListView1.Columns(11).Width = 0
             List2.Columns(12).Width = 0
             g_tax.Visible = False
             g_tax_l.Visible = False

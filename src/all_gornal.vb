@@ -7,7 +7,10 @@ Public Class all_gornal
     Dim cmd As SqlCommand
     Dim da As SqlDataAdapter
     Dim ds As DataSet
+    ''' <summary>Voucher kind (s_kind) the list is set to by the cash menu; empty shows every entry.</summary>
+    Public s_kind_f As String = ""
     Private Sub all_acounts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ComboBoxData(user0, "users", "U_username", "U_username like'%%'", "U_username")
         gor_kind0.Text = ""
         user0.Text = ""
         ' Removes the empty placeholder row that the designer adds to ListView1.
@@ -64,6 +67,10 @@ Public Class all_gornal
     End Sub
     Sub fill_all_gornal()
         ListView1.Items.Clear()
+        If Not IsDate(date_from.Text) Or Not IsDate(date_to.Text) Then
+            msgbox_f0("تاريخ غير صالح")
+            Exit Sub
+        End If
         Conn.Open()
         Dim SQL = String.Empty
         Dim DATE_from_S As String
@@ -98,6 +105,11 @@ Public Class all_gornal
         da = New SqlDataAdapter(cmd)
         ds = New DataSet()
         da.Fill(ds, "Table")
+        If s_kind_f <> "" Then
+            For Each r As DataRow In ds.Tables(0).Select("s_kind <> '" & s_kind_f & "' OR s_kind IS NULL")
+                ds.Tables(0).Rows.Remove(r)
+            Next
+        End If
 
         Dim Counter As Integer = 0
         g1.Text = 0
@@ -442,31 +454,31 @@ Public Class all_gornal
             new_rep.DataMember = "Table"
             new_rep.DataSource = ds
 
-            Dim rw01 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.gor_date", "{0:dd'/'MM'/'yyyy}")
+            Dim rw01 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.gor_date", "{0:dd'/'MM'/'yyyy}")
             new_rep.gor_date.DataBindings.Add(rw01)
 
-            Dim rw02 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.gor_id")
+            Dim rw02 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.gor_id")
             new_rep.gor_id.DataBindings.Add(rw02)
 
-            Dim rw03 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.gor_kind")
+            Dim rw03 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.gor_kind")
             new_rep.gor_kind.DataBindings.Add(rw03)
 
-            Dim rw04 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.aprove")
+            Dim rw04 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.aprove")
             new_rep.aprove.DataBindings.Add(rw04)
 
-            Dim rw05 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.total_ac_maden")
+            Dim rw05 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.total_ac_maden")
             new_rep.total_ac_maden.DataBindings.Add(rw05)
-            Dim rw06 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.total_ac_dayen")
+            Dim rw06 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.total_ac_dayen")
             new_rep.total_ac_dayen.DataBindings.Add(rw06)
-            Dim rw07 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.gor_memo")
+            Dim rw07 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.gor_memo")
             new_rep.gor_memo.DataBindings.Add(rw07)
-            Dim rw08 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.user_add")
+            Dim rw08 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.user_add")
             new_rep.user_add.DataBindings.Add(rw08)
 
             ' The same totals fields are also bound to the summary controls.
-            Dim rw21 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.total_ac_maden")
+            Dim rw21 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.total_ac_maden")
             new_rep.total_ac_maden_s.DataBindings.Add(rw21)
-            Dim rw22 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "gornal.total_ac_dayen")
+            Dim rw22 As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "Table.total_ac_dayen")
             new_rep.total_ac_dayen_s.DataBindings.Add(rw22)
 
             new_rep.ShowPreview()

@@ -240,7 +240,7 @@ Partial Public Class ard
                         Case "3"
                             row("sf_cost") = Math.Round(NZ(DLookup("av", "purch_av", "sf_k_code= '" + Replace(k_n_nom0.Text, "'", "''") + "' and sf_k_unit_name= '" + Replace(k_unit_name0.Text, "'", "''") + "'")), 2) * row("sf_count")
                     End Select
-                    row("sf_reph") = CDbl(row("sf_total")) - CDbl(CDbl(row("sf_cost") - CDbl(row("sf_tax"))).ToString("#.00"))
+                    row("sf_reph") = CDbl(row("sf_a_total")) - CDbl(CDbl(row("sf_cost")).ToString("#.00"))
                     row("serials") = 0
                     row("shohna") = 0
                     row("tot") = tot0.Text

@@ -142,7 +142,7 @@ Partial Public Class ard
 
                     kind_in.s1.Text = k_n_nom.Text
                     kind_in.stor_name0.Text = stor_name.Text
-                    kind_in.f.Text = "f_sale"
+                    kind_in.f.Text = "ard"
                     kind_in.fill_all_kinds()
                     kind_in.Show()
                     ' Focus goes back to the box so typing continues there while kind_in is shown.

@@ -75,10 +75,10 @@ Partial Public Class ard
                 fs_total.Text = ((Convert.ToDouble(gerTotal(dg, 7))) - (Val(gerTotal(dg, 9))).ToString("#.00"))
                 ' The quote-level discount fs_khasm_c is taken off after the line totals are
                 ' summed, and the result becomes the net fs_safi.
-                TotalAmount.Text = (Convert.ToDouble(gerTotal(dg, 11)) - NZ(fs_khasm_c.Text))
+                TotalAmount.Text = (Convert.ToDouble(gerTotal(dg, 12)) - NZ(fs_khasm_c.Text))
                 fs_safi.Text = TotalAmount.Text
                 unit_count.Text = Convert.ToDouble(gerTotal(dg, 5))
-                f_tax.Text = Convert.ToDouble(gerTotal(dg, 10))
+                f_tax.Text = Convert.ToDouble(gerTotal(dg, 11))
                 ' For a cash sale the paid amount is set to the net, so the remainder is always 0.
                 ' For a deferred sale the entered paid amount is kept and only the remainder is
                 ' recomputed. Any other choice leaves both fields as they were.
@@ -248,22 +248,22 @@ Partial Public Class ard
         invoiceReport.DataMember = "sf_sale"
 
         invoiceReport.DataSource = ds
-        Dim po_name As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sub_invoice.sf_k_name")
+        Dim po_name As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sf_sale.sf_k_name")
         invoiceReport.sf_k_name.DataBindings.Add(po_name)
 
-        Dim po_khasm_c As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sub_invoice.sf_count")
+        Dim po_khasm_c As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sf_sale.sf_count")
         invoiceReport.sf_count.DataBindings.Add(po_khasm_c)
 
-        Dim po_cash As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sub_invoice.safii")
+        Dim po_cash As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sf_sale.safii")
         invoiceReport.sf_sale.DataBindings.Add(po_cash)
 
-        Dim po_baki As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sub_invoice.sf_a_total")
+        Dim po_baki As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sf_sale.sf_a_total")
         invoiceReport.sf_a_total.DataBindings.Add(po_baki)
 
-        Dim po_safi As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sub_invoice.sf_tax")
+        Dim po_safi As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sf_sale.sf_tax")
         invoiceReport.sf_tax.DataBindings.Add(po_safi)
 
-        Dim sf_tot As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sub_invoice.sf_total")
+        Dim sf_tot As New DevExpress.XtraReports.UI.XRBinding("Text", ds, "sf_sale.sf_total")
         invoiceReport.sf_total.DataBindings.Add(sf_tot)
 
         invoiceReport.PrinterName = welnerex.GlobalVariables.u_invoice_printer

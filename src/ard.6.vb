@@ -46,7 +46,7 @@ Partial Public Class ard
             pcash.DataBindings.Add("Text", DSet2, "f_slae.pcash")
             back.DataBindings.Add("Text", DSet2, "f_slae.back")
             f_hala.DataBindings.Add("Text", DSet2, "f_slae.f_hala")
-            hagz.DataBindings.Add("Text", DSet2, "f_slae.hagz")
+            hagz.DataBindings.Add("Checked", DSet2, "f_slae.hagz")
             id_ky.DataBindings.Add("Text", DSet2, "f_slae.id_ky")
             ' TotalAmount is not bound; it copies fs_safi_a once here and afterwards changes only
             ' through the summary dialog.
@@ -72,7 +72,7 @@ Partial Public Class ard
             dg.Columns(3).DataPropertyName = "sf_k_unit_name"
             dg.Columns(4).DataPropertyName = "sf_raseed"
             dg.Columns(5).DataPropertyName = "sf_count"
-            dg.Columns(6).DataPropertyName = "sub_ard"
+            dg.Columns(6).DataPropertyName = "sf_sale"
             dg.Columns(7).DataPropertyName = "sf_b_total"
             dg.Columns(8).DataPropertyName = "sf_khasm_p"
             dg.Columns(9).DataPropertyName = "sf_khasm_c"

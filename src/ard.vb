@@ -27,7 +27,7 @@ Partial Public Class ard
     ''' inside ard. They are not WithEvents, so no Handles clause can attach to them.
     ''' </summary>
     Dim DSet1 As DataSet
-    Dim DSet2 As DataSet
+    Dim DSet2 As New DataSet
     Dim da1 As SqlDataAdapter
     Dim CON As ClassConvertNO
 End Class

@@ -239,7 +239,7 @@ Partial Public Class entag
                     kind_in.Left = k_n_nom_ent.Left + k_n_nom_ent.Width - kind_in.Width
                     kind_in.Top = k_n_nom_ent.Top + 3 * k_n_nom_ent.Height + 5
                     kind_in.s1.Text = k_n_nom_ent.Text
-                    kind_in.stor_name0.Text = ""
+                    kind_in.stor_name0.Text = stor_name_ent.Text
                     kind_in.f.Text = "entag_ent"
                     kind_in.fill_all_kinds()
                     kind_in.Show()
@@ -259,7 +259,7 @@ Partial Public Class entag
         kind_in.Left = k_n_nom.Left + k_n_nom.Width - kind_in.Width
         kind_in.Top = k_n_nom.Top + 3 * k_n_nom.Height + 5
     End Sub
-    Private Sub k_n_nom_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub k_n_nom_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles k_n_nom.KeyUp
         ' Refreshes the lookup list as the user types, but only if kind_in is already open; it
         ' never opens the popup itself.
         If Application.OpenForms.OfType(Of kind_in).Any Then
@@ -267,7 +267,7 @@ Partial Public Class entag
                 kind_in.Left = k_n_nom.Left + k_n_nom.Width - kind_in.Width
                 kind_in.Top = k_n_nom.Top + 3 * k_n_nom.Height + 5
                 kind_in.s1.Text = k_n_nom.Text
-                kind_in.stor_name0.Text = ""
+                kind_in.stor_name0.Text = stor_name_ent.Text
                 kind_in.f.Text = "entag"
                 kind_in.fill_all_kinds()
                 kind_in.Show()
@@ -275,7 +275,7 @@ Partial Public Class entag
             End If
         End If
     End Sub
-    Private Sub k_n_nom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub k_n_nom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles k_n_nom.KeyPress
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
             If k_n_nom.Text.Length = 0 Then
                 k_n_nom.Focus()
@@ -284,7 +284,7 @@ Partial Public Class entag
         Else
         End If
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         acount_in.frms.Text = "entag"
         acount_in.ShowDialog()
         acount_in.s1.Focus()

@@ -30,7 +30,7 @@ Partial Public Class entag
                 cmd.Parameters.Add("@ac_code", SqlDbType.NVarChar).Value = ac_code0.Text
                 cmd.Parameters.Add("@ac_name", SqlDbType.NVarChar).Value = ac_name0.Text
                 cmd.Parameters.Add("@fs_time", SqlDbType.Time).Value = DateTime.Now.TimeOfDay
-                cmd.Parameters.Add("@stor_name", SqlDbType.NVarChar).Value = stor_name_ent.Text
+                cmd.Parameters.Add("@stor_name", SqlDbType.NVarChar).Value = stor_name.Text
                 cmd.Parameters.Add("@fs_ref", SqlDbType.NVarChar).Value = fs_ref.Text
                 cmd.Parameters.Add("@to_stor", SqlDbType.NVarChar).Value = stor_name_ent.Text
                 cmd.Parameters.Add("@fs_total", SqlDbType.Decimal).Value = fs_total.Text
@@ -82,7 +82,7 @@ Partial Public Class entag
                 ' The UPDATE leaves fs_code, fs_date, id_ky, yr, branch_id and fs_total_ent as
                 ' they were saved.
                 cmd.CommandText = "UPDATE entag SET stor_name=@stor_name,fs_ref=@fs_ref,fs_total=@fs_total,fs_khasm_p=@fs_khasm_p,fs_tak=@fs_tak,entag_kind=@entag_kind,fs_safi=@fs_safi,fs_reph=@fs_reph,fs_memo=@fs_memo,user_mod=@user_mod,fs_code_sale=@fs_code_sale,fs_date_sale=@fs_date_sale,stor_name_ent=@stor_name_ent,ac_code=@ac_code,ac_name=@ac_name WHERE oto=@oto"
-                cmd.Parameters.AddWithValue("@stor_name", stor_name_ent.Text)
+                cmd.Parameters.AddWithValue("@stor_name", stor_name.Text)
                 cmd.Parameters.AddWithValue("@fs_ref", fs_ref.Text)
                 cmd.Parameters.AddWithValue("@fs_total", fs_total.Text)
                 cmd.Parameters.AddWithValue("@fs_khasm_p", fs_khasm_p.Text)
@@ -176,7 +176,7 @@ Partial Public Class entag
         End If
 
     End Sub
-    Private Sub Button4_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
         ' A save needs both entag_kind and stor_name_ent to be non-empty.
         If String.IsNullOrEmpty(entag_kind.Text) Or String.IsNullOrEmpty(stor_name_ent.Text) Then
             msgbox_f0("يجب اختيار اسم المخزن ونوع الجرد قبل الحفظ")

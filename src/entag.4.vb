@@ -70,7 +70,7 @@ Partial Public Class entag
         f_sumery.fs_total.Text = fs_total.Text
         f_sumery.ShowDialog()
     End Sub
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
 
         ' Both the store and the count kind must be chosen before anything is saved.
         If String.IsNullOrEmpty(entag_kind.Text) Or String.IsNullOrEmpty(stor_name_ent.Text) Then
@@ -112,40 +112,40 @@ Partial Public Class entag
         rpt_CRD.fs_memo.Text = fs_memo.Text
         Dim sqlquery As String = ""
         Dim dset As New DataSet
-        sqlquery = "SELECT * from sub_gard  "
+        sqlquery = "SELECT * from sub_entag1  "
         sqlquery &= " WHERE id_ky = @id_ky"
 
         Dim adp As New SqlClient.SqlDataAdapter(sqlquery, Conn)
         adp.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
         dset.Clear()
-        adp.Fill(dset, "sub_gard")
+        adp.Fill(dset, "sub_entag1")
 
         rpt_CRD.DataAdapter = adp
-        rpt_CRD.DataMember = "sub_gard"
+        rpt_CRD.DataMember = "sub_entag1"
         rpt_CRD.DataSource = dset
 
-        Dim sf_k_name As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_k_name")
+        Dim sf_k_name As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_k_name")
         rpt_CRD.sf_k_name.DataBindings.Add(sf_k_name)
-        Dim sf_k_unit_name As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_k_unit_name")
+        Dim sf_k_unit_name As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_k_unit_name")
         rpt_CRD.sf_k_unit_name.DataBindings.Add(sf_k_unit_name)
-        Dim sf_raseed As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_raseed")
+        Dim sf_raseed As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_raseed")
         rpt_CRD.sf_raseed.DataBindings.Add(sf_raseed)
-        Dim sf_count As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_count")
+        Dim sf_count As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_count")
         rpt_CRD.sf_count.DataBindings.Add(sf_count)
-        Dim Added As XRBinding = New XRBinding("Text", dset, "sub_gard.added")
+        Dim Added As XRBinding = New XRBinding("Text", dset, "sub_entag1.added")
         rpt_CRD.Added.DataBindings.Add(Added)
-        Dim sf_cost As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_cost")
+        Dim sf_cost As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_cost")
         rpt_CRD.sf_cost.DataBindings.Add(sf_cost)
-        Dim sf_total As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_total")
+        Dim sf_total As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_total")
         rpt_CRD.sf_total.DataBindings.Add(sf_total)
         ' The t_ fields bind the same columns as the row fields, a second time and separately.
-        Dim t_sf_raseed As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_raseed")
+        Dim t_sf_raseed As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_raseed")
         rpt_CRD.t_sf_raseed.DataBindings.Add(t_sf_raseed)
-        Dim t_sf_count As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_count")
+        Dim t_sf_count As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_count")
         rpt_CRD.t_sf_count.DataBindings.Add(t_sf_count)
-        Dim t_Added As XRBinding = New XRBinding("Text", dset, "sub_gard.added")
+        Dim t_Added As XRBinding = New XRBinding("Text", dset, "sub_entag1.added")
         rpt_CRD.t_Added.DataBindings.Add(t_Added)
-        Dim t_sf_total As XRBinding = New XRBinding("Text", dset, "sub_gard.sf_total")
+        Dim t_sf_total As XRBinding = New XRBinding("Text", dset, "sub_entag1.sf_total")
         rpt_CRD.t_sf_total.DataBindings.Add(t_sf_total)
         rpt_CRD.PrinterName = u_invoice_printer
         ' The copy count is read when printing starts, so c_print must already be set.
@@ -333,7 +333,7 @@ Partial Public Class entag
 
     End Sub
 
-    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
         sav()
         s_date.EditValue = Date.Today
         s_time.EditValue = DateTime.Now()
@@ -364,7 +364,7 @@ Partial Public Class entag
         If e.KeyCode = Keys.Escape Then kind_in.Close()
         If e.KeyCode = Keys.F2 Then But7.PerformClick()
     End Sub
-    Private Sub k_n_nom_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub k_n_nom_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles k_n_nom.KeyDown
         If e.KeyCode = Keys.Down Then
             If k_n_nom.Text.Length > 0 Then
                 But7.PerformClick()
@@ -377,7 +377,7 @@ Partial Public Class entag
         End If
 
     End Sub
-    Private Sub dg_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dg_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
             If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
@@ -408,7 +408,7 @@ Partial Public Class entag
             End If
         End If
     End Sub
-    Private Sub But7_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub But7_Click(sender As System.Object, e As System.EventArgs) Handles But7.Click
         ' The picker is right-aligned with the search box and placed three box heights plus 5
         ' below its top. For example, Top 40 and Height 20 give 105.
         kind_in.Left = k_n_nom.Left + k_n_nom.Width - kind_in.Width
@@ -423,11 +423,11 @@ Partial Public Class entag
         ' The picker is shown modeless, so focus returns to the search box for further typing.
         k_n_nom.Focus()
     End Sub
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
         c_print = u_print_count
         print_invoice2()
     End Sub
-    Private Sub But7_ent_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub But7_ent_Click(sender As System.Object, e As System.EventArgs) Handles But7_ent.Click
         kind_in.Left = k_n_nom_ent.Left + k_n_nom_ent.Width - kind_in.Width
         kind_in.Top = k_n_nom_ent.Top + 3 * k_n_nom_ent.Height + 5
         kind_in.s1.Text = k_n_nom_ent.Text

@@ -48,7 +48,7 @@ Partial Public Class entag
         End If
         Select Case hala.Text
             Case "new"
-                Dim cd As Integer = checkGrid(tot0_ent.Text, dg_ent, 10)
+                Dim cd As Integer = checkGrid(tot0_ent.Text, dg_ent, 11)
                 Dim r As Integer = checkGrid(k_unit_name0_ent.Text, dg_ent, 3)
                 ' When repet is False a new line is always added, even if checkGrid matched an
                 ' existing one.
@@ -94,7 +94,7 @@ Partial Public Class entag
                                 .Rows(.Rows.Count - 1).Cells.Item("sf_total_rel_ent").Value = .Rows(.Rows.Count - 1).Cells("sf_total_ent").Value
 
                             Case "2"
-                                .Rows(.Rows.Count - 1).Cells.Item("sf_cost_ent").Value = NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code='" & k_n_nom0.Text.Replace("'", "''") & "' and sf_k_unit_name='" & k_unit_name0_ent.Text.Replace("'", "''") & "'")) * .Rows(.Rows.Count - 1).Cells.Item("sf_count_ent").Value
+                                .Rows(.Rows.Count - 1).Cells.Item("sf_cost_ent").Value = NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code='" & k_n_nom0_ent.Text.Replace("'", "''") & "' and sf_k_unit_name='" & k_unit_name0_ent.Text.Replace("'", "''") & "'"))
                                 .Rows(.Rows.Count - 1).Cells.Item("sf_total_ent").Value = (CDbl(.Rows(.Rows.Count - 1).Cells("sf_cost_ent").Value) * CDbl(.Rows(.Rows.Count - 1).Cells("sf_count_ent").Value)).ToString("#.00")
                                 .Rows(.Rows.Count - 1).Cells.Item("sf_total_rel_ent").Value = .Rows(.Rows.Count - 1).Cells("sf_total_ent").Value
                             Case "3"
@@ -105,7 +105,7 @@ Partial Public Class entag
                                 ' after the lines already entered. Otherwise it uses the last
                                 ' purchase cost, as mode 2 does.
                                 If Val(NZ(chk_raseed_ent.Text) - Val(ssm_ent.Text)) < 1 Then
-                                    .Rows(.Rows.Count - 1).Cells.Item("sf_cost_ent").Value = NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code='" & k_n_nom0.Text.Replace("'", "''") & "' and sf_k_unit_name='" & k_unit_name0_ent.Text.Replace("'", "''") & "'")) * .Rows(.Rows.Count - 1).Cells.Item("sf_count_ent").Value
+                                    .Rows(.Rows.Count - 1).Cells.Item("sf_cost_ent").Value = NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code='" & k_n_nom0_ent.Text.Replace("'", "''") & "' and sf_k_unit_name='" & k_unit_name0_ent.Text.Replace("'", "''") & "'"))
                                     .Rows(.Rows.Count - 1).Cells.Item("sf_total_ent").Value = (CDbl(.Rows(.Rows.Count - 1).Cells("sf_cost_ent").Value) * CDbl(.Rows(.Rows.Count - 1).Cells("sf_count_ent").Value)).ToString("#.00")
                                     .Rows(.Rows.Count - 1).Cells.Item("sf_total_rel_ent").Value = .Rows(.Rows.Count - 1).Cells("sf_total_ent").Value
                                 Else
@@ -162,8 +162,9 @@ Partial Public Class entag
                     Dim x As New DataGridViewRow
                     x = dg_ent.Rows(cd)
                     x.Cells("sf_count_ent").Value = countt_ent.Text + CDbl(x.Cells("sf_count_ent").Value)
-                    x.Cells("Added_ent").Value = countt_ent.Text - CDbl(x.Cells("sf_count_ent").Value)
-                    x.Cells("sf_total_ent").Value = (Val(x.Cells("Added_ent").Value) * sale_p_ent.Text + CDbl(x.Cells("sf_total_ent").Value)).ToString("#.00")
+                    x.Cells("Added_ent").Value = CDbl(x.Cells("sf_count_ent").Value) - Val(x.Cells("sf_raseed_ent").Value)
+                    x.Cells("sf_total_ent").Value = (CDbl(x.Cells("sf_count_ent").Value) * Val(x.Cells("sf_cost_ent").Value)).ToString("#.00")
+                    x.Cells("sf_total_rel_ent").Value = x.Cells("sf_total_ent").Value
                 End If
                 ' The entry fields are cleared before the totals are re-summed. TotalAmount_ent is
                 ' then read below to update dg and TotalAmount.
@@ -180,17 +181,17 @@ Partial Public Class entag
                 TotalAmount.Text = TotalAmount_ent.Text
 
             Case "edit"
-                Dim _r As Integer = checkGrid(tot0_ent.Text, dg_ent, 10)
+                Dim _r As Integer = checkGrid(tot0_ent.Text, dg_ent, 11)
                 Dim r As Integer = checkGrid(k_unit_name0_ent.Text, dg_ent, 3)
                 If repet = False Then
                     _r = -1
                 End If
                 If _r = -1 Then
 
-                    ' In edit mode the line goes into the sub_gard_ent table of DSet2, not
+                    ' In edit mode the line goes into the sub_entag2 table of DSet22, not
                     ' straight into dg_ent, and its values are stored already formatted with
                     ' "#.00".
-                    Dim row As DataRow = DSet2.Tables("sub_gard_ent").NewRow()
+                    Dim row As DataRow = DSet22.Tables("sub_entag2").NewRow()
 
                     dg_ent.Rows(dg_ent.RowCount - 1).Cells.Item("s_ent").Value = dg_ent.RowCount
                     row("id_ky_ent") = id_ky.Text
@@ -209,7 +210,7 @@ Partial Public Class entag
                     row("fs_code_ent") = fs_code.Text
                     row("wasf_ent") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0_ent.Text.Replace("'", "''") & "%'"))
 
-                    DSet2.Tables("sub_gard_ent").Rows.Add(row)
+                    DSet22.Tables("sub_entag2").Rows.Add(row)
                     ' Renumbers column 0 from 1 after the new row is added, so serials stay
                     ' consecutive.
                     For k As Integer = 0 To dg_ent.RowCount - 1
@@ -219,8 +220,9 @@ Partial Public Class entag
                     Dim x As New DataGridViewRow
                     x = dg_ent.Rows(_r)
                     x.Cells.Item("sf_count_ent").Value = Val(countt_ent.Text) + Val(x.Cells.Item("sf_count_ent").Value)
-                    x.Cells.Item("Added_ent").Value = countt_ent.Text - CDbl(x.Cells.Item("sf_count_ent").Value)
-                    x.Cells.Item("sf_total_ent").Value = (Val(x.Cells.Item("Added_ent").Value) * sale_p_ent.Text + CDbl(x.Cells.Item("sf_total_ent").Value)).ToString("#.00")
+                    x.Cells.Item("Added_ent").Value = CDbl(x.Cells.Item("sf_count_ent").Value) - Val(x.Cells.Item("sf_raseed_ent").Value)
+                    x.Cells.Item("sf_total_ent").Value = (CDbl(x.Cells.Item("sf_count_ent").Value) * Val(x.Cells.Item("sf_cost_ent").Value)).ToString("#.00")
+                    x.Cells.Item("sf_total_rel_ent").Value = x.Cells.Item("sf_total_ent").Value
                 End If
                 cleartxt_ent()
                 re_sum_gard_ent()
@@ -236,7 +238,7 @@ Partial Public Class entag
         leave_code_ent()
     End Sub
 
-    Private Sub Button11_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Click
         ' The memo is copied into the dialog and back only on OK. The dialog box is cleared only
         ' after OK.
         f_memo.memo.Text = fs_memo.Text
@@ -301,7 +303,7 @@ Partial Public Class entag
     ''' An edited document must keep the year stored for it in entag, and a new one must fall in
     ''' curnt_year. Otherwise focus stays on the date.
     ''' </summary>
-    Private Sub s_date_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub s_date_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles s_date.Leave
         If hala.Text = "edit" Then
             If Not Year(s_date.EditValue) = DLookup("yr", "entag", "id_ky ='" & id_ky.Text.Replace("'", "''") & "'").ToString Then
                 msgbox_f0("التاريخ المعدل ليس للعام الحالي")

@@ -29,12 +29,15 @@ Partial Class entag
     ''' <summary>
     ''' Image 0 marks the checked state and image 1 the unchecked one.
     ''' </summary>
-    Private Sub CheckButton1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckButton1_CheckedChanged(sender As Object, e As EventArgs) Handles ChkB1.CheckedChanged
         If ChkB1.Checked Then
             ChkB1.ImageIndex = 0
         Else
             ChkB1.ImageIndex = 1
         End If
+    End Sub
+    Private Sub ChkB1_ent_CheckedChanged(sender As Object, e As EventArgs) Handles ChkB1_ent.CheckedChanged
+        If ChkB1_ent.Checked Then ChkB1_ent.ImageIndex = 0 Else ChkB1_ent.ImageIndex = 1
     End Sub
     ''' <summary>
     ''' This locks the order inputs and enables only Button5 and Button6. unlok_b must stay its
@@ -79,7 +82,7 @@ Partial Class entag
 
     End Sub
 
-    Private Sub Button10_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button10_Click(sender As System.Object, e As System.EventArgs) Handles Button10.Click
 
         Close()
         Me.Dispose()
@@ -186,7 +189,7 @@ Partial Class entag
         k_n_nom.Focus()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         ' k_n_nom0 holds the code of the item picked from the item list; while it is empty no item
         ' has been chosen.
@@ -211,7 +214,7 @@ Partial Class entag
             Case "new"
                 Dim r As Integer
                 Dim p As Integer
-                r = checkGrid(tot0.Text, dg, 10)
+                r = checkGrid(tot0.Text, dg, 11)
                 p = checkGrid(k_unit_name0.Text, dg, 3)
                 ' With repet off, the lookup result is discarded so the item always goes in as a
                 ' new line and is never merged into an existing one.
@@ -262,16 +265,16 @@ Partial Class entag
             Case "edit"
                 Dim i As Integer
                 Dim p As Integer
-                i = checkGrid(tot0.Text, dg, 10)
+                i = checkGrid(tot0.Text, dg, 11)
                 p = checkGrid(k_unit_name0.Text, dg, 3)
                 If repet = False Then
                     i = -1
                 End If
                 If i = -1 Then
                     Dim New_sub_sale As DataRow
-                    ' In edit mode the line goes into the sub_gard table of the saved order rather
+                    ' In edit mode the line goes into the sub_entag1 table of the saved order rather
                     ' than being added to dg directly.
-                    New_sub_sale = DSet2.Tables("sub_gard").NewRow()
+                    New_sub_sale = DSet2.Tables("sub_entag1").NewRow()
                     dg.Rows(dg.RowCount - 1).Cells("s").Value = dg.RowCount
                     New_sub_sale.Item("id_ky") = id_ky.Text
                     New_sub_sale.Item("sf_k_code") = k_n_nom0.Text
@@ -289,7 +292,7 @@ Partial Class entag
                     New_sub_sale.Item("tot") = tot0.Text
                     New_sub_sale.Item("fs_code") = fs_code.Text
                     New_sub_sale.Item("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
-                    DSet2.Tables("sub_gard").Rows.Add(New_sub_sale)
+                    DSet2.Tables("sub_entag1").Rows.Add(New_sub_sale)
                     ' The serial column is renumbered from 1 so it stays continuous after the add.
                     For indx As Integer = 0 To dg.RowCount - 1
                         dg.Rows(indx).Cells(0).Value = indx + 1
@@ -338,7 +341,7 @@ Partial Class entag
         Return Total
     End Function
 
-    Private Sub k_n_nom_Leave(sender As Object, e As EventArgs)
+    Private Sub k_n_nom_Leave(sender As Object, e As EventArgs) Handles k_n_nom.Leave
         leave_code()
     End Sub
 End Class

@@ -63,7 +63,7 @@ Partial Public Class f_purch
         ElseIf IsNumeric(k_n_nom.Text) And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
 
-        ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length > 8 Then
+        ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
             If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")) <> 0 Then
                 k_n_nom0.Text = DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")
                 k_name0.Text = DLookup("k_name", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")
@@ -84,7 +84,7 @@ Partial Public Class f_purch
                     kind_in.Top = Me.k_n_nom.Top + 3 * k_n_nom.Height + 5
                     kind_in.s1.Text = k_n_nom.Text
                     kind_in.stor_name0.Text = stor_name.Text
-                    kind_in.f.Text = "f_sale"
+                    kind_in.f.Text = "f_purch"
                     kind_in.fill_all_kinds()
                     kind_in.Show()
                     k_n_nom.Focus()

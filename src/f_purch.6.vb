@@ -159,7 +159,7 @@ Partial Public Class f_purch
     ''' </summary>
     Private Sub ac_name0_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ac_name0.KeyDown
         If e.KeyCode = Keys.Enter Then
-            acount_in.frms.Text = "f_sale"
+            acount_in.frms.Text = "f_purch"
             acount_in.ac_kind00.Text = "مورد"
             acount_in.s1.Text = ac_name0.Text
             acount_in.ShowDialog()

@@ -72,10 +72,10 @@ Partial Public Class f_re_purch
                     ' 13.5 = 113.5.
                     dg.SelectedRows(0).Cells("sf_total").Value = .sf_b_total.Text - .k_khasm0_c.Text + .sf_tax.Text
                     fs_total.Text = gerTotal(dg, 7) - Val(gerTotal(dg, 9)).ToString("#.00")
-                    TotalAmount.Text = CDbl(gerTotal(dg, 11)) - NZ(fs_khasm_c.Text)
+                    TotalAmount.Text = CDbl(gerTotal(dg, 12)) - NZ(fs_khasm_c.Text)
                     fs_safi.Text = TotalAmount.Text
                     unit_count.Text = CDbl(gerTotal(dg, 5))
-                    f_tax.Text = CDbl(gerTotal(dg, 10))
+                    f_tax.Text = CDbl(gerTotal(dg, 11))
                     ' A cash return marks the whole net as paid, leaving a balance of zero. A
                     ' deferred return keeps the amount paid and recomputes the balance. Any other
                     ' method leaves the balance as it is.

@@ -24,7 +24,7 @@ Partial Public Class f_re_purch
                 cf.cash.Text = fs_madfo.Text
                 cf.fs_baki.Text = fs_baki.Text
 
-                cf.f.Text = "f_purch"
+                cf.f.Text = "f_re_purch"
                 ' This overwrites the value assigned from fs_madfo above, so the dialog opens
                 ' showing this form's cash.
                 cf.cash.Text = cash.Text

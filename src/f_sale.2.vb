@@ -104,7 +104,7 @@ Partial Public Class f_sale
         ac_code0.Text = ""
         ac_name0.Text = ""
         ' Sets the payment method back to cash.
-        fs_pmethod.Text = "نقدي"
+        fs_pmethod.EditValue = "نقدي"
         ' Numbers assigned to Text are converted to strings, so every total shows "0"; 0.0 on
         ' TotalAmount also becomes "0".
         fs_total.Text = 0

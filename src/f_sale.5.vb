@@ -91,7 +91,7 @@ Partial Public Class f_sale
                 ' Tax applies only when tax is enabled globally and the item is taxable. Otherwise
                 ' it is 0.
                 If tax_ok0 = True Then
-                    If edit_count.k_tax.Checked = True Then
+                    If edit_count.k_tax.Checked = True And ac_tax.Checked = False Then
                         ' Tax is the after-discount total times the rate, e.g. 90 * 15 / 100 =
                         ' 13.5.
                         edit_count.sf_tax.Text = edit_count.sf_total.Text * edit_count.k_tax_valu.Text / 100

@@ -165,17 +165,17 @@ Partial Public Class f_sale
         Report.DataAdapter = Da
         Report.DataMember = "sf_sale"
         Report.DataSource = Ds
-        Dim fb As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sub_invoice.sf_k_name")
+        Dim fb As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sf_sale.sf_k_name")
         Report.sf_k_name.DataBindings.Add(fb)
-        Dim fr As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sub_invoice.sf_count")
+        Dim fr As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sf_sale.sf_count")
         Report.sf_count.DataBindings.Add(fr)
-        Dim fn As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sub_invoice.safii")
+        Dim fn As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sf_sale.safii")
         Report.sf_sale.DataBindings.Add(fn)
-        Dim fj As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sub_invoice.sf_a_total")
+        Dim fj As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sf_sale.sf_a_total")
         Report.sf_a_total.DataBindings.Add(fj)
-        Dim ft As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sub_invoice.sf_tax")
+        Dim ft As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sf_sale.sf_tax")
         Report.sf_tax.DataBindings.Add(ft)
-        Dim fk As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sub_invoice.sf_total")
+        Dim fk As DevExpress.XtraReports.UI.XRBinding = New DevExpress.XtraReports.UI.XRBinding("Text", Ds, "sf_sale.sf_total")
         Report.sf_total.DataBindings.Add(fk)
 
 

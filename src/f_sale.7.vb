@@ -58,18 +58,18 @@ Partial Public Class f_sale
         Report.DataAdapter = DAR
         Report.DataMember = "sf_sale"
         Report.DataSource = DsR
-        Dim b_k_name As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_k_name")
+        Dim b_k_name As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_k_name")
         Report.sf_k_name.DataBindings.Add(b_k_name)
 
-        Dim b_sf_count As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_count")
+        Dim b_sf_count As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_count")
         Report.sf_count.DataBindings.Add(b_sf_count)
-        Dim b_sf_sale As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.safii")
+        Dim b_sf_sale As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.safii")
         Report.sf_sale.DataBindings.Add(b_sf_sale)
-        Dim b_a_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_a_total")
+        Dim b_a_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_a_total")
         Report.sf_a_total.DataBindings.Add(b_a_total)
-        Dim b_sf_tax As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_tax")
+        Dim b_sf_tax As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_tax")
         Report.sf_tax.DataBindings.Add(b_sf_tax)
-        Dim b_sf_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_total")
+        Dim b_sf_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_total")
 
         Report.sf_total.DataBindings.Add(b_sf_total)
 
@@ -147,20 +147,20 @@ Partial Public Class f_sale
         Report.DataAdapter = DAR
         Report.DataMember = "sf_sale"
         Report.DataSource = DsR
-        Dim b_k_name As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_k_name")
+        Dim b_k_name As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_k_name")
         Report.sf_k_name.DataBindings.Add(b_k_name)
 
-        Dim b_sf_count As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_count")
+        Dim b_sf_count As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_count")
         Report.sf_count.DataBindings.Add(b_sf_count)
-        Dim b_sf_sale As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.safii")
+        Dim b_sf_sale As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.safii")
         Report.sf_sale.DataBindings.Add(b_sf_sale)
-        Dim b_a_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_a_total")
+        Dim b_a_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_a_total")
         Report.sf_a_total.DataBindings.Add(b_a_total)
-        Dim b_sf_tax As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_tax")
+        Dim b_sf_tax As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_tax")
         Report.sf_tax.DataBindings.Add(b_sf_tax)
-        Dim b_sf_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_total")
+        Dim b_sf_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_total")
         Report.sf_total.DataBindings.Add(b_sf_total)
-        Dim b_k_unit_price3 As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.k_unit_price3")
+        Dim b_k_unit_price3 As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.k_unit_price3")
         Report.lbl_sale3_2.DataBindings.Add(b_k_unit_price3)
 
         '----------------------------------------------------------------------
@@ -232,19 +232,19 @@ Partial Public Class f_sale
         Report.DataAdapter = DAR
         Report.DataMember = "sf_sale"
         Report.DataSource = DsR
-        Dim b_k_name As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.disk")
+        Dim b_k_name As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.disk")
 
         Report.sf_k_name.DataBindings.Add(b_k_name)
 
-        Dim b_sf_count As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_count")
+        Dim b_sf_count As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_count")
         Report.sf_count.DataBindings.Add(b_sf_count)
-        Dim b_sf_sale As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.safii")
+        Dim b_sf_sale As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.safii")
         Report.sf_sale.DataBindings.Add(b_sf_sale)
-        Dim b_a_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_a_total")
+        Dim b_a_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_a_total")
         Report.sf_a_total.DataBindings.Add(b_a_total)
-        Dim b_sf_tax As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_tax")
+        Dim b_sf_tax As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_tax")
         Report.sf_tax.DataBindings.Add(b_sf_tax)
-        Dim b_sf_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sub_invoice.sf_total")
+        Dim b_sf_total As New DevExpress.XtraReports.UI.XRBinding("Text", DsR, "sf_sale.sf_total")
         Report.sf_total.DataBindings.Add(b_sf_total)
         '----------------------------execute----------------------------------
         Report.PrinterName = u_invoice_printer

@@ -21,7 +21,7 @@ Partial Public Class f_sale
         sav()
         s_date.EditValue = Date.Today
         s_time.EditValue = Date.Now
-        hala.Text = "New"
+        hala.Text = "new"
         hala2.Text = "جديد"
         mandop.Text = ""
         maxid_sales()
@@ -84,6 +84,8 @@ Partial Public Class f_sale
             Button8.PerformClick()
 
         End If
+        ' F4 opens or closes the quick-item touch panel.
+        If e.KeyCode = Keys.F4 Then Button11_Click(sender, e)
 
     End Sub
     Private Sub k_n_nom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles k_n_nom.KeyDown
@@ -116,7 +118,7 @@ Partial Public Class f_sale
         ' The handler acts on the selected row, not on the clicked cell's row. With nothing
         ' selected, only a prompt appears.
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns.Item(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex <> edit.Index OrElse e.RowIndex < 0 Then
                 Exit Sub
             End If
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value

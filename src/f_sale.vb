@@ -46,13 +46,13 @@ Partial Class f_sale
     ''' Nothing until assigned. Any use before assignment raises NullReferenceException.
     ''' </summary>
     Private DSet1 As DataSet
-    Private DSet2 As DataSet
+    Private DSet2 As New DataSet
     ''' <summary>
     ''' The adapter is kept as a field, so its commands and connection settings persist between
     ''' calls for as long as the form exists.
     ''' </summary>
     Private da1 As SqlDataAdapter
-    Private CON As ClassConvertNO
+    Private CON As New ClassConvertNO
     ''' <summary>
     ''' Being fields, these keep their values across event handlers for the life of the form.
     ''' safi_am_0 starts at 0 and mizan_vr at False until assigned, and neither is reset

@@ -579,7 +579,7 @@ Partial Public Class g_mainform
 
         stor_trans.MdiParent = Me
         stor_trans.Show()
-        maxid_stor_trans()
+        stor_trans.maxid_stor_trans()
 
 
     End Sub

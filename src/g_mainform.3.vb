@@ -80,13 +80,13 @@ Partial Public Class g_mainform
             XtraReport3.copmpany_e.Text = GlobalVariables.copmpany_e_t
             XtraReport3.eta.Text = GlobalVariables.eta_t
             XtraReport3.ete.Text = GlobalVariables.ete_t
-            XtraReport3.desc.Text = "كشف مديونيات مندوبي المبيعات"
+            XtraReport3.desc.Text = "كشف مديونيات العملاء"
             Dim YY As String = ""
             YY = "SELECT * from safi_maden "
             If GlobalVariables.u_fasl = "True" Then
-                YY = YY & "where  Branch_Id=@branch and  yr=@yr and ac_kind = 'مورد'"
+                YY = YY & "where  Branch_Id=@branch and  yr=@yr and ac_kind = 'عميل'"
             Else
-                YY = YY & "where  Branch_Id=@branch and ac_kind = 'مورد'"
+                YY = YY & "where  Branch_Id=@branch and ac_kind = 'عميل'"
             End If
             YY = YY & " ORDER BY  ac_code "
             Dim davsafi As SqlDataAdapter, DsSafi As New DataSet

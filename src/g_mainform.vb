@@ -102,7 +102,7 @@ Partial Public Class g_mainform
         barcode_disin.Show()
     End Sub
 
-    Private Sub تسجيلخروجToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub تسجيلخروجToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles تسجيلخروجToolStripMenuItem.Click
         pass.ShowDialog()
     End Sub
 

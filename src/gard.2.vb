@@ -4,7 +4,7 @@ Partial Public Class gard
     Inherits System.Windows.Forms.Form
 
     '''''''''''''''''''''edit''''''''''''
-    Private Sub Button15_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button15_Click(sender As System.Object, e As System.EventArgs) Handles Button15.Click
 
 
         ' With this in effect, a failing cell read or dialog call skips to the next statement
@@ -51,7 +51,7 @@ Partial Public Class gard
     End Sub
 
     '''''''''''''''''''''''edit_count''''''''''''''
-    Private Sub Button12_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button12_Click(sender As System.Object, e As System.EventArgs) Handles Button12.Click
         If dg.SelectedRows.Count > 0 Then
             edit_count.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
             edit_count.k_khasm0.Visible = False
@@ -110,7 +110,7 @@ Partial Public Class gard
         f_sumery.ShowDialog()
     End Sub
 
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         ' A save needs both a store name and a count type.
         If String.IsNullOrEmpty(gard_kind.Text) Or String.IsNullOrEmpty(stor_name.Text) Then
             msgbox_f0("يجب اختيار اسم المخزن ونوع الجرد قبل الحفظ")
@@ -386,7 +386,7 @@ Partial Public Class gard
         End If
     End Sub
 
-    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
         sav()
         s_date.EditValue = Date.Today
         s_time.EditValue = DateTime.Now
@@ -416,7 +416,7 @@ Partial Public Class gard
     End Sub
 
 
-    Private Sub k_n_nom_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub k_n_nom_KeyDown(sender As Object, e As KeyEventArgs) Handles k_n_nom.KeyDown
 
         If e.KeyCode = Keys.Down Then
             ' Down arrow opens the item list only when the search box has text, then moves focus
@@ -433,7 +433,7 @@ Partial Public Class gard
 
     End Sub
 
-    Private Sub dg_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dg_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
 
         If dg.SelectedRows.Count > 0 Then
@@ -474,7 +474,7 @@ Partial Public Class gard
         k_n_nom.Focus()
 
     End Sub
-    Private Sub But7_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub But7_Click(sender As System.Object, e As System.EventArgs) Handles But7.Click
         kind_in.Left = k_n_nom.Left + k_n_nom.Width - kind_in.Width
         kind_in.Top = k_n_nom.Top + 3 * k_n_nom.Height + 5
         kind_in.s1.Text = k_n_nom.Text
@@ -485,7 +485,7 @@ Partial Public Class gard
         k_n_nom.Focus()
     End Sub
 
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
         c_print = u_print_count
         print_invoice2()
     End Sub
@@ -510,7 +510,7 @@ Partial Public Class gard
     Private Sub k_n_nom_EditValueChanged(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub s_date_Leave(sender As Object, e As EventArgs)
+    Private Sub s_date_Leave(sender As Object, e As EventArgs) Handles s_date.Leave
 
         If hala.Text = "edit" Then
             ' An edited count must stay in the year stored on its record. A new count must fall in

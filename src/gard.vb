@@ -180,7 +180,7 @@ Partial Public Class gard
         kind_in.Top = k_n_nom.Top + (3 * k_n_nom.Height) + 5
     End Sub
 
-    Private Sub k_n_nom_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub k_n_nom_KeyUp(sender As Object, e As KeyEventArgs) Handles k_n_nom.KeyUp
         ' The picker is refreshed only while it is already open, so typing filters the list there
         ' and does not open a new one.
         If Application.OpenForms.OfType(Of kind_in).Any Then
@@ -197,7 +197,7 @@ Partial Public Class gard
         End If
     End Sub
 
-    Private Sub k_n_nom_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub k_n_nom_KeyPress(sender As Object, e As KeyPressEventArgs) Handles k_n_nom.KeyPress
         If e.KeyChar = Chr(13) Then
             If k_n_nom.Text.Length = 0 Then
                 k_n_nom.Focus()
@@ -217,7 +217,7 @@ Partial Public Class gard
         acount_in.s1.Focus()
     End Sub
 
-    Private Sub Button14_Click(sender As Object, e As EventArgs)
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
 
 
         If dg.SelectedRows.Count > 0 Then
@@ -370,7 +370,7 @@ Partial Public Class gard
     End Sub
 
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
 
         ' Both the store and the count type are required before saving.
         If String.IsNullOrEmpty(gard_kind.Text) Or String.IsNullOrEmpty(stor_name.Text) Then

@@ -97,14 +97,31 @@ Public Class kind_in
         Return value.Replace("'", "''")
     End Function
 
+    ''' <summary>
+    ''' The open screen of that class the user sees: the active MDI child when it is one, else the
+    ''' first visible one; Nothing when none is open. Sales invoices are opened with New f_sale.
+    ''' </summary>
+    Public Shared Function shown_form(ByVal name As String) As Form
+        For Each fm As Form In Application.OpenForms
+            If fm.IsMdiContainer AndAlso fm.ActiveMdiChild IsNot Nothing AndAlso fm.ActiveMdiChild.GetType.Name = name Then Return fm.ActiveMdiChild
+        Next
+        For Each fm As Form In Application.OpenForms
+            If fm.GetType.Name = name AndAlso fm.Visible Then Return fm
+        Next
+        Return Nothing
+    End Function
+
     Sub kind_in_in()
         ' DialogResult becomes OK before anything is checked, so it is OK even when no row is
         ' selected or f.Text matches no case.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        ' A modal caller (f_sale, re_sale But7) fills itself from the list after ShowDialog.
+        If Me.Modal Then Exit Sub
         ' f.Text names the calling screen and must be set before this runs. A name with no case
         ' here does nothing.
         Select Case f.Text
             Case "f_sale"
+                Dim f_sale As f_sale = If(shown_form("f_sale"), My.Forms.f_sale)
                 If ListView1.SelectedItems.Count > 0 Then
                     oto.Text = ListView1.SelectedItems(0).Text
                     k_code.Text = ListView1.SelectedItems(0).SubItems(1).Text
@@ -221,10 +238,8 @@ Public Class kind_in
                     f_purch.k_n_nom0.Text = k_code.Text
                     f_purch.k_tax.Checked = ListView1.SelectedItems(0).SubItems(16).Text
                     f_purch.k_tax_valu.Text = ListView1.SelectedItems(0).SubItems(17).Text
-                    ' The LIKE pattern matches any item code that contains this one, so more than
-                    ' one row can qualify; the unit name narrows the match.
-                    f_purch.sale_p.Text = DLookup("k_uint_puy", "f_in", "k_code like '%" & QuoteText(f_purch.k_n_nom0.Text) & "%' and k_unit_name='" & QuoteText(f_purch.k_unit_name0.Text) & "'")
-                    f_purch.sale_p2.Text = DLookup("k_unit_price1", "f_in", "k_code like '%" & QuoteText(f_purch.k_n_nom0.Text) & "%' and k_unit_name='" & QuoteText(f_purch.k_unit_name0.Text) & "'")
+                    f_purch.sale_p.Text = DLookup("k_uint_puy", "f_in", "k_code='" & QuoteText(f_purch.k_n_nom0.Text) & "' and k_unit_name='" & QuoteText(f_purch.k_unit_name0.Text) & "'")
+                    f_purch.sale_p2.Text = DLookup("k_unit_price1", "f_in", "k_code='" & QuoteText(f_purch.k_n_nom0.Text) & "' and k_unit_name='" & QuoteText(f_purch.k_unit_name0.Text) & "'")
                     ' d_sale_p2 is set equal to the selling price just loaded. chk_tax runs only
                     ' after the tax fields are filled.
                     f_purch.d_sale_p2.Text = f_purch.sale_p2.Text
@@ -362,18 +377,14 @@ Public Class kind_in
                     ard.k_khasm0_c.Text = "0"
                     ard.k_n_nom.Text = ListView1.SelectedItems(0).SubItems(2).Text
                     ard.k_n_nom0.Text = k_code.Text
+                    ard.k_tax.Checked = ListView1.SelectedItems(0).SubItems(16).Text
+                    ard.k_tax_valu.Text = ListView1.SelectedItems(0).SubItems(17).Text
                     Me.Close()
                     ard.countt.Focus()
                     If ard.ChkB1.Checked = True Then
                         ard.Button1.PerformClick()
                         ard.k_n_nom.Focus()
                     End If
-                End If
-                ' For ard the tax fields are set after the picker closes and after any ChkB1 click
-                ' on the caller.
-                If ListView1.SelectedItems.Count > 0 Then
-                    ard.k_tax.Checked = ListView1.SelectedItems(0).SubItems(16).Text
-                    ard.k_tax_valu.Text = ListView1.SelectedItems(0).SubItems(17).Text
                 End If
             Case "gard"
                 If ListView1.SelectedItems.Count > 0 Then

@@ -64,4 +64,20 @@ Public Module mod_main
     Public Sub ComboBoxData_all(ByVal cbo As ComboBox, ByVal table As String, ByVal field As String, ByVal orderField As String)
         FillCombo(cbo, "SELECT " & field & " FROM " & table & " ORDER BY " & orderField)
     End Sub
+
+    ''' <summary>Releases the document that journal entry id_ky was posted from: gor_id and gor_id_ky back to the given values, unlocked.</summary>
+    Public Sub updat_sanad_gor_re(ByVal table As String, ByVal gor_id As Integer, ByVal gor_id_ky As String, ByVal id_ky As String)
+        Using cn As New SqlConnection(Conn.ConnectionString), cmd As New SqlCommand("UPDATE " & table & " SET gor_id=@gor_id, gor_id_ky=@gor_id_ky, lok='False' WHERE gor_id_ky=@id_ky", cn)
+            cmd.Parameters.AddWithValue("@gor_id", gor_id)
+            cmd.Parameters.AddWithValue("@gor_id_ky", gor_id_ky)
+            cmd.Parameters.AddWithValue("@id_ky", id_ky)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The same for the accounts' opening balances (sub_acounts).</summary>
+    Public Sub updat_sanad_gor_re_ac(ByVal table As String, ByVal gor_id As Integer, ByVal gor_id_ky As String, ByVal id_ky As String)
+        updat_sanad_gor_re(table, gor_id, gor_id_ky, id_ky)
+    End Sub
 End Module

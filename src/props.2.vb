@@ -125,7 +125,7 @@ Partial Public Class props
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
 
         Me.NavigationPane1.SelectedPage = Me.NavigationPage2
         Me.NavigationPane1.SelectedPage = Me.NavigationPage3
@@ -166,7 +166,7 @@ Partial Public Class props
     End Sub
 
 
-    Private Sub props_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub props_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         stors_list_fill()
         box_list_fill()
         users_list_fill()
@@ -197,7 +197,7 @@ Partial Public Class props
         End If
     End Sub
 
-    Private Sub stors_list_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub stors_list_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles stors_list.SelectedIndexChanged
         If Me.stors_list.SelectedItems.Count > 0 Then
             ' The item text is the stors oto key used for edit and delete. Subitem 1 is the
             ' stor_id used to delete opening balances, and subitem 2 is the store name checked
@@ -210,7 +210,7 @@ Partial Public Class props
 
     End Sub
 
-    Private Sub box_list_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub box_list_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles box_list.SelectedIndexChanged
         If Me.box_list.SelectedItems.Count > 0 Then
             ' The item text is the acounts id_nom key used for edit and delete.
             a2.Text = Me.box_list.SelectedItems(0).Text
@@ -226,7 +226,7 @@ Partial Public Class props
     End Sub
 
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         ' Access is refused only when the level equals this value and the flag is False. Any other
         ' level passes whatever the flag is. The same rule guards each action below with its own
         ' flag.
@@ -262,7 +262,7 @@ Partial Public Class props
         End Try
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
         If u_level = "مستخدم" And u_a04 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub
@@ -316,7 +316,7 @@ Partial Public Class props
 
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button7.Click
         If u_level = "مستخدم" And u_a04 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub
@@ -334,7 +334,7 @@ Partial Public Class props
             ' A non-null lookup in chek_dell means the store has movements, and deletion is
             ' refused.
             If IsDBNull(DLookup("stor_name", "chek_dell", "stor_name='" & Replace(Me.stors_list.SelectedItems(0).SubItems(2).Text, "'", "''") & "'")) = False Then
-                msgbox_f0("لا يمكن حذف هذا الصندوق لوجود حركات تمت عليه")
+                msgbox_f0("لا يمكن حذف هذا المخزن لوجود حركات تمت عليه")
                 Exit Sub
 
             End If
@@ -391,7 +391,7 @@ Partial Public Class props
     End Sub
 
 
-    Private Sub Button8_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button8.Click
         If u_level = "مستخدم" And u_a03 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub
@@ -421,7 +421,7 @@ Partial Public Class props
         End Try
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button9.Click
         If u_level = "مستخدم" And u_a03 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub
@@ -460,7 +460,7 @@ Partial Public Class props
         End Try
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button10.Click
         If u_level = "مستخدم" And u_a03 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub
@@ -559,7 +559,7 @@ Partial Public Class props
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
         If u_level = "مستخدم" And u_a05 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub
@@ -571,14 +571,14 @@ Partial Public Class props
 
     End Sub
 
-    Private Sub units_list_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub units_list_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles units_list.SelectedIndexChanged
         If Me.units_list.SelectedItems.Count > 0 Then
             a4.Text = Me.units_list.SelectedItems(0).Text
 
         End If
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
         If u_level = "مستخدم" And u_a05 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub

@@ -18,7 +18,7 @@ Partial Public Class props
     Friend WithEvents bak As System.Windows.Forms.TextBox
     Friend WithEvents Pic1 As System.Windows.Forms.PictureBox
 
-    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
         Dim cmdSQL As String
         ' Only the "مستخدم" level is checked against u_a05; users at any other level pass without
         ' it.
@@ -60,7 +60,7 @@ Partial Public Class props
 
     End Sub
 
-    Private Sub Button14_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button14_Click(sender As System.Object, e As System.EventArgs) Handles Button14.Click
         ' With On Error Resume Next, a failed image load leaves Pic1 unchanged instead of raising.
         On Error Resume Next
 
@@ -78,7 +78,7 @@ Partial Public Class props
         Pic1.Image = System.Drawing.Image.FromFile(Txte_image.Text)
     End Sub
 
-    Private Sub Button15_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button15_Click(sender As System.Object, e As System.EventArgs) Handles Button15.Click
         Txte_image.Text = ""
         Pic1.Image = Nothing
     End Sub
@@ -186,7 +186,7 @@ Partial Public Class props
         End If
     End Sub
 
-    Private Sub Button16_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button16_Click(sender As System.Object, e As System.EventArgs) Handles Button16.Click
         Dim fDlg As New FolderBrowserDialog
 
         fDlg.RootFolder = System.Environment.SpecialFolder.Desktop
@@ -200,7 +200,7 @@ Partial Public Class props
         End If
     End Sub
 
-    Private Sub Button18_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button18_Click(sender As System.Object, e As System.EventArgs) Handles Button18.Click
         Dim fDlg As New FolderBrowserDialog
 
         fDlg.RootFolder = System.Environment.SpecialFolder.Desktop

@@ -50,6 +50,7 @@ Partial Public Class re_sale
         Button3.Enabled = True
         Button6.Enabled = False
         Button5.Enabled = False
+        Button8.Enabled = True
     End Sub
     ''' <summary>
     ''' Resets only the item-entry fields, leaving the invoice header and totals untouched. The

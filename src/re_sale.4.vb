@@ -121,10 +121,6 @@ Partial Public Class re_sale
                 tot0.Text = k_n_nom0.Text & "-" & k_unit_name0.Text
                 ' After the lookup the input field shows the item name instead of the barcode.
                 k_n_nom.Text = k_name0.Text
-                ' PerformClick runs Button1's Click handler now, before the stock figure below is
-                ' filled in.
-                If ChkB1.Checked = True Then Button1.PerformClick()
-
                 ' Stock stays 0 unless p_rassed is "False" or u_p_cost is "3".
                 chk_raseed.Text = 0
                 If p_rassed = "False" Or u_p_cost = "3" Then
@@ -136,6 +132,7 @@ Partial Public Class re_sale
                         chk_raseed.Text = Val(Dsum("raseed", "f_in_2", "k_code='" & k_n_nom0.Text.Replace("'", "''") & "' and k_unit_name='" & k_unit_name0.Text.Replace("'", "''") & "' and branch_id = '" & c_Branch_Id & "'")).ToString("#.00")
                     End If
                 End If
+                If ChkB1.Checked = True Then Button1.PerformClick()
 
             ElseIf NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & barcode & "%'")) = 0 Then
 
@@ -147,7 +144,7 @@ Partial Public Class re_sale
                     kind_in.Top = k_n_nom.Top + 3 * k_n_nom.Height + 5
                     kind_in.s1.Text = k_n_nom.Text
                     kind_in.stor_name0.Text = stor_name.Text
-                    kind_in.f.Text = "f_sale"
+                    kind_in.f.Text = "re_sale"
                     kind_in.fill_all_kinds()
                     kind_in.Show()
                     k_n_nom.Focus()

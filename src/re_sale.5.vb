@@ -239,7 +239,7 @@ Partial Public Class re_sale
         Dim ds As New DataSet
         ' safii is the row's sale price minus its discount amount, and it is printed in the price
         ' column.
-        sql = "SELECT * ,sf_sale - sf_khasm_c AS safii from  sub_re_sale "
+        sql = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sub_re_sale "
         sql = sql & " WHERE id_ky = @id_ky"
         Dim adp1 As New SqlDataAdapter(sql, Conn)
         adp1.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
@@ -280,7 +280,7 @@ Partial Public Class re_sale
         frm.fs_memo.Text = fs_memo.Text
         Dim sql As String = ""
         Dim ds As New DataSet
-        sql = "SELECT *, sf_sale - sf_khasm_c AS safii from  sub_re_sale "
+        sql = "SELECT *, sf_sale - sf_khasm_c / sf_count AS safii from  sub_re_sale "
         sql = sql & " WHERE id_ky = @id_ky"
         Dim adp1 As New SqlDataAdapter(sql, Conn)
         adp1.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)

@@ -30,7 +30,7 @@ Partial Public Class re_sale
     ''' Both names get the DataSet type, since one As clause covers every name in a VB Dim list.
     ''' Class-level Dim is Private, and each field stays Nothing until code assigns it.
     ''' </summary>
-    Dim DSet1, DSet2 As DataSet
+    Dim DSet1, DSet2 As New DataSet
     ''' <summary>
     ''' A single adapter is shared by the whole form. Fill and Update open a closed connection and
     ''' close it again afterwards, but they leave an already open connection open.

@@ -18,6 +18,7 @@ Public Class re_sl
         ' Only a plain user with all three flags off is stopped here. Other levels skip the check.
         If u_level = "مستخدم" And u_s01 = False And u_s05 = False And u_s17 = False Then
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
+            Me.Close()
             Exit Sub
         End If
         
@@ -33,7 +34,7 @@ Public Class re_sl
         ds = New DataSet
         If tax_ok0 = True Then
         Else
-            ListView1.Columns(10).Width = 0
+            ListView1.Columns(11).Width = 0
             List2.Columns(12).Width = 0
         End If
         ' These are fixed positions in the designer column order. 19 is fs_reph in ListView1 and
@@ -222,6 +223,19 @@ Public Class re_sl
             ac_code_am.Text = DLookup("ac_code", "acounts", "ac_name='" & Replace(ListView1.SelectedItems(0).SubItems(6).Text, "'", "''") & "'")
       
             Call fil_sf_sale()
+        End If
+    End Sub
+
+    ''' <summary>Shows the chosen invoice, whole, in res (read only).</summary>
+    Private Sub ListView1_DoubleClick(sender As Object, e As EventArgs) Handles ListView1.DoubleClick
+        If ListView1.SelectedItems.Count > 0 Then
+            SQLstr_f_sale = "SELECT * FROM f_sale WHERE id_ky = @id_ky"
+            SQLstr_sf_sale = "SELECT * FROM sf_sale WHERE id_ky = @id_ky"
+            Dim f As New res
+            f.id_ky.Text = ListView1.SelectedItems(0).SubItems(20).Text
+            f.MdiParent = g_mainform
+            f.Show()
+            f.t_Open_f_sale()
         End If
     End Sub
 

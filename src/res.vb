@@ -221,6 +221,7 @@ Public Class res
             Dim Dset As New DataSet
             Dim da1 As New SqlDataAdapter(SQLstr_f_sale, Conn)
             Dset.Clear()
+            da1.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             da1.Fill(Dset, "f_slae")
 
             oto.DataBindings.Add("Text", Dset, "f_slae.oto")
@@ -264,6 +265,7 @@ Public Class res
             ' The connection is opened here, so Fill leaves it open and the Close below is needed.
             Conn.Open()
             Dim da As New SqlDataAdapter(SQLstr_sf_sale, Conn)
+            da.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
 
             da.Fill(DSet2, "sf_sale")
 

@@ -103,7 +103,7 @@ Partial Class sendsms
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(93, 23)
         Me.Label4.TabIndex = 37
-        Me.Label4.Text = "ÇáÃÑÞÇã ÇáãÑÓá áåÇ"
+        Me.Label4.Text = "الأرقام المرسل لها"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'txtNumbers
@@ -125,7 +125,7 @@ Partial Class sendsms
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(78, 23)
         Me.Label5.TabIndex = 35
-        Me.Label5.Text = "äÕá ÇáÑÓÇáÉ"
+        Me.Label5.Text = "نصل الرسالة"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'txtMessage
@@ -156,7 +156,7 @@ Partial Class sendsms
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(78, 23)
         Me.Label6.TabIndex = 32
-        Me.Label6.Text = "ÇÓã ÇáãÑÓá"
+        Me.Label6.Text = "اسم المرسل"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label8
@@ -166,7 +166,7 @@ Partial Class sendsms
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(50, 23)
         Me.Label8.TabIndex = 40
-        Me.Label8.Text = "ÇáÑÕíÏ :"
+        Me.Label8.Text = "الرصيد :"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'kind0
@@ -212,7 +212,7 @@ Partial Class sendsms
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(103, 32)
         Me.Button3.TabIndex = 47
-        Me.Button3.Text = "ÅÑÓÇá"
+        Me.Button3.Text = "إرسال"
         Me.Button3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button3.UseVisualStyleBackColor = True
         '
@@ -244,7 +244,7 @@ Partial Class sendsms
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(78, 23)
         Me.Label10.TabIndex = 223
-        Me.Label10.Text = "ÇÎÊÑ ÞÇáÈ"
+        Me.Label10.Text = "اختر قالب"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Button10
@@ -259,7 +259,7 @@ Partial Class sendsms
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(103, 32)
         Me.Button10.TabIndex = 224
-        Me.Button10.Text = "ÅÛáÇÞ"
+        Me.Button10.Text = "إغلاق"
         Me.Button10.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button10.UseVisualStyleBackColor = True
         '
@@ -289,7 +289,7 @@ Partial Class sendsms
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "ÑÓÇÆá ÇáÌæÇá"
+        Me.Text = "رسائل الجوال"
         Me.TopMost = True
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -46,7 +46,7 @@ Public Class sendsms
         On Error Resume Next
         Dim respStr As String
         Dim flag As Integer = 0
-        Dim req As HttpWebRequest = DirectCast(WebRequest.Create("https://www.mobily.ws/api/balance.php"), HttpWebRequest)
+        Dim req As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.sms_gateway & "balance.php"), HttpWebRequest)
         req.Method = "POST"
         req.ContentType = "application/x-www-form-urlencoded"
         Dim dataStr As String = "mobile=" & username & "&password=" & password
@@ -62,10 +62,10 @@ Public Class sendsms
         ' Replies "1" and "2" are error codes. Any other reply is shown as the balance.
         Select Case respStr
             Case "1"
-                MessageBox.Show("ÇáÌæÇá ÛíÑ ãæÌæÏ")
+                MessageBox.Show("الجوال غير موجود")
                 Exit Select
             Case "2"
-                MessageBox.Show("ßáãÉ ÇáÓÑ ÎÇØÆÉ")
+                MessageBox.Show("كلمة السر خاطئة")
                 Exit Select
             Case Else
                 Label3.Text = respStr
@@ -88,7 +88,7 @@ Public Class sendsms
     ''' Returns True at the first character found in alphabet. Empty input returns False.
     ''' </summary>
     Private Function isArabic(ByVal val1 As String) As Boolean
-        Dim alphabet As String = "ÏÌÍÎåÚÛÝÞËÕÖØßãäÊÇáÈíÓÔÙÒæÉìáÇÑÄÁÆÅáÅÃáÃÂáÂ"
+        Dim alphabet As String = "دجحخهعغفقثصضطكمنتالبيسشظزوةىلارؤءئإلإألأآلآ"
         Dim i As Integer
         For i = 0 To val1.Length - 1
             If Not (alphabet.IndexOf(val1.Substring(i, 1)) = -1) Then
@@ -105,7 +105,7 @@ Public Class sendsms
     ''' </summary>
     Public Function SendMessage(ByVal username As String, ByVal password As String, ByVal msg As String, ByVal sender As String, ByVal numbers As String) As String
         Dim respStr As String
-        Dim req As HttpWebRequest = DirectCast(WebRequest.Create("https://www.mobily.ws/api/msgSend.php"), HttpWebRequest)
+        Dim req As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.sms_gateway & "msgSend.php"), HttpWebRequest)
         req.Method = "POST"
         req.ContentType = "application/x-www-form-urlencoded"
         Dim dataStr As String = "mobile=" + username + "&password=" + password + "&numbers=" + numbers + "&sender=" + sender + "&msg=" + msg + "&applicationType=24"
@@ -127,47 +127,47 @@ Public Class sendsms
         ' resend. Unlisted codes are shown raw.
         Select Case res
             Case "1"
-                MessageBox.Show("Êã ÅÑÓÇá ÇáÑÓÇáÉ ÈäÌÇÍ")
+                MessageBox.Show("تم إرسال الرسالة بنجاح")
                 Me.Close()
                 Exit Select
             Case "2"
-                MessageBox.Show("Åä ÑÕíÏß áÏì ãæÈÇíáí ÞÏ ÅäÊåì æáã íÚÏ Èå Ãí ÑÓÇÆá. (áÍá ÇáãÔßáÉ Þã ÈÔÍä ÑÕíÏß ãä ÇáÑÓÇÆá áÏì ãæÈÇíáí. áÔÍä ÑÕíÏß ÅÊÈÚ ÊÚáíãÇÊ ÔÍä ÇáÑÕíÏ)")
+                MessageBox.Show("إن رصيدك لدى موبايلي قد إنتهى ولم يعد به أي رسائل. (لحل المشكلة قم بشحن رصيدك من الرسائل لدى موبايلي. لشحن رصيدك إتبع تعليمات شحن الرصيد)")
                 Exit Select
             Case "3"
-                MessageBox.Show("Åä ÑÕíÏß ÇáÍÇáí áÇ íßÝí áÅÊãÇã ÚãáíÉ ÇáÅÑÓÇá. (áÍá ÇáãÔßáÉ Þã ÈÔÍä ÑÕíÏß ãä ÇáÑÓÇÆá áÏì ãæÈÇíáí. áÔÍä ÑÕíÏß ÅÊÈÚ ÊÚáíãÇÊ ÔÍä ÇáÑÕíÏ")
+                MessageBox.Show("إن رصيدك الحالي لا يكفي لإتمام عملية الإرسال. (لحل المشكلة قم بشحن رصيدك من الرسائل لدى موبايلي. لشحن رصيدك إتبع تعليمات شحن الرصيد")
                 Exit Select
             Case "4"
-                MessageBox.Show("Åä ÅÓã ÇáãÓÊÎÏã ÇáÐí ÅÓÊÎÏãÊå ááÏÎæá Åáì ÍÓÇÈ ÇáÑÓÇÆá ÛíÑ ÕÍíÍ (ÊÃßÏ ãä Ãä ÅÓã ÇáãÓÊÎÏã ÇáÐí ÅÓÊÎÏãÊå åæ äÝÓå ÇáÐí ÊÓÊÎÏãå ÚäÏ ÏÎæáß Åáì ãæÞÚ ãæÈÇíáí).")
+                MessageBox.Show("إن إسم المستخدم الذي إستخدمته للدخول إلى حساب الرسائل غير صحيح (تأكد من أن إسم المستخدم الذي إستخدمته هو نفسه الذي تستخدمه عند دخولك إلى موقع موبايلي).")
                 Exit Select
             Case "5"
-                MessageBox.Show("åäÇß ÎØÃ Ýí ßáãÉ ÇáãÑæÑ (ÊÃßÏ ãä Ãä ßáãÉ ÇáãÑæÑ ÇáÊí Êã ÅÓÊÎÏÇãåÇ åí äÝÓåÇ ÇáÊí ÊÓÊÎÏãåÇ ÚäÏ ÏÎæáß ãæÞÚ ãæÈÇíáí,ÅÐÇ äÓíÊ ßáãÉ ÇáãÑæÑ ÅÖÛØ Úáì ÑÇÈØ äÓíÊ ßáãÉ ÇáãÑæÑ áÊÕáß ÑÓÇáÉ Úáì ÌæÇáß ÈÑÞã ÇáãÑæÑ ÇáÎÇÕ Èß)")
+                MessageBox.Show("هناك خطأ في كلمة المرور (تأكد من أن كلمة المرور التي تم إستخدامها هي نفسها التي تستخدمها عند دخولك موقع موبايلي,إذا نسيت كلمة المرور إضغط على رابط نسيت كلمة المرور لتصلك رسالة على جوالك برقم المرور الخاص بك)")
                 Exit Select
             Case "6"
-                MessageBox.Show("Åä ÕÝÍÉ ÇáÅÑÓÇá áÇÊÌíÈ Ýí ÇáæÞÊ ÇáÍÇáí (ÞÏ íßæä åäÇß ØáÈ ßÈíÑ Úáì ÇáÕÝÍÉ Ãæ ÊæÞÝ ãÄÞÊ ááÕÝÍÉ ÝÞØ ÍÇæá ãÑÉ ÃÎÑì Ãæ ÊæÇÕá ãÚ ÇáÏÚã ÇáÝäí ÅÐÇ ÅÓÊãÑ ÇáÎØÃ)")
+                MessageBox.Show("إن صفحة الإرسال لاتجيب في الوقت الحالي (قد يكون هناك طلب كبير على الصفحة أو توقف مؤقت للصفحة فقط حاول مرة أخرى أو تواصل مع الدعم الفني إذا إستمر الخطأ)")
                 Exit Select
             Case "12"
-                MessageBox.Show("Åä ÍÓÇÈß ÈÍÇÌÉ Åáì ÊÍÏíË íÑÌì ãÑÇÌÚÉ ÇáÏÚã ÇáÝäí")
+                MessageBox.Show("إن حسابك بحاجة إلى تحديث يرجى مراجعة الدعم الفني")
                 Exit Select
             Case "13"
-                MessageBox.Show("Åä ÅÓã ÇáãÑÓá ÇáÐí ÅÓÊÎÏãÊå Ýí åÐå ÇáÑÓÇáÉ áã íÊã ÞÈæáå. (íÑÌì ÅÑÓÇá ÇáÑÓÇáÉ ÈÅÓã ãÑÓá ÂÎÑ Ãæ ÊÚÑíÝ ÅÓã ÇáãÑÓá áÏì ãæÈÇíáí)")
+                MessageBox.Show("إن إسم المرسل الذي إستخدمته في هذه الرسالة لم يتم قبوله. (يرجى إرسال الرسالة بإسم مرسل آخر أو تعريف إسم المرسل لدى موبايلي)")
                 Exit Select
             Case "14"
-                MessageBox.Show("Åä ÅÓã ÇáãÑÓá ÇáÐí ÅÓÊÎÏãÊå ÛíÑ ãÚÑÝ áÏì ãæÈÇíáí. (íãßäß ÊÚÑíÝ ÅÓã ÇáãÑÓá ãä ÎáÇá ÕÝÍÉ ÅÖÇÝÉ ÅÓã ãÑÓá)")
+                MessageBox.Show("إن إسم المرسل الذي إستخدمته غير معرف لدى موبايلي. (يمكنك تعريف إسم المرسل من خلال صفحة إضافة إسم مرسل)")
                 Exit Select
             Case "15"
-                MessageBox.Show("íæÌÏ ÑÞã ÌæÇá ÎÇØÆ Ýí ÇáÃÑÞÇã ÇáÊí ÞãÊ ÈÇáÅÑÓÇá áåÇ. (ÊÃßÏ ãä ÕÍÉ ÇáÃÑÞÇã ÇáÊí ÊÑíÏ ÇáÅÑÓÇá áåÇ æÃäåÇ ÈÇáÕíÛÉ ÇáÏæáíÉ)")
+                MessageBox.Show("يوجد رقم جوال خاطئ في الأرقام التي قمت بالإرسال لها. (تأكد من صحة الأرقام التي تريد الإرسال لها وأنها بالصيغة الدولية)")
                 Exit Select
             Case "16"
-                MessageBox.Show("ÇáÑÓÇáÉ ÇáÊí ÞãÊ ÈÅÑÓÇáåÇ áÇ ÊÍÊæí Úáì ÅÓã ãÑÓá. (ÃÏÎá ÅÓã ãÑÓá ÚäÏ ÅÑÓÇáß ÇáÑÓÇáÉ)")
+                MessageBox.Show("الرسالة التي قمت بإرسالها لا تحتوي على إسم مرسل. (أدخل إسم مرسل عند إرسالك الرسالة)")
                 Exit Select
             Case "17"
-                MessageBox.Show("áã íÊã ÇÑÓÇá äÕ ÇáÑÓÇáÉ. ÇáÑÌÇÁ ÇáÊÃßÏ ãä ÇÑÓÇá äÕ ÇáÑÓÇáÉ æÇáÊÃßÏ ãä ÊÍæíá ÇáÑÓÇáÉ Çáì íæäí ßæÏ (ÇáÑÌÇÁ ÇáÊÃßÏ ãä ÇÓÊÎÏÇã ÇáÏÇáÉ()")
+                MessageBox.Show("لم يتم ارسال نص الرسالة. الرجاء التأكد من ارسال نص الرسالة والتأكد من تحويل الرسالة الى يوني كود (الرجاء التأكد من استخدام الدالة()")
                 Exit Select
             Case "-1"
-                MessageBox.Show("áã íÊã ÇáÊæÇÕá ãÚ ÎÇÏã (Server) ÇáÅÑÓÇá ãæÈÇíáí ÈäÌÇÍ. (ÞÏ íßæä åäÇß ãÍÇæáÇÊ ÅÑÓÇá ßËíÑÉ ÊãÊ ãÚÇ , Ãæ ÞÏ íßæä åäÇß ÚØá ãÄÞÊ ØÑÃ Úáì ÇáÎÇÏã ÅÐÇ ÅÓÊãÑÊ ÇáãÔßáÉ íÑÌì ÇáÊæÇÕá ãÚ ÇáÏÚã ÇáÝäí)")
+                MessageBox.Show("لم يتم التواصل مع خادم (Server) الإرسال موبايلي بنجاح. (قد يكون هناك محاولات إرسال كثيرة تمت معا , أو قد يكون هناك عطل مؤقت طرأ على الخادم إذا إستمرت المشكلة يرجى التواصل مع الدعم الفني)")
                 Exit Select
             Case "-2"
-                MessageBox.Show("áã íÊã ÇáÑÈØ ãÚ ÞÇÚÏÉ ÇáÈíÇäÇÊ (Database) ÇáÊí ÊÍÊæí Úáì ÍÓÇÈß æÈíÇäÇÊß áÏì ãæÈÇíáí. (ÞÏ íßæä åäÇß ãÍÇæáÇÊ ÅÑÓÇá ßËíÑÉ ÊãÊ ãÚÇ , Ãæ ÞÏ íßæä åäÇß ÚØá ãÄÞÊ ØÑÃ Úáì ÇáÎÇÏã ÅÐÇ ÅÓÊãÑÊ ÇáãÔßáÉ íÑÌì ÇáÊæÇÕá ãÚ ÇáÏÚã ÇáÝäí)")
+                MessageBox.Show("لم يتم الربط مع قاعدة البيانات (Database) التي تحتوي على حسابك وبياناتك لدى موبايلي. (قد يكون هناك محاولات إرسال كثيرة تمت معا , أو قد يكون هناك عطل مؤقت طرأ على الخادم إذا إستمرت المشكلة يرجى التواصل مع الدعم الفني)")
                 Exit Select
             Case Else
                 MessageBox.Show(res.ToString())

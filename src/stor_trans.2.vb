@@ -45,7 +45,7 @@ Partial Public Class stor_trans
     ''' while btuch1.Tag is still empty. Later opens reuse the loaded tags and names without
     ''' querying again.
     ''' </summary>
-    Private Sub Button11_Click(sender As Object, e As EventArgs)
+    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         If Split1.Panel2Collapsed Then
             Split1.Panel2Collapsed = False
             If String.IsNullOrEmpty(btuch1.Tag) Then
@@ -156,7 +156,7 @@ Partial Public Class stor_trans
     ''' <summary>
     ''' Removes only the first selected row, then recomputes every total from the rows that remain.
     ''' </summary>
-    Private Sub Button14_Click(sender As Object, e As EventArgs)
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
 
         If dg.SelectedRows.Count > 0 Then
             dg.Rows.Remove(dg.SelectedRows(0))
@@ -326,7 +326,7 @@ My.Settings.user_in
     ''' Repeats the empty-grid check before sav. After saving it locks the form and switches to edit
     ''' mode, so a later save updates this transfer instead of inserting another.
     ''' </summary>
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
 
         If dg.RowCount > 0 Then
         Else

@@ -87,7 +87,7 @@ Partial Public Class stor_trans
     End Sub
 
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         On Error Resume Next
 
         If dg.SelectedRows.Count > 0 Then
@@ -118,7 +118,7 @@ Partial Public Class stor_trans
 
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         If dg.SelectedRows.Count > 0 Then
             edit_count.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
             edit_count.k_khasm0.Visible = False
@@ -166,7 +166,7 @@ Partial Public Class stor_trans
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Saving runs before the next number is read, so the new voucher number follows the one
         ' just saved.
         sav()
@@ -435,7 +435,7 @@ Partial Public Class stor_trans
 
 
   
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         sav()
         s_date.EditValue = Date.Today
         s_time.EditValue = DateTime.Now
@@ -496,7 +496,7 @@ Partial Public Class stor_trans
         End If
 
     End Sub
-    Private Sub k_n_nom_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub k_n_nom_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles k_n_nom.KeyDown
         ' The Down arrow runs a search when text is present, then moves focus to the first result.
         If e.KeyCode = Keys.Down Then
             If k_n_nom.Text.Length > 0 Then
@@ -510,7 +510,7 @@ Partial Public Class stor_trans
         End If
     End Sub
 
-    Private Sub dg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
             ' Every error here is ignored. A row must be selected before the edit column opens
@@ -530,7 +530,7 @@ Partial Public Class stor_trans
         End If
     End Sub
 
-    Private Sub btuch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch1.Click
         ' Tag holds the barcode for this button. "0" means no barcode is assigned, so nothing is
         ' looked up.
         If btuch1.Tag = "0" Then
@@ -543,7 +543,7 @@ Partial Public Class stor_trans
         leave_code()
     End Sub
 
-    Private Sub btuch2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch2.Click
         If btuch2.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub

@@ -10,7 +10,7 @@ Partial Public Class stor_trans
     ''' button with no barcode. That case shows a warning and leaves the barcode box untouched.
     ''' Buttons 4 to 20 repeat this pattern, so change them all together.
     ''' </summary>
-    Private Sub btuch3_Click(sender As Object, e As EventArgs)
+    Private Sub btuch3_Click(sender As Object, e As EventArgs) Handles btuch3.Click
         If btuch3.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
@@ -19,119 +19,119 @@ Partial Public Class stor_trans
             k_n_nom.Text = btuch3.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch4_Click(sender As Object, e As EventArgs)
+    Private Sub btuch4_Click(sender As Object, e As EventArgs) Handles btuch4.Click
         If btuch4.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch4.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch5_Click(sender As Object, e As EventArgs)
+    Private Sub btuch5_Click(sender As Object, e As EventArgs) Handles btuch5.Click
         If btuch5.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch5.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch6_Click(sender As Object, e As EventArgs)
+    Private Sub btuch6_Click(sender As Object, e As EventArgs) Handles btuch6.Click
         If btuch6.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch6.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch7_Click(sender As Object, e As EventArgs)
+    Private Sub btuch7_Click(sender As Object, e As EventArgs) Handles btuch7.Click
         If btuch7.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch7.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch8_Click(sender As Object, e As EventArgs)
+    Private Sub btuch8_Click(sender As Object, e As EventArgs) Handles btuch8.Click
         If btuch8.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch8.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch9_Click(sender As Object, e As EventArgs)
+    Private Sub btuch9_Click(sender As Object, e As EventArgs) Handles btuch9.Click
         If btuch9.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch9.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch10_Click(sender As Object, e As EventArgs)
+    Private Sub btuch10_Click(sender As Object, e As EventArgs) Handles btuch10.Click
         If btuch10.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch10.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch11_Click(sender As Object, e As EventArgs)
+    Private Sub btuch11_Click(sender As Object, e As EventArgs) Handles btuch11.Click
         If btuch11.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch11.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch12_Click(sender As Object, e As EventArgs)
+    Private Sub btuch12_Click(sender As Object, e As EventArgs) Handles btuch12.Click
         If btuch12.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch12.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch13_Click(sender As Object, e As EventArgs)
+    Private Sub btuch13_Click(sender As Object, e As EventArgs) Handles btuch13.Click
         If btuch13.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch13.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch14_Click(sender As Object, e As EventArgs)
+    Private Sub btuch14_Click(sender As Object, e As EventArgs) Handles btuch14.Click
         If btuch14.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch14.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch15_Click(sender As Object, e As EventArgs)
+    Private Sub btuch15_Click(sender As Object, e As EventArgs) Handles btuch15.Click
         If btuch15.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch15.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch16_Click(sender As Object, e As EventArgs)
+    Private Sub btuch16_Click(sender As Object, e As EventArgs) Handles btuch16.Click
         If btuch16.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch16.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch17_Click(sender As Object, e As EventArgs)
+    Private Sub btuch17_Click(sender As Object, e As EventArgs) Handles btuch17.Click
         If btuch17.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch17.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch18_Click(sender As Object, e As EventArgs)
+    Private Sub btuch18_Click(sender As Object, e As EventArgs) Handles btuch18.Click
         If btuch18.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch18.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch19_Click(sender As Object, e As EventArgs)
+    Private Sub btuch19_Click(sender As Object, e As EventArgs) Handles btuch19.Click
         If btuch19.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
             k_n_nom.Text = btuch19.Tag : k_n_nom.Focus() : leave_code()
         End If
     End Sub
-    Private Sub btuch20_Click(sender As Object, e As EventArgs)
+    Private Sub btuch20_Click(sender As Object, e As EventArgs) Handles btuch20.Click
         If btuch20.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف") : Exit Sub
         Else
@@ -158,7 +158,7 @@ Partial Public Class stor_trans
 
     End Sub
 
-    Private Sub But7_Click(sender As Object, e As EventArgs)
+    Private Sub But7_Click(sender As Object, e As EventArgs) Handles But7.Click
         kind_in.Left = k_n_nom.Left + k_n_nom.Width - kind_in.Width
         kind_in.Top = k_n_nom.Top + 3 * k_n_nom.Height + 5
         kind_in.s1.Text = k_n_nom.Text
@@ -168,7 +168,7 @@ Partial Public Class stor_trans
         kind_in.Show() : k_n_nom.Focus()
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
 
         ' The copy count is read from the global setting on every click, before print_invoice2
         ' runs.
@@ -176,7 +176,7 @@ Partial Public Class stor_trans
         print_invoice2()
     End Sub
 
-    Private Sub Button7_Click_3(sender As Object, e As EventArgs)
+    Private Sub Button7_Click_3(sender As Object, e As EventArgs) Handles Button7.Click
         ' The same stored user name feeds the form field, the global and the query, so all three
         ' name one user.
         user21.uu.Text = My.Settings.user_in

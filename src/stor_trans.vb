@@ -5,7 +5,7 @@ Imports System.Convert
 Imports System.Math
 Partial Public Class stor_trans
     Inherits System.Windows.Forms.Form
-    Dim DSet2 As DataSet
+    Dim DSet2 As New DataSet
 
     Friend WithEvents k_n_nom As DevExpress.XtraEditors.TextEdit
     Friend WithEvents ChkB1 As DevExpress.XtraEditors.CheckButton
@@ -43,7 +43,7 @@ Partial Public Class stor_trans
     Friend WithEvents edit As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents wasf As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         If k_n_nom0.Text.Length = 0 Then
             msgbox_f0("  يرجى اختيار الصنف من قائمةالأصناف عن طريق  الضغط من لوحة المفاتيح على سهم لأسفل أو علامة المنظار على الشاشة")
             k_n_nom.Focus()
@@ -55,7 +55,7 @@ Partial Public Class stor_trans
                 Dim newRow As System.Windows.Forms.DataGridViewRow
                 ' The tot cell holds the code-unit key built in leave_code, so the same item in
                 ' the same unit is merged into one line instead of being added twice.
-                i = checkGrid(tot0.Text, dg, 9)
+                i = checkGrid(tot0.Text, dg, 10)
                 u = checkGrid(k_unit_name0.Text, dg, 3)
                 ' When repet is off, a match is ignored and every pick gets its own line.
                 If GlobalVariables.repet = False Then i = -1
@@ -119,7 +119,7 @@ Partial Public Class stor_trans
                 Dim i As Integer, u As Integer
                 Dim t As DataRow
 
-                i = checkGrid(tot0.Text, dg, 9)
+                i = checkGrid(tot0.Text, dg, 10)
                 u = checkGrid(k_unit_name0.Text, dg, 3)
                 If GlobalVariables.repet = False Then i = -1
                 If i = -1 Then
@@ -209,7 +209,7 @@ Partial Public Class stor_trans
         Return total
     End Function
 
-    Private Sub k_n_nom_Leave(sender As Object, e As EventArgs)
+    Private Sub k_n_nom_Leave(sender As Object, e As EventArgs) Handles k_n_nom.Leave
         leave_code()
     End Sub
     Sub leave_code()
@@ -282,7 +282,7 @@ Partial Public Class stor_trans
 
                         kind_in.s1.Text = k_n_nom.Text
                         kind_in.stor_name0.Text = stor_name.Text
-                        kind_in.f.Text = "f_sale"
+                        kind_in.f.Text = "stor_trans"
                         kind_in.fill_all_kinds()
                         kind_in.Show()
                         k_n_nom.Focus()
@@ -308,7 +308,7 @@ Partial Public Class stor_trans
         kind_in.Top = k_n_nom.Top + 3 * k_n_nom.Height + 5
     End Sub
 
-    Private Sub k_n_nom_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub k_n_nom_KeyUp(sender As Object, e As KeyEventArgs) Handles k_n_nom.KeyUp
         ' The list is only refreshed while it is already open, so typing alone never opens it.
         If Application.OpenForms.OfType(Of kind_in)().Any Then
             If k_n_nom.Text.Length > 0 Then
@@ -326,7 +326,7 @@ Partial Public Class stor_trans
     End Sub
 
 
-    Private Sub k_n_nom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub k_n_nom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles k_n_nom.KeyPress
         If e.KeyChar = Chr(13) Then
             If k_n_nom.Text.Length = 0 Then
                 k_n_nom.Focus()

@@ -56,7 +56,7 @@ Partial Public Class tas
     Friend WithEvents wasf As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents id_ky1 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Private Sub CheckButton1_CheckedChanged(sender As Object, e As System.EventArgs)
+    Private Sub CheckButton1_CheckedChanged(sender As Object, e As System.EventArgs) Handles ChkB1.CheckedChanged
         ' Image 0 shows the checked state and image 1 the unchecked state, so the image list order
         ' must match.
         If ChkB1.Checked = True Then
@@ -99,7 +99,7 @@ Partial Public Class tas
         Button5.Enabled = False
     End Sub
 
-    Private Sub Button10_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button10_Click(sender As System.Object, e As System.EventArgs) Handles Button10.Click
         Me.Close()
         Me.Dispose()
         ' From here on every error in this handler is skipped, so a failure closing kind_in never

@@ -14,7 +14,7 @@ Partial Public Class tas
     Friend WithEvents k_name0 As System.Windows.Forms.TextBox
     Friend WithEvents hala As System.Windows.Forms.TextBox
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' k_n_nom0 is filled only by a successful lookup; empty means no item has been chosen yet.
         If k_n_nom0.Text.Length = 0 Then
             Call msgbox_f0("  يرجى اختيار الصنف من قائمةالأصناف عن طريق  الضغط من لوحة المفاتيح على سهم لأسفل أو علامة المنظار على الشاشة")
@@ -26,7 +26,7 @@ Partial Public Class tas
         Dim repet0 As Boolean = repet
         Select Case hala.Text
             Case "new"
-                c = checkGrid(tot0.Text, dg, 9)
+                c = checkGrid(tot0.Text, dg, 10)
                 unitRow = checkGrid(k_unit_name0.Text, dg, 3)
                 ' With repet off, every add makes a new line even when the same item and unit are
                 ' already listed.
@@ -81,7 +81,7 @@ Partial Public Class tas
                     kind_prop.ShowDialog()
                 End If
             Case "edit"
-                c = checkGrid(tot0.Text, dg, 9)
+                c = checkGrid(tot0.Text, dg, 10)
                 unitRow = checkGrid(k_unit_name0.Text, dg, 3)
                 If repet = False Then
                     c = -1
@@ -171,7 +171,7 @@ Partial Public Class tas
         Return totTotols
     End Function
 
-    Private Sub k_n_nom_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub k_n_nom_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles k_n_nom.Leave
         leave_code()
     End Sub
 
@@ -239,7 +239,7 @@ Partial Public Class tas
                     kind_in.Top = k_n_nom.Top + (3 * k_n_nom.Height) + 5
                     kind_in.s1.Text = k_n_nom.Text
                     kind_in.stor_name0.Text = stor_name.Text
-                    kind_in.f.Text = "f_sale"
+                    kind_in.f.Text = "tas"
                     kind_in.fill_all_kinds()
                     kind_in.Show()
                     k_n_nom.Focus()
@@ -260,7 +260,7 @@ Partial Public Class tas
         kind_in.Top = k_n_nom.Top + (3 * k_n_nom.Height) + 5
     End Sub
 
-    Private Sub k_n_nom_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub k_n_nom_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles k_n_nom.KeyUp
 
         ' Typing only refreshes the item list when it is already open; it never opens it.
         If System.Windows.Forms.Application.OpenForms.OfType(Of kind_in)().Any Then
@@ -277,7 +277,7 @@ Partial Public Class tas
         End If
     End Sub
 
-    Private Sub k_n_nom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub k_n_nom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles k_n_nom.KeyPress
         If e.KeyChar = ChrW(13) Then
             If k_n_nom.Text.Length = 0 Then
                 k_n_nom.Focus()

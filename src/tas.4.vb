@@ -28,7 +28,7 @@ Partial Public Class tas
     ''' Shows or hides the quick-touch product panel. When shown, the panel gets the bottom 145
     ''' pixels of Split1.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         If Split1.Panel2Collapsed Then
             Split1.Panel2Collapsed = False
             ' Button tags are looked up only on the first show, while btuch1 still has no Tag.
@@ -90,7 +90,7 @@ Partial Public Class tas
     ''' Removes only the first selected grid row, then rebuilds the totals from what remains in the
     ''' grid.
     ''' </summary>
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         If dg.SelectedRows.Count > 0 Then
             dg.Rows.Remove(dg.SelectedRows(0))
             ' Both total fields get the sum of column 7, and the unit count gets the sum of column
@@ -234,7 +234,7 @@ Partial Public Class tas
     ''' <summary>
     ''' The grid check is repeated here before sav is called.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If dg.RowCount > 0 Then
         Else
             msgbox_f0("لا يمكن حفظ كشف لا تحتوي على أصناف")

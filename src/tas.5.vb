@@ -81,7 +81,7 @@ Partial Public Class tas
         f_sumery.Show()
 
     End Sub
-    Private Sub Button15_Click(sender As Object, e As EventArgs)
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         ' Any failing cell read or assignment is skipped, for example a Nothing value going into a
         ' Text property.
         On Error Resume Next
@@ -116,7 +116,7 @@ Partial Public Class tas
         End If
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         If dg.SelectedRows.Count > 0 Then
             edit_count.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
             edit_count.k_khasm0.Visible = False
@@ -169,7 +169,7 @@ Partial Public Class tas
     ''' Saves the current voucher, then resets the screen for a new one with today's date and the
     ''' next code.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         sav()
 
         s_date.EditValue = Date.Today
@@ -377,7 +377,7 @@ Partial Public Class tas
     ''' <summary>
     ''' Does the same as Button3, and is reached from F10 while Button3 is reached from F12.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         sav()
         s_date.EditValue = Date.Today
         s_time.EditValue = Date.Now
@@ -426,7 +426,7 @@ Partial Public Class tas
         End If
 
     End Sub
-    Private Sub k_n_nom_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub k_n_nom_KeyDown(sender As Object, e As KeyEventArgs) Handles k_n_nom.KeyDown
 
         If e.KeyCode = Keys.Down Then
             ' The item lookup runs only when a code has been typed.
@@ -473,7 +473,7 @@ Partial Public Class tas
         End If
     End Sub
 
-    Private Sub btuch1_Click(sender As Object, e As EventArgs)
+    Private Sub btuch1_Click(sender As Object, e As EventArgs) Handles btuch1.Click
         ' A Tag of "0" marks a quick button with no barcode assigned. Any other Tag is used as the
         ' barcode and goes through leave_code as if it had been typed.
         If btuch1.Tag = "0" Then
@@ -486,7 +486,7 @@ Partial Public Class tas
 
     End Sub
 
-    Private Sub btuch2_Click(sender As Object, e As EventArgs)
+    Private Sub btuch2_Click(sender As Object, e As EventArgs) Handles btuch2.Click
         If btuch2.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
         Else
@@ -497,7 +497,7 @@ Partial Public Class tas
         End If
     End Sub
 
-    Private Sub btuch3_Click(sender As Object, e As EventArgs)
+    Private Sub btuch3_Click(sender As Object, e As EventArgs) Handles btuch3.Click
         If btuch3.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
         Else

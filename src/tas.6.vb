@@ -6,7 +6,7 @@ Partial Public Class tas
     ''' barcode. The same check-fill-focus-leave steps repeat in every btuchN handler, so a change
     ''' to one should be made to all.
     ''' </summary>
-    Private Sub btuch4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch4.Click
         If btuch4.Tag = "0" Then
             ' Warns that no barcode is defined for this item and leaves the entry field unchanged.
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
@@ -21,7 +21,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch5.Click
         If btuch5.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -31,7 +31,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch6.Click
         If btuch6.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -41,7 +41,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch7.Click
         If btuch7.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -51,7 +51,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch8.Click
         If btuch8.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -81,7 +81,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch11.Click
         If btuch11.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -91,7 +91,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch12.Click
         If btuch12.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -101,7 +101,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch13.Click
         If btuch13.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -111,7 +111,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch14.Click
         If btuch14.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -121,7 +121,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch15.Click
         If btuch15.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -161,7 +161,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch19.Click
         If btuch19.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -171,7 +171,7 @@ Partial Public Class tas
         leave_code()
     End Sub
 
-    Private Sub btuch20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btuch20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btuch20.Click
         If btuch20.Tag = "0" Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
             Exit Sub
@@ -208,7 +208,7 @@ Partial Public Class tas
         k_n_nom.Focus()
     End Sub
 
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
         ' c_print must hold the copy count before print_invoice2 runs, since that routine takes no
         ' arguments.
         c_print = u_print_count

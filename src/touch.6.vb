@@ -88,9 +88,9 @@ Partial Public Class touch
                 cmd2.Parameters.Add("@serials", SqlDbType.NVarChar).Value = dg.Item(15, r).Value & ""
                 cmd2.Parameters.Add("@shohna", SqlDbType.NVarChar).Value = dg.Item(16, r).Value & ""
                 cmd2.Parameters.Add("@model", SqlDbType.NVarChar).Value = dg.Item(21, r).Value & ""
-                cmd2.Parameters.Add("@wasf", SqlDbType.NVarChar).Value = dg.Item(22, r).Value & ""
+                cmd2.Parameters.Add("@wasf", SqlDbType.NVarChar).Value = dg.Item(23, r).Value & ""
                 cmd2.Parameters.Add("@shamel", SqlDbType.NVarChar).Value = dg.Item("shamel", r).Value & ""
-                cmd2.Parameters.Add("@oto", SqlDbType.NVarChar).Value = dg.Item(17, r).Value & ""
+                cmd2.Parameters.Add("@oto", SqlDbType.NVarChar).Value = dg.Item(19, r).Value & ""
                 Conn.Open()
                 cmd2.ExecuteNonQuery()
                 Conn.Close()
@@ -114,7 +114,7 @@ Partial Public Class touch
 
     End Sub
 
-    Private Sub fs_khasm_c_Click(sender As Object, e As EventArgs)
+    Private Sub fs_khasm_c_Click(sender As Object, e As EventArgs) Handles fs_khasm_c.Click
         f_sumery.fs_total.Text = fs_total.Text
         f_sumery.fs_khasm_p.Text = fs_khasm_p.Text
         f_sumery.fs_khasm_c.Text = fs_khasm_c.Text

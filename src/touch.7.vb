@@ -98,35 +98,35 @@ Partial Public Class touch
         rep.DataMember = "sf_sale"
         rep.DataSource = m_ds5
         '-------------------------------------------------------------------------
-        Dim bind_sf_k_name As New XRBinding("Text", m_ds5, "sub_invoice.sf_k_name")
+        Dim bind_sf_k_name As New XRBinding("Text", m_ds5, "sf_sale.sf_k_name")
 
 
         rep.sf_k_name.DataBindings.Add(bind_sf_k_name)
 
 
-        Dim bind_sf_count As New XRBinding("Text", m_ds5, "sub_invoice.sf_count")
+        Dim bind_sf_count As New XRBinding("Text", m_ds5, "sf_sale.sf_count")
         rep.sf_count.DataBindings.Add(bind_sf_count)
 
 
-        Dim bind_safi As New XRBinding("Text", m_ds5, "sub_invoice.safii")
+        Dim bind_safi As New XRBinding("Text", m_ds5, "sf_sale.safii")
         ' The price column shows safii, the price after the line discount, not the raw sf_sale
         ' value.
         rep.sf_sale.DataBindings.Add(bind_safi)
 
 
-        Dim bind_sf_a_total As New XRBinding("Text", m_ds5, "sub_invoice.sf_a_total")
+        Dim bind_sf_a_total As New XRBinding("Text", m_ds5, "sf_sale.sf_a_total")
 
 
         rep.sf_a_total.DataBindings.Add(bind_sf_a_total)
 
 
-        Dim bind_sf_tax As New XRBinding("Text", m_ds5, "sub_invoice.sf_tax")
+        Dim bind_sf_tax As New XRBinding("Text", m_ds5, "sf_sale.sf_tax")
 
 
         rep.sf_tax.DataBindings.Add(bind_sf_tax)
 
 
-        Dim bind_sf_total As New XRBinding("Text", m_ds5, "sub_invoice.sf_total")
+        Dim bind_sf_total As New XRBinding("Text", m_ds5, "sf_sale.sf_total")
         rep.sf_total.DataBindings.Add(bind_sf_total)
 
         rep.PrinterName = u_invoice_printer
@@ -301,7 +301,7 @@ Partial Public Class touch
         rep.f_tax.DataBindings.Add(bind_f_tax)
 
 
-        rep.sf_b_total.Text = Nz(DLookup("tax_nom", "acounts", "ac_code ='" & nakd & "'"))
+        rep.tax_nom.Text = Nz(DLookup("tax_nom", "acounts", "ac_code ='" & nakd & "'"))
 
         ' The same precondition as in print_invoice3 applies: fs_safi_a must be numeric, and the
         ' amount is written in words only when it is not zero.
@@ -419,33 +419,33 @@ Partial Public Class touch
         rep.DataMember = "sf_sale"
         rep.DataSource = m_ds5
         '-------------------------------------------------------------------------
-        Dim bind_sf_k_name As New XRBinding("Text", m_ds5, "sub_invoice.sf_k_name")
+        Dim bind_sf_k_name As New XRBinding("Text", m_ds5, "sf_sale.sf_k_name")
 
 
         rep.sf_k_name.DataBindings.Add(bind_sf_k_name)
 
 
-        Dim bind_sf_count As New XRBinding("Text", m_ds5, "sub_invoice.sf_count")
+        Dim bind_sf_count As New XRBinding("Text", m_ds5, "sf_sale.sf_count")
         rep.sf_count.DataBindings.Add(bind_sf_count)
 
 
-        Dim bind_safi As New XRBinding("Text", m_ds5, "sub_invoice.safii")
+        Dim bind_safi As New XRBinding("Text", m_ds5, "sf_sale.safii")
         rep.sf_sale.DataBindings.Add(bind_safi)
 
 
-        Dim bind_sf_a_total As New XRBinding("Text", m_ds5, "sub_invoice.sf_a_total")
+        Dim bind_sf_a_total As New XRBinding("Text", m_ds5, "sf_sale.sf_a_total")
 
 
         rep.sf_a_total.DataBindings.Add(bind_sf_a_total)
 
 
-        Dim bind_sf_tax As New XRBinding("Text", m_ds5, "sub_invoice.sf_tax")
+        Dim bind_sf_tax As New XRBinding("Text", m_ds5, "sf_sale.sf_tax")
 
 
         rep.sf_tax.DataBindings.Add(bind_sf_tax)
 
 
-        Dim bind_sf_total As New XRBinding("Text", m_ds5, "sub_invoice.sf_total")
+        Dim bind_sf_total As New XRBinding("Text", m_ds5, "sf_sale.sf_total")
         rep.sf_total.DataBindings.Add(bind_sf_total)
 
         rep.PrinterName = u_invoice_printer

@@ -66,25 +66,25 @@ Partial Public Class touch
         f.DataSource = Ds
 
         'bind controls to table columns
-        Dim sf_k_name As New XRBinding("Text", Ds, "sub_invoice.sf_k_name")
+        Dim sf_k_name As New XRBinding("Text", Ds, "sf_sale.sf_k_name")
         f.sf_k_name.DataBindings.Add(sf_k_name)
 
-        Dim sf_count As New XRBinding("Text", Ds, "sub_invoice.sf_count")
+        Dim sf_count As New XRBinding("Text", Ds, "sf_sale.sf_count")
         f.sf_count.DataBindings.Add(sf_count)
 
-        Dim sf_sale As New XRBinding("Text", Ds, "sub_invoice.safii")
+        Dim sf_sale As New XRBinding("Text", Ds, "sf_sale.safii")
         f.sf_sale.DataBindings.Add(sf_sale)
 
-        Dim sf_a_total As New XRBinding("Text", Ds, "sub_invoice.sf_a_total")
+        Dim sf_a_total As New XRBinding("Text", Ds, "sf_sale.sf_a_total")
         f.sf_a_total.DataBindings.Add(sf_a_total)
 
-        Dim sf_tax As New XRBinding("Text", Ds, "sub_invoice.sf_tax")
+        Dim sf_tax As New XRBinding("Text", Ds, "sf_sale.sf_tax")
         f.sf_tax.DataBindings.Add(sf_tax)
 
-        Dim sf_total As New XRBinding("Text", Ds, "sub_invoice.sf_total")
+        Dim sf_total As New XRBinding("Text", Ds, "sf_sale.sf_total")
         f.sf_total.DataBindings.Add(sf_total)
 
-        Dim lbl_sale3 As New XRBinding("Text", Ds, "sub_invoice.k_unit_price3")
+        Dim lbl_sale3 As New XRBinding("Text", Ds, "sf_sale.k_unit_price3")
         f.lbl_sale3_2.DataBindings.Add(lbl_sale3)
 
         f.PrinterName = u_invoice_printer
@@ -454,9 +454,14 @@ Partial Public Class touch
             ' Escape closes the item picker, not this form.
             kind_in.Close()
         End If
+        ' As in f_sale: F2 item picker, F3 item information, F6 payment details, F10 new.
+        If e.KeyCode = Keys.F2 Then But7_Click(sender, e)
+        If e.KeyCode = Keys.F3 Then Button13_Click(sender, e)
+        If e.KeyCode = Keys.F6 Then Button37_Click_2(sender, e)
+        If e.KeyCode = Keys.F10 Then Button6.PerformClick()
     End Sub
 
-    Private Sub dg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         ' Errors here are suppressed, for example a null cell value assigned to a Text property.
         On Error Resume Next
         ' A whole row must be selected. A click alone does not select a row unless the grid's
@@ -614,7 +619,7 @@ Partial Public Class touch
         reph_in.Show()
     End Sub
 
-    Private Sub dg_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dg_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dg.CellFormatting
         With dg
             ' The same colours are set again on every formatting event, giving alternating
             ' Gainsboro and GhostWhite rows.

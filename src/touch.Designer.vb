@@ -1892,7 +1892,7 @@ Partial Class touch
         Me.edit.ReadOnly = True
         Me.edit.Text = "....."
         Me.edit.UseColumnTextForButtonValue = True
-        Me.edit.Visible = False
+        Me.edit.Visible = True
         Me.edit.Width = 50
         '
         'wasf

@@ -86,7 +86,7 @@ Partial Public Class touch
     ''' they hold Nothing until assigned, and reading a member first throws NullReferenceException.
     ''' </summary>
     Dim DSet1 As DataSet
-    Dim DSet2 As DataSet
+    Dim DSet2 As New DataSet
     ''' <summary>
     ''' da1 is not declared WithEvents, so its RowUpdating and RowUpdated events can only be handled
     ''' through AddHandler, not through a Handles clause.

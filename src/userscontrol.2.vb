@@ -178,7 +178,7 @@ Partial Public Class userscontrol
                 CMD.Parameters.Add("@v_f7", SqlDbType.Bit).Value = False
                 CMD.Parameters.Add("@v_f8", SqlDbType.Bit).Value = False
                 CMD.Parameters.Add("@view_user2", SqlDbType.Bit).Value = view_user2.Checked
-                CMD.Parameters.Add("@h_aten", SqlDbType.Bit).Value = False
+                CMD.Parameters.Add("@h_aten", SqlDbType.Bit).Value = h_aten.Checked
                 CMD.Parameters.Add("@tar", SqlDbType.Bit).Value = tar.Checked
                 CMD.Parameters.Add("@rep03", SqlDbType.Bit).Value = rep03.Checked
                 CMD.Parameters.Add("@rep04", SqlDbType.Bit).Value = rep04.Checked
@@ -338,7 +338,9 @@ Partial Public Class userscontrol
                 mod_main.Conn.Close()
             End Try
         End If
-        My.Settings.default_box = default_box.Text
-        My.Settings.Save()
+        If U_username.Text = My.Settings.user_in Then
+            My.Settings.default_box = default_box.Text
+            My.Settings.Save()
+        End If
     End Sub
 End Class

@@ -183,6 +183,6 @@ Partial Class userscontrol
     Friend WithEvents ent_edit As System.Windows.Forms.CheckBox
     Friend WithEvents ent_open As System.Windows.Forms.CheckBox
     Friend WithEvents ent_add As System.Windows.Forms.CheckBox
-    Private DataSet1 As System.Data.DataSet
+    Private DataSet1 As New System.Data.DataSet
     Private DSetL As System.Data.DataSet
 End Class

@@ -108,6 +108,10 @@ Partial Public Class userscontrol
             i01.DataBindings.Add("Checked", DataSet1, "users.i01")
 
             k01.DataBindings.Add("Checked", DataSet1, "users.k01")
+            j01.DataBindings.Add("Checked", DataSet1, "users.j01")
+            j02.DataBindings.Add("Checked", DataSet1, "users.j02")
+            j03.DataBindings.Add("Checked", DataSet1, "users.j03")
+            j04.DataBindings.Add("Checked", DataSet1, "users.j04")
 
             view_user2.DataBindings.Add("Checked", DataSet1, "users.view_user2")
             cost_view.DataBindings.Add("Checked", DataSet1, "users.cost_view")

@@ -261,8 +261,6 @@ INSERT INTO stors (stor_id, stor_name, default_box, Branch_ShowHeadInInvoice) VA
 GO
 INSERT INTO acounts (ac_code, ac_name, ac_kind) VALUES (N'40001', N'الصندوق الرئيسي', N'صندوق')
 GO
-INSERT INTO acounts (ac_code, ac_name, ac_kind) VALUES (N'10001', N'عميل نقدي', N'عميل')
-GO
 INSERT INTO units (unit_name) VALUES (N'حبة')
 GO
 INSERT INTO users (U_username, U_pasward, u_level, defult_box_name, defult_Branch_Name,

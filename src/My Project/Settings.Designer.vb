@@ -76,6 +76,18 @@ Namespace My
                 Me("default_box") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.mobily.ws/api/")> _
+        Public Property sms_gateway() As String
+            Get
+                Return CType(Me("sms_gateway"), String)
+            End Get
+            Set
+                Me("sms_gateway") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

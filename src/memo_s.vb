@@ -1,0 +1,3 @@
+''' <summary>Help of the sales invoice: its keyboard shortcuts.</summary>
+Public Class memo_s
+End Class

@@ -1,0 +1,3 @@
+''' <summary>Roll receipt of a sales return (layout in the designer part).</summary>
+Public Class re_sale_rol
+End Class

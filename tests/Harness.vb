@@ -1,0 +1,43 @@
+Imports System.IO
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>What the tests share: a fresh database on the SQL Server stand-in, and answers to the program's modal boxes.</summary>
+Public Module Harness
+    ''' <summary>Starts the stand-in in-process on a free port with a new database made from the shipped schema, and points mod_main.Conn at it.</summary>
+    Public Sub FreshDatabase()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim db As String = Path.Combine(Path.GetTempPath(), "welnerex_test_" & Guid.NewGuid().ToString("N") & ".db")
+        Dim port As Integer = SqlServer.Program.Start(0, db, Path.Combine(dir, "welnerex_db.sql"))
+        mod_main.Conn = New SqlConnection("Data Source=127.0.0.1," & port & ";Initial Catalog=welnerex.net;User ID=sa;Password=sa")
+    End Sub
+
+    ''' <summary>Runs an action while a timer answers every modal box it opens with the given result; returns the texts those boxes showed.</summary>
+    Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If Not f.Modal OrElse f.Tag Is "answered" Then Continue For
+                                   seen.Add(BoxText(f))
+                                   f.Tag = "answered"
+                                   f.DialogResult = answer
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>The message of a box: Mono's MessageBox keeps it in a private field, a form of the program in its labels.</summary>
+    Private Function BoxText(ByVal f As Form) As String
+        Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If field IsNot Nothing Then Return CStr(field.GetValue(f))
+        Return String.Join(" ", f.Controls.OfType(Of Label)().Select(Function(l) l.Text))
+    End Function
+End Module
