@@ -411,14 +411,14 @@ Public Class all_gornal
 
     Private Sub date_from_Leave(sender As Object, e As EventArgs) Handles date_from.Leave
         ' Only warns and refocuses. Leaving the field is not cancelled.
-        If Not IsDate(date_from.Text) Then
+        If date_from.Text <> "" And Not IsDate(date_from.Text) Then
             MsgBox("تاريخ غير صالح")
             date_from.Focus()
         End If
     End Sub
 
     Private Sub date_to_Leave(sender As Object, e As EventArgs) Handles date_to.Leave
-        If Not IsDate(date_to.Text) Then
+        If date_to.Text <> "" And Not IsDate(date_to.Text) Then
             MsgBox("تاريخ غير صالح")
             date_to.Focus()
         End If
