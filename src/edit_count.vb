@@ -6,11 +6,11 @@
 Public Class edit_count
     Dim busy As Boolean
 
-    Private Sub n_count_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles n_count.TextChanged, n_price.TextChanged, k_khasm0.TextChanged
+    Private Sub n_count_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles n_count.TextChanged, n_price.TextChanged, k_khasm0.TextChanged, Me.VisibleChanged
         If busy Or Not Visible Then Exit Sub
         busy = True
         Dim b As Decimal = f_sumery.num(n_count.Text) * f_sumery.num(n_price.Text)
-        Dim c As Decimal = Math.Round(b * f_sumery.num(k_khasm0.Text) / 100, 2)
+        Dim c As Decimal = If(k_khasm0.Visible, Math.Round(b * f_sumery.num(k_khasm0.Text) / 100, 2), 0)
         Dim t As Decimal = 0
         If tax_ok0 And k_tax.Checked Then t = Math.Round((b - c) * f_sumery.num(k_tax_valu.Text) / 100, 2)
         k_khasm0_c.Text = c

@@ -49,8 +49,8 @@ Partial Public Class f_sale
                 .Cells("fs_code1").Value = fs_code.Text
                 .Cells("id_ky1").Value = id_ky.Text
                 .Cells("setu").Value = "new"
-                .Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'")).ToString
-                .Cells("model").Value = NZ(DLookup("model", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'")).ToString
+                .Cells("wasf").Value = Convert.ToString(DLookup("wasf", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'"))
+                .Cells("model").Value = Convert.ToString(DLookup("model", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'"))
                 .Cells("shamel").Value = If(DLookup("shamel", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'") = "True", "True", "False")
             End With
         End If

@@ -13,6 +13,17 @@ Public Module Harness
         mod_main.Conn = New SqlConnection("Data Source=127.0.0.1," & port & ";Initial Catalog=welnerex.net;User ID=sa;Password=sa")
     End Sub
 
+    ''' <summary>A fresh database and the first data's administrator logged in through the log-in dialog.</summary>
+    Public Sub LogInAdmin()
+        FreshDatabase()
+        Dim f As New pass
+        f.Show()
+        f.U_username.Text = "admin"
+        f.U_pasward.Text = "123"
+        f.Button1.PerformClick()
+        f.Dispose()
+    End Sub
+
     ''' <summary>Runs an action while a timer answers every modal box it opens with the given result; returns the texts those boxes showed.</summary>
     Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String)

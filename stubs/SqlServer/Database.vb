@@ -81,9 +81,7 @@ Friend Class Database
     <ThreadStatic> Public Shared DivideByZero As Boolean
 
     Shared Sub New()
-        For Each f As Type In {GetType(TextCollation), GetType(DateCollation), GetType(NormFunction), GetType(DivFunction), GetType(DatePartFunction),
-                               GetType(YearFunction), GetType(MonthFunction), GetType(DayFunction), GetType(DateAddFunction), GetType(DateDiffFunction),
-                               GetType(LenFunction), GetType(CharIndexFunction), GetType(LeftFunction), GetType(RightFunction)}
+        For Each f As Type In {GetType(TextCollation), GetType(DateCollation), GetType(NormFunction), GetType(DivFunction), GetType(YearFunction), GetType(MonthFunction), GetType(DayFunction)}
             SqliteFunction.RegisterFunction(f)
         Next
     End Sub
@@ -139,27 +137,13 @@ Friend Class Database
                     If t.Is("NOCOUNT") Then opts.NoCount = isOn
                 Next
                 Return Nothing
-            Case "USE", "GO", "PRINT", "BEGIN", "COMMIT", "ROLLBACK", "DECLARE"
-                Return Nothing
-            Case "CREATE", "ALTER"
-                Dim k As Integer = 1
-                While k < st.Count AndAlso st(k).Is("UNIQUE", "CLUSTERED", "NONCLUSTERED") : k += 1 : End While
-                Select Case st(k).Text.ToUpperInvariant()
-                    Case "TABLE" : If first = "CREATE" Then CreateTable(st, translated) Else AlterTable(st, translated)
-                    Case "VIEW" : CreateView(st, translated, tr)
-                    Case "INDEX" : CreateIndex(st, k, translated)
-                    Case Else : Console.Error.WriteLine("ignored: " & TSql.Join(st))
-                End Select
-                Return Nothing
-            Case "EXEC", "EXECUTE"
-                Throw New ApplicationException("Could not find stored procedure '" & If(st.Count > 1, st(1).Text, "") & "'.")
-            Case "TRUNCATE"
-                st = New List(Of Tok) From {New Tok(TK.Word, "DELETE"), New Tok(TK.Word, "FROM"), st(st.Count - 1)}
-                first = "DELETE"
+            Case "CREATE"
+                If st(1).Is("TABLE") Then CreateTable(st, translated) : Return Nothing
+                If st(1).Is("VIEW") Then CreateView(st, translated) : Return Nothing
         End Select
         Dim l As List(Of Tok) = tr.Translate(st)
         translated = TSql.Join(l)
-        If first <> "SELECT" AndAlso first <> "(" AndAlso first <> "WITH" Then
+        If first <> "SELECT" Then
             If opts.FmtOnly AndAlso (first = "INSERT" OrElse first = "UPDATE" OrElse first = "DELETE") Then Return Nothing
             Dim count As Integer
             Using cmd As SqliteCommand = Command(l, prm) : count = cmd.ExecuteNonQuery() : End Using
@@ -270,7 +254,7 @@ Friend Class Database
         Return """" & name.Replace("""", """""") & """"
     End Function
 
-    ''' <summary>Index of the name after CREATE/ALTER TABLE|VIEW (skipping a dbo. or db.dbo. prefix).</summary>
+    ''' <summary>Index of the name after CREATE TABLE|VIEW (skipping a dbo. prefix).</summary>
     Private Shared Function NameAt(ByVal st As List(Of Tok), ByVal k As Integer) As Integer
         While k + 2 < st.Count AndAlso st(k + 1).Text = "." AndAlso st(k + 1).Kind = TK.Op : k += 2 : End While
         Return k
@@ -279,91 +263,58 @@ Friend Class Database
     Private Sub CreateTable(ByVal st As List(Of Tok), ByRef translated As String)
         Dim k As Integer = NameAt(st, 2), table As String = st(k).Text
         Dim open As Integer = k + 1, close As Integer = TSql.Match(st, open)
-        Dim defs As New List(Of String), pk As List(Of String) = Nothing, types As New Dictionary(Of String, TsqlType), identity As String = Nothing
+        Dim defs As New List(Of String), pk As List(Of String) = Nothing, types As New Dictionary(Of String, TsqlType)
         Dim parts As List(Of Integer()) = TSql.Parts(st, open + 1, close - 1)
         For Each p As Integer() In parts
             Dim j As Integer = If(st(p(0)).Is("CONSTRAINT"), p(0) + 2, p(0))
-            If st(j).Is("PRIMARY", "UNIQUE") Then
+            If st(j).Is("PRIMARY") Then
                 Dim o As Integer = j
                 While Not st(o).Text = "(" : o += 1 : End While
-                Dim cols As New List(Of String)
+                pk = New List(Of String)
                 For m As Integer = o + 1 To TSql.Match(st, o) - 1
-                    If st(m).IsName AndAlso Not st(m).Is("ASC", "DESC") Then cols.Add(st(m).Text)
+                    If st(m).IsName AndAlso Not st(m).Is("ASC", "DESC") Then pk.Add(st(m).Text)
                 Next
-                If st(j).Is("PRIMARY") Then pk = cols Else defs.Add("UNIQUE (" & String.Join(", ", cols.ConvertAll(AddressOf Q)) & ")")
             End If
         Next
         For Each p As Integer() In parts
-            If st(p(0)).Is("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK", "INDEX") Then Continue For
+            If st(p(0)).Is("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") Then Continue For
             Dim c As New ColumnDef(st, p(0), p(1))
-            types(c.Name) = c.Type
-            If c.Identity AndAlso (c.PrimaryKey OrElse pk Is Nothing OrElse (pk.Count = 1 AndAlso pk(0).Equals(c.Name, StringComparison.OrdinalIgnoreCase))) Then
-                defs.Insert(types.Count - 1, Q(c.Name) & " INTEGER PRIMARY KEY AUTOINCREMENT")
-                types(c.Name) = TsqlType.Parse("identity")
-                pk = Nothing : identity = Nothing
-                Continue For
+            If c.Identity AndAlso (pk Is Nothing OrElse (pk.Count = 1 AndAlso pk(0).Equals(c.Name, StringComparison.OrdinalIgnoreCase))) Then
+                defs.Add(Q(c.Name) & " INTEGER PRIMARY KEY AUTOINCREMENT") ' IDENTITY: numbered by SQLite's row id
+                types(c.Name) = TsqlType.Parse("identity") : pk = Nothing
+            Else
+                defs.Add(c.Sql())
+                types(c.Name) = c.Type
             End If
-            If c.Identity Then identity = c.Name : c.Type = TsqlType.Parse("identity") : types(c.Name) = c.Type
-            defs.Insert(types.Count - 1, c.Sql(Me))
         Next
         If pk IsNot Nothing Then defs.Add("PRIMARY KEY (" & String.Join(", ", pk.ConvertAll(AddressOf Q)) & ")")
         translated = "CREATE TABLE " & Q(table) & " (" & String.Join(", ", defs) & ")"
         Exec(translated)
-        Triggers(table, types, identity)
-        LoadSchema()
-    End Sub
-
-    ''' <summary>ALTER TABLE t ADD column: added (constraints added later are not kept).</summary>
-    Private Sub AlterTable(ByVal st As List(Of Tok), ByRef translated As String)
-        Dim k As Integer = NameAt(st, 2), table As String = st(k).Text
-        If Not (k + 2 < st.Count AndAlso st(k + 1).Is("ADD") AndAlso Not st(k + 2).Is("CONSTRAINT", "PRIMARY", "FOREIGN", "UNIQUE", "CHECK", "DEFAULT")) Then
-            Console.Error.WriteLine("ignored: " & TSql.Join(st)) : Return
-        End If
-        Dim c As New ColumnDef(st, k + 2, st.Count - 1)
-        translated = "ALTER TABLE " & Q(table) & " ADD COLUMN " & c.Sql(Me)
-        Exec(translated)
-        Dim types As Dictionary(Of String, TsqlType) = Schema(table), identity As String = Nothing
-        For Each kv As KeyValuePair(Of String, TsqlType) In types
-            If kv.Value IsNot Nothing AndAlso kv.Value.Identity AndAlso Not keys(table).Contains(kv.Key) Then identity = kv.Key
-        Next
-        Exec("DROP TRIGGER IF EXISTS " & Q("tsql_ins_" & table)) : Exec("DROP TRIGGER IF EXISTS " & Q("tsql_upd_" & table))
-        Triggers(table, types, identity)
+        Triggers(table, types)
         LoadSchema()
     End Sub
 
     ''' <summary>Triggers that store values as SQL Server would: bits 0/1, dates 'yyyy-MM-dd HH:mm:ss', decimals rounded, '' as 0 in numbers.</summary>
-    Private Sub Triggers(ByVal table As String, ByVal types As Dictionary(Of String, TsqlType), ByVal identity As String)
+    Private Sub Triggers(ByVal table As String, ByVal types As Dictionary(Of String, TsqlType))
         Dim sets As New List(Of String)
         For Each kv As KeyValuePair(Of String, TsqlType) In types
             If kv.Value IsNot Nothing AndAlso Not kv.Value.Identity AndAlso "bit int bigint dec float real date datetime time".Split(" "c).Contains(kv.Value.Kind) Then
                 sets.Add(Q(kv.Key) & " = TSQL_NORM('" & kv.Value.Name & "', " & Q(kv.Key) & ")")
             End If
         Next
-        Dim norm As String = If(sets.Count = 0, "", "UPDATE " & Q(table) & " SET " & String.Join(", ", sets) & " WHERE rowid = NEW.rowid; ")
-        Dim ident As String = If(identity Is Nothing, "", "UPDATE " & Q(table) & " SET " & Q(identity) & " = (SELECT IFNULL(MAX(" & Q(identity) & "), 0) + 1 FROM " & Q(table) & ") WHERE rowid = NEW.rowid AND " & Q(identity) & " IS NULL; ")
-        If norm & ident <> "" Then Exec("CREATE TRIGGER " & Q("tsql_ins_" & table) & " AFTER INSERT ON " & Q(table) & " BEGIN " & ident & norm & "END")
-        If norm <> "" Then Exec("CREATE TRIGGER " & Q("tsql_upd_" & table) & " AFTER UPDATE ON " & Q(table) & " BEGIN " & norm & "END")
+        If sets.Count = 0 Then Return
+        Dim norm As String = " ON " & Q(table) & " BEGIN UPDATE " & Q(table) & " SET " & String.Join(", ", sets) & " WHERE rowid = NEW.rowid; END"
+        Exec("CREATE TRIGGER " & Q("tsql_ins_" & table) & " AFTER INSERT" & norm)
+        Exec("CREATE TRIGGER " & Q("tsql_upd_" & table) & " AFTER UPDATE" & norm)
     End Sub
 
-    Private Sub CreateView(ByVal st As List(Of Tok), ByRef translated As String, ByVal tr As Translator)
+    Private Sub CreateView(ByVal st As List(Of Tok), ByRef translated As String)
         Dim k As Integer = NameAt(st, 2), a As Integer = k + 1
         While Not st(a).Is("AS") : a += 1 : End While
         Dim body As List(Of Tok) = st.GetRange(a + 1, st.Count - a - 1)
         translated = "CREATE VIEW " & Q(st(k).Text) & " AS " & TSql.Join(New Translator(Me, Nothing, body).Translate(body))
         Exec(translated)
         LoadSchema()
-    End Sub
-
-    Private Sub CreateIndex(ByVal st As List(Of Tok), ByVal k As Integer, ByRef translated As String)
-        Dim onAt As Integer = k
-        While Not st(onAt).Is("ON") : onAt += 1 : End While
-        Dim t As Integer = NameAt(st, onAt + 1), open As Integer = t + 1
-        Dim cols As New List(Of String)
-        For m As Integer = open + 1 To TSql.Match(st, open) - 1
-            If st(m).IsName AndAlso Not st(m).Is("ASC", "DESC") Then cols.Add(Q(st(m).Text))
-        Next
-        translated = "CREATE " & If(st(1).Is("UNIQUE"), "UNIQUE ", "") & "INDEX " & Q(st(t).Text & "_" & st(onAt - 1).Text) & " ON " & Q(st(t).Text) & " (" & String.Join(", ", cols) & ")"
-        Exec(translated)
     End Sub
 
     ''' <summary>Reads tables and views back from SQLite: declared types, keys, NOT NULL; view expressions typed by inference.</summary>
@@ -395,9 +346,9 @@ Friend Class Database
     End Sub
 End Class
 
-''' <summary>One column of CREATE TABLE / ALTER TABLE ADD: name, type and the attributes SQLite keeps.</summary>
+''' <summary>One column of CREATE TABLE: name, type, IDENTITY, and the NOT NULL, PRIMARY KEY and DEFAULT that SQLite keeps.</summary>
 Friend Class ColumnDef
-    Public Name As String, Type As TsqlType, Identity, PrimaryKey As Boolean
+    Public Name As String, Type As TsqlType, Identity As Boolean
     Private ReadOnly attrs As New List(Of String)
 
     Sub New(ByVal st As List(Of Tok), ByVal s As Integer, ByVal e As Integer)
@@ -409,7 +360,7 @@ Friend Class ColumnDef
             j = close
         End If
         Type = TsqlType.Parse(typ)
-        If Type Is Nothing Then Throw New ApplicationException("Column, parameter, or variable #" & Name & ": Cannot find data type " & typ & ".")
+        If Type Is Nothing Then Throw New ApplicationException("Cannot find data type " & typ & ".")
         j += 1
         While j <= e
             Dim t As Tok = st(j)
@@ -419,14 +370,9 @@ Friend Class ColumnDef
             ElseIf t.Is("NOT") Then
                 attrs.Add("NOT NULL") : j += 1
             ElseIf t.Is("PRIMARY") Then
-                PrimaryKey = True : j += 1
-            ElseIf t.Is("UNIQUE") Then
-                attrs.Add("UNIQUE")
-            ElseIf t.Is("CONSTRAINT", "COLLATE") Then
+                attrs.Add("PRIMARY KEY") : j += 1
+            ElseIf t.Is("CONSTRAINT") Then
                 j += 1
-            ElseIf t.Is("REFERENCES") Then
-                j += 1
-                If j + 1 <= e AndAlso st(j + 1).Text = "(" Then j = TSql.Match(st, j + 1)
             ElseIf t.Is("DEFAULT") Then
                 Dim d As Integer = j + 1, de As Integer = d
                 If st(d).Text = "(" Then
@@ -444,9 +390,10 @@ Friend Class ColumnDef
         End While
     End Sub
 
-    Function Sql(ByVal db As Database) As String
+    ''' <summary>The SQLite column: text compares as SQL Server's CI collation does, dates and times by their value.</summary>
+    Function Sql() As String
         Dim coll As String = If(Type.Kind = "text", " COLLATE TSQL", If(Type.Kind.StartsWith("date") OrElse Type.Kind = "time", " COLLATE TDATE", ""))
-        Return """" & Name & """ " & Type.SqliteName() & coll & If(attrs.Count > 0, " " & String.Join(" ", attrs), "") & If(PrimaryKey, " PRIMARY KEY", "")
+        Return """" & Name & """ " & Type.SqliteName() & coll & If(attrs.Count > 0, " " & String.Join(" ", attrs), "")
     End Function
 End Class
 
@@ -486,8 +433,8 @@ Friend Module Values
         Return Double.TryParse(s, NumberStyles.Float, Inv, n)
     End Function
 
-    ''' <summary>CONVERT(type, v [, style]) and the stored form of v in a column of that type; v unchanged when it does not convert.</summary>
-    Function Norm(ByVal t As TsqlType, ByVal v As Object, ByVal style As Object) As Object
+    ''' <summary>CONVERT(type, v) and the stored form of v in a column of that type; v unchanged when it does not convert.</summary>
+    Function Norm(ByVal t As TsqlType, ByVal v As Object) As Object
         If v Is Nothing OrElse TypeOf v Is DBNull OrElse t Is Nothing Then Return v
         Dim n As Double, d As Date, ts As TimeSpan
         Select Case t.Kind
@@ -497,7 +444,7 @@ Friend Module Values
             Case "int", "bigint"
                 If Number(v, n) Then Return CLng(Math.Truncate(n))
             Case "dec"
-                If Number(v, n) Then Return Math.Round(n, t.Scale, MidpointRounding.AwayFromZero)
+                If Number(v, n) Then Return Math.Round(n, Math.Min(t.Scale, 15), MidpointRounding.AwayFromZero)
             Case "float", "real"
                 If Number(v, n) Then Return n
             Case "date", "datetime"
@@ -505,19 +452,7 @@ Friend Module Values
             Case "time"
                 If ParseTime(v, ts) Then Return TimeText(ts)
             Case "text"
-                If style IsNot Nothing AndAlso ParseDate(v, d) Then
-                    Select Case CInt(style)
-                        Case 101 : Return d.ToString("MM/dd/yyyy", Inv)
-                        Case 103 : Return d.ToString("dd/MM/yyyy", Inv)
-                        Case 108 : Return d.ToString("HH:mm:ss", Inv)
-                        Case 111 : Return d.ToString("yyyy/MM/dd", Inv)
-                        Case 112 : Return d.ToString("yyyyMMdd", Inv)
-                        Case 23 : Return d.ToString("yyyy-MM-dd", Inv)
-                        Case Else : Return DateText(d)
-                    End Select
-                End If
-                If TypeOf v Is Byte() Then Return v
-                Return Convert.ToString(v, Inv)
+                If Not TypeOf v Is Byte() Then Return Convert.ToString(v, Inv)
         End Select
         Return v
     End Function
@@ -528,7 +463,7 @@ Friend Module Values
         Dim n As Double, d As Date, ts As TimeSpan
         Select Case t.Kind
             Case "bit"
-                v = Norm(t, v, Nothing)
+                v = Norm(t, v)
                 If TypeOf v Is Long Then Return CLng(v) <> 0
             Case "int", "bigint", "dec", "float", "real"
                 If TypeOf v Is String AndAlso CStr(v).Trim() = "" Then Return Nothing
@@ -578,53 +513,47 @@ Friend Class DateCollation
     End Function
 End Class
 
-<SqliteFunction(Name:="TSQL_NORM", Arguments:=-1, FuncType:=FunctionType.Scalar)>
+' (Mono.Data.Sqlite does not catch exceptions thrown in these callbacks: they must not throw.)
+<SqliteFunction(Name:="TSQL_NORM", Arguments:=2, FuncType:=FunctionType.Scalar)>
 Friend Class NormFunction
     Inherits SqliteFunction
     Public Overrides Function Invoke(ByVal args() As Object) As Object
-        Return Values.Norm(TsqlType.Parse(CStr(args(0))), args(1), If(args.Length > 2, args(2), Nothing))
+        Try
+            Return Values.Norm(TsqlType.Parse(CStr(args(0))), args(1))
+        Catch ex As Exception
+            Return args(1)
+        End Try
     End Function
 End Class
 
+''' <summary>The divisor of '/': as a float (so that the division is not an integer one); 0 makes the statement fail.</summary>
 <SqliteFunction(Name:="TSQL_DIV", Arguments:=1, FuncType:=FunctionType.Scalar)>
 Friend Class DivFunction
     Inherits SqliteFunction
     Public Overrides Function Invoke(ByVal args() As Object) As Object
-        If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull Then Return Nothing
-        Dim n As Double = Convert.ToDouble(Values.Norm(TsqlType.Parse("float"), args(0), Nothing), CultureInfo.InvariantCulture)
-        If n = 0 Then Database.DivideByZero = True : Return Nothing
+        Dim n As Object = Values.Norm(TsqlType.Parse("float"), args(0))
+        If Not TypeOf n Is Double Then Return Nothing
+        If CDbl(n) = 0 Then Database.DivideByZero = True : Return Nothing
         Return n
     End Function
 End Class
 
+''' <summary>YEAR, MONTH and DAY of a stored date.</summary>
 Friend MustInherit Class DateFunction
     Inherits SqliteFunction
-    Protected Shared Function Part(ByVal d As Date, ByVal p As String) As Integer
-        Select Case p.ToLowerInvariant()
-            Case "year", "yy", "yyyy" : Return d.Year
-            Case "month", "mm", "m" : Return d.Month
-            Case "dayofyear", "dy", "y" : Return d.DayOfYear
-            Case "weekday", "dw" : Return d.DayOfWeek + 1
-            Case "hour", "hh" : Return d.Hour
-            Case "minute", "mi", "n" : Return d.Minute
-            Case "second", "ss", "s" : Return d.Second
-            Case Else : Return d.Day
-        End Select
-    End Function
-
     Public Overrides Function Invoke(ByVal args() As Object) As Object
         Dim d As Date
-        If Not Values.ParseDate(args(args.Length - 1), d) Then Return Nothing
-        Return Calc(args, d)
+        If Not Values.ParseDate(args(0), d) Then Return Nothing
+        Return Calc(d)
     End Function
 
-    Protected MustOverride Function Calc(ByVal args() As Object, ByVal d As Date) As Object
+    Protected MustOverride Function Calc(ByVal d As Date) As Object
 End Class
 
 <SqliteFunction(Name:="YEAR", Arguments:=1, FuncType:=FunctionType.Scalar)>
 Friend Class YearFunction
     Inherits DateFunction
-    Protected Overrides Function Calc(ByVal args() As Object, ByVal d As Date) As Object
+    Protected Overrides Function Calc(ByVal d As Date) As Object
         Return d.Year
     End Function
 End Class
@@ -632,7 +561,7 @@ End Class
 <SqliteFunction(Name:="MONTH", Arguments:=1, FuncType:=FunctionType.Scalar)>
 Friend Class MonthFunction
     Inherits DateFunction
-    Protected Overrides Function Calc(ByVal args() As Object, ByVal d As Date) As Object
+    Protected Overrides Function Calc(ByVal d As Date) As Object
         Return d.Month
     End Function
 End Class
@@ -640,90 +569,7 @@ End Class
 <SqliteFunction(Name:="DAY", Arguments:=1, FuncType:=FunctionType.Scalar)>
 Friend Class DayFunction
     Inherits DateFunction
-    Protected Overrides Function Calc(ByVal args() As Object, ByVal d As Date) As Object
+    Protected Overrides Function Calc(ByVal d As Date) As Object
         Return d.Day
-    End Function
-End Class
-
-<SqliteFunction(Name:="DATEPART", Arguments:=2, FuncType:=FunctionType.Scalar)>
-Friend Class DatePartFunction
-    Inherits DateFunction
-    Protected Overrides Function Calc(ByVal args() As Object, ByVal d As Date) As Object
-        Return Part(d, CStr(args(0)))
-    End Function
-End Class
-
-<SqliteFunction(Name:="DATEADD", Arguments:=3, FuncType:=FunctionType.Scalar)>
-Friend Class DateAddFunction
-    Inherits DateFunction
-    Protected Overrides Function Calc(ByVal args() As Object, ByVal d As Date) As Object
-        Dim n As Integer = CInt(Convert.ToDouble(args(1), CultureInfo.InvariantCulture))
-        Select Case CStr(args(0)).ToLowerInvariant()
-            Case "year", "yy", "yyyy" : d = d.AddYears(n)
-            Case "month", "mm", "m" : d = d.AddMonths(n)
-            Case "week", "wk", "ww" : d = d.AddDays(7 * n)
-            Case "hour", "hh" : d = d.AddHours(n)
-            Case "minute", "mi", "n" : d = d.AddMinutes(n)
-            Case "second", "ss", "s" : d = d.AddSeconds(n)
-            Case Else : d = d.AddDays(n)
-        End Select
-        Return Values.DateText(d)
-    End Function
-End Class
-
-<SqliteFunction(Name:="DATEDIFF", Arguments:=3, FuncType:=FunctionType.Scalar)>
-Friend Class DateDiffFunction
-    Inherits DateFunction
-    Protected Overrides Function Calc(ByVal args() As Object, ByVal d As Date) As Object
-        Dim a As Date
-        If Not Values.ParseDate(args(1), a) Then Return Nothing
-        Select Case CStr(args(0)).ToLowerInvariant()
-            Case "year", "yy", "yyyy" : Return d.Year - a.Year
-            Case "month", "mm", "m" : Return (d.Year - a.Year) * 12 + d.Month - a.Month
-            Case "hour", "hh" : Return CLng((d - a).TotalHours)
-            Case "minute", "mi", "n" : Return CLng((d - a).TotalMinutes)
-            Case "second", "ss", "s" : Return CLng((d - a).TotalSeconds)
-            Case Else : Return (d.Date - a.Date).Days
-        End Select
-    End Function
-End Class
-
-<SqliteFunction(Name:="LEN", Arguments:=1, FuncType:=FunctionType.Scalar)>
-Friend Class LenFunction
-    Inherits SqliteFunction
-    Public Overrides Function Invoke(ByVal args() As Object) As Object
-        If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull Then Return Nothing
-        Return Convert.ToString(args(0), CultureInfo.InvariantCulture).TrimEnd(" "c).Length
-    End Function
-End Class
-
-<SqliteFunction(Name:="CHARINDEX", Arguments:=-1, FuncType:=FunctionType.Scalar)>
-Friend Class CharIndexFunction
-    Inherits SqliteFunction
-    Public Overrides Function Invoke(ByVal args() As Object) As Object
-        If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull OrElse args(1) Is Nothing OrElse TypeOf args(1) Is DBNull Then Return Nothing
-        Dim start As Integer = If(args.Length > 2, Math.Max(CInt(args(2)) - 1, 0), 0), s As String = Convert.ToString(args(1), CultureInfo.InvariantCulture)
-        If start > s.Length Then Return 0
-        Return s.IndexOf(Convert.ToString(args(0), CultureInfo.InvariantCulture), start, StringComparison.OrdinalIgnoreCase) + 1
-    End Function
-End Class
-
-<SqliteFunction(Name:="TSQL_LEFT", Arguments:=2, FuncType:=FunctionType.Scalar)>
-Friend Class LeftFunction
-    Inherits SqliteFunction
-    Public Overrides Function Invoke(ByVal args() As Object) As Object
-        If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull Then Return Nothing
-        Dim s As String = Convert.ToString(args(0), CultureInfo.InvariantCulture)
-        Return s.Substring(0, Math.Min(s.Length, Math.Max(0, CInt(args(1)))))
-    End Function
-End Class
-
-<SqliteFunction(Name:="TSQL_RIGHT", Arguments:=2, FuncType:=FunctionType.Scalar)>
-Friend Class RightFunction
-    Inherits SqliteFunction
-    Public Overrides Function Invoke(ByVal args() As Object) As Object
-        If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull Then Return Nothing
-        Dim s As String = Convert.ToString(args(0), CultureInfo.InvariantCulture), n As Integer = Math.Min(s.Length, Math.Max(0, CInt(args(1))))
-        Return s.Substring(s.Length - n)
     End Function
 End Class

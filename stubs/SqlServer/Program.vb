@@ -229,7 +229,7 @@ Friend Class TdsSession
         For Each c As ColInfo In cols
             Dim t As TsqlType = c.Type
             w.Write(0)
-            w.Write(CByte(If(c.Nullable, 1, 0) Or If(t.Identity, &H10, If(c.BaseTable IsNot Nothing, 8, 0)))) : w.Write(CByte(0))
+            w.Write(CByte(If(c.Nullable, 1, 0) Or If(t.Identity, &H10, 8))) : w.Write(CByte(0))
             Select Case t.Kind
                 Case "bit" : w.Write(CByte(&H68)) : w.Write(CByte(1))
                 Case "int" : w.Write(CByte(&H26)) : w.Write(CByte(4))

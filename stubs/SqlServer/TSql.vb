@@ -43,7 +43,6 @@ Friend Class Tok
             Case TK.Quoted : Return """" & Text.Replace("""", """""") & """"
             Case TK.Str : Return "'" & Text.Replace("'", "''") & "'"
             Case TK.Param : Return Text.ToLowerInvariant()
-            Case TK.Num : Return If(Text.StartsWith("0x", StringComparison.OrdinalIgnoreCase), "X'" & Text.Substring(2) & "'", Text)
             Case Else : Return Text
         End Select
     End Function
@@ -52,7 +51,7 @@ End Class
 Friend Module TSql
     Public ReadOnly Keywords As New HashSet(Of String)(("SELECT FROM WHERE AND OR NOT AS ON JOIN INNER LEFT RIGHT FULL OUTER CROSS ORDER GROUP BY HAVING " &
         "SET VALUES INTO UNION ALL DISTINCT TOP CASE WHEN THEN ELSE IN IS LIKE BETWEEN ESCAPE LIMIT INSERT UPDATE DELETE WITH EXISTS DESC ASC").Split(" "c))
-    Private ReadOnly Starters As New HashSet(Of String)("SELECT INSERT UPDATE DELETE CREATE DROP ALTER EXEC EXECUTE DECLARE USE PRINT TRUNCATE SET BEGIN COMMIT ROLLBACK IF GO".Split(" "c))
+    Private ReadOnly Starters As New HashSet(Of String)("SELECT INSERT UPDATE DELETE CREATE DROP SET".Split(" "c))
 
     Function Tokenize(ByVal s As String) As List(Of Tok)
         Dim r As New List(Of Tok), i As Integer = 0
@@ -84,8 +83,7 @@ Friend Module TSql
                 r.Add(New Tok(TK.Quoted, s.Substring(i + 1, j - i - 1))) : i = j + 1
             ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso i + 1 < s.Length AndAlso Char.IsDigit(s(i + 1))) Then
                 j = i
-                If c = "0"c AndAlso i + 1 < s.Length AndAlso (s(i + 1) = "x"c OrElse s(i + 1) = "X"c) Then j += 2
-                While j < s.Length AndAlso (Char.IsLetterOrDigit(s(j)) OrElse s(j) = "."c OrElse ((s(j) = "-"c OrElse s(j) = "+"c) AndAlso (s(j - 1) = "e"c OrElse s(j - 1) = "E"c) AndAlso Not s.Substring(i, j - i).StartsWith("0x")))
+                While j < s.Length AndAlso (Char.IsDigit(s(j)) OrElse s(j) = "."c)
                     j += 1
                 End While
                 r.Add(New Tok(TK.Num, s.Substring(i, j - i))) : i = j
@@ -238,43 +236,24 @@ Friend Class Translator
                 i += If(nxt.Text = "(", 4, 2)
                 If i <= e AndAlso l(i).Is("PERCENT") Then i += 1 Else limits(depth) = n
                 Continue While
-            ElseIf t.Is("COLLATE") Then
-                i += 2 : Continue While
-            ElseIf t.Is("WITH") AndAlso nxt IsNot Nothing AndAlso nxt.Text = "(" AndAlso i + 2 <= e AndAlso l(i + 2).Is("NOLOCK", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "READUNCOMMITTED") Then
-                i = Match(l, i + 1) + 1 : Continue While
-            ElseIf t.Kind = TK.Param AndAlso t.Text.StartsWith("@@") Then
-                r.Add(New Tok(TK.Word, If(t.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase), "last_insert_rowid()", "0")))
-            ElseIf fn AndAlso t.Is("CONVERT", "CAST", "TRY_CONVERT", "TRY_CAST") Then
-                Dim close As Integer = Match(l, i + 1), typ As New List(Of Tok), expr As List(Of Tok), style As String = Nothing
-                If t.Text.ToUpperInvariant().EndsWith("CAST") Then
+            ElseIf fn AndAlso t.Is("CONVERT", "CAST") Then
+                Dim close As Integer = Match(l, i + 1), typ As New List(Of Tok), expr As List(Of Tok)
+                If t.Is("CAST") Then
                     Dim asAt As Integer = close - 1
                     While Not l(asAt).Is("AS") : asAt -= 1 : End While
                     expr = Pass1(l, i + 2, asAt - 1) : typ.AddRange(l.GetRange(asAt + 1, close - asAt - 1))
                 Else
                     Dim p As List(Of Integer()) = Parts(l, i + 2, close - 1)
                     typ.AddRange(l.GetRange(p(0)(0), p(0)(1) - p(0)(0) + 1)) : expr = Pass1(l, p(1)(0), p(1)(1))
-                    If p.Count > 2 Then style = l(p(2)(0)).Text
                 End If
                 r.Add(New Tok(TK.Word, "TSQL_NORM")) : r.Add(New Tok(TK.Op, "(")) : r.Add(New Tok(TK.Str, TypeText(typ))) : r.Add(New Tok(TK.Op, ","))
                 r.AddRange(expr)
-                If style IsNot Nothing Then r.Add(New Tok(TK.Op, ",")) : r.Add(New Tok(TK.Num, style))
                 r.Add(New Tok(TK.Op, ")"))
                 i = close + 1 : Continue While
-            ElseIf fn AndAlso t.Is("DATEADD", "DATEDIFF", "DATEPART", "DATENAME") AndAlso i + 2 <= e AndAlso l(i + 2).IsName Then
-                r.Add(t) : r.Add(nxt) : r.Add(New Tok(TK.Str, l(i + 2).Text))
-                i += 3 : Continue While
             ElseIf fn AndAlso t.Is("ISNULL") Then
                 r.Add(New Tok(TK.Word, "IFNULL"))
-            ElseIf fn AndAlso t.Is("GETDATE", "SYSDATETIME", "CURRENT_TIMESTAMP") Then
+            ElseIf fn AndAlso t.Is("GETDATE") Then
                 r.Add(New Tok(TK.Word, "datetime('now','localtime')")) : i += 3 : Continue While
-            ElseIf fn AndAlso t.Is("SCOPE_IDENTITY", "IDENT_CURRENT") Then
-                r.Add(New Tok(TK.Word, "last_insert_rowid()")) : i = Match(l, i + 1) + 1 : Continue While
-            ElseIf fn AndAlso t.Is("LEFT", "RIGHT") Then
-                r.Add(New Tok(TK.Word, "TSQL_" & t.Text.ToUpperInvariant()))
-            ElseIf fn AndAlso t.Is("SUBSTRING") Then
-                r.Add(New Tok(TK.Word, "substr"))
-            ElseIf fn AndAlso t.Is("NCHAR") Then
-                r.Add(New Tok(TK.Word, "char"))
             ElseIf t.Kind = TK.Op AndAlso t.Text = "(" Then
                 depth += 1 : r.Add(t)
             ElseIf t.Kind = TK.Op AndAlso t.Text = ")" Then
@@ -430,7 +409,7 @@ Friend Class Translator
         Dim f As Tok = l(s)
         Select Case f.Kind
             Case TK.Str : Return TsqlType.Text
-            Case TK.Num : Return If(f.Text.Contains("."), TsqlType.Parse("decimal(18," & (f.Text.Length - f.Text.IndexOf("."c) - 1) & ")"), TsqlType.Parse(If(f.Text.StartsWith("0x"), "varbinary(max)", "int")))
+            Case TK.Num : Return TsqlType.Parse(If(f.Text.Contains("."), "decimal(18," & (f.Text.Length - f.Text.IndexOf("."c) - 1) & ")", "int"))
             Case TK.Param
                 Dim v As Object = Value(f)
                 If TypeOf v Is String Then Return TsqlType.Text
@@ -458,21 +437,18 @@ Friend Class Translator
             Dim close As Integer = Match(l, s + 1), args As List(Of Integer()) = Parts(l, s + 2, close - 1)
             Dim first As TsqlType = If(args.Count > 0, Infer(l, args(0)(0), args(0)(1)), Nothing)
             Select Case f.Text.ToUpperInvariant()
-                Case "COUNT", "YEAR", "MONTH", "DAY", "DATEDIFF", "DATEPART", "LEN", "LENGTH", "CHARINDEX", "INSTR", "ISNUMERIC" : Return TsqlType.Parse("int")
-                Case "SUM", "MAX", "MIN", "TOTAL", "ABS", "ROUND", "IFNULL", "COALESCE", "NULLIF", "FLOOR", "CEILING"
+                Case "COUNT", "YEAR", "MONTH", "DAY", "LENGTH" : Return TsqlType.Parse("int")
+                Case "SUM", "MAX", "MIN", "TOTAL", "ABS", "ROUND", "IFNULL", "COALESCE", "NULLIF"
                     If first Is Nothing AndAlso args.Count > 1 Then Return Infer(l, args(1)(0), args(1)(1))
                     Return first
                 Case "AVG" : Return If(first IsNot Nothing AndAlso first.Kind = "dec", TsqlType.Parse("decimal(38,6)"), first)
                 Case "TSQL_NORM" : Return TsqlType.Parse(l(s + 2).Text)
                 Case "TSQL_DIV" : Return TsqlType.Parse("float")
-                Case "DATEADD" : Return TsqlType.Parse("datetime")
-                Case "LAST_INSERT_ROWID()" : Return TsqlType.Parse("decimal(38,0)")
-                Case "CHAR", "SUBSTR", "UPPER", "LOWER", "LTRIM", "RTRIM", "TRIM", "REPLACE", "TSQL_LEFT", "TSQL_RIGHT", "DATENAME" : Return TsqlType.Text
+                Case "CHAR", "SUBSTR", "UPPER", "LOWER", "LTRIM", "RTRIM", "TRIM", "REPLACE" : Return TsqlType.Text
             End Select
             Return Nothing
         End If
         If f.Text.StartsWith("datetime(", StringComparison.OrdinalIgnoreCase) Then Return TsqlType.Parse("datetime")
-        If f.Text.Equals("last_insert_rowid()", StringComparison.OrdinalIgnoreCase) Then Return TsqlType.Parse("decimal(38,0)")
         If f.IsName Then
             If s + 2 <= e AndAlso l(s + 1).Text = "." Then Return Column(f.Text, l(s + 2).Text)
             Return Column(Nothing, f.Text)
