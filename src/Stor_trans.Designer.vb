@@ -472,7 +472,7 @@ Partial Class stor_trans
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(71, 17)
         Me.Label2.TabIndex = 160
-        Me.Label2.Text = "من المخزن"
+        Me.Label2.Text = "إلى المخزن"
         '
         'Button7
         '

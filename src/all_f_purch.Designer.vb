@@ -340,7 +340,6 @@ Partial Class all_f_purch
         Me.btn_k.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btn_k.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.btn_k.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_k.ImageIndex = 0
         Me.btn_k.Location = New System.Drawing.Point(288, 146)
         Me.btn_k.Name = "btn_k"
         Me.btn_k.Size = New System.Drawing.Size(25, 21)
@@ -631,8 +630,6 @@ Partial Class all_f_purch
         Me.Button9.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button9.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.Button9.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button9.ImageIndex = 0
-        Me.Button9.ImageList = Me.ImageList2
         Me.Button9.Location = New System.Drawing.Point(916, 146)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(136, 32)
@@ -651,8 +648,6 @@ Partial Class all_f_purch
         Me.Button12.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button12.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.Button12.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button12.ImageIndex = 0
-        Me.Button12.ImageList = Me.ImageList3
         Me.Button12.Location = New System.Drawing.Point(155, 146)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(25, 21)
@@ -667,8 +662,6 @@ Partial Class all_f_purch
         Me.Button10.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button10.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.Button10.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button10.ImageIndex = 0
-        Me.Button10.ImageList = Me.ImageList1
         Me.Button10.Location = New System.Drawing.Point(5, 39)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(113, 44)
@@ -687,8 +680,6 @@ Partial Class all_f_purch
         Me.Button8.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button8.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.Button8.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button8.ImageIndex = 0
-        Me.Button8.ImageList = Me.ImageList3
         Me.Button8.Location = New System.Drawing.Point(392, 58)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(25, 21)
@@ -707,8 +698,6 @@ Partial Class all_f_purch
         Me.Button5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.Button5.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button5.ImageIndex = 0
-        Me.Button5.ImageList = Me.ImageList3
         Me.Button5.Location = New System.Drawing.Point(805, 90)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(25, 21)
@@ -726,8 +715,6 @@ Partial Class all_f_purch
         Me.Button4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button4.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.Button4.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button4.ImageIndex = 0
-        Me.Button4.ImageList = Me.ImageList3
         Me.Button4.Location = New System.Drawing.Point(606, 90)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(25, 21)

@@ -218,21 +218,6 @@ Partial Public Class entag
                 If ChkB1_ent.Checked = True Then
                     Me.Button1_ent.PerformClick()
                 End If
-                ' The stock total is reset before refilling, so an entry that skips the condition
-                ' below leaves 0. When u_fasl is set, the sum covers only the current year; either
-                ' way it is limited to the current branch.
-                chk_raseed_ent.Text = 0
-                If p_rassed = False Or ent_p_cost = "3" Then
-
-                    If u_fasl = True Then
-
-                        ' "#.00" formats zero as ".00", which Val reads back as 0.
-                        chk_raseed_ent.Text = Val(Dsum("raseed", "f_in_2", "k_code='" & SqlLiteral(k_n_nom0_ent.Text) & "' and k_unit_name='" & SqlLiteral(k_unit_name0_ent.Text) & "' and yr ='" & curnt_year & "' and branch_id = '" & c_Branch_Id & "'")).ToString("#.00")
-
-                    Else
-                        chk_raseed_ent.Text = Val(Dsum("raseed", "f_in_2", "k_code='" & SqlLiteral(k_n_nom0_ent.Text) & "' and k_unit_name='" & SqlLiteral(k_unit_name0_ent.Text) & "' and branch_id = '" & c_Branch_Id & "'")).ToString("#.00")
-                    End If
-                End If
             ElseIf NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%'")) = 0 Then
                 msgbox_30("صنف غير مسجل .. هل تريد تكويد صنف جديد ؟")
                 If msgbox_3.DialogResult = Windows.Forms.DialogResult.Yes Then

@@ -61,7 +61,7 @@ Partial Public Class entag
                     ' the produced lines (dg_ent into sub_entag2). Both line routines copy
                     ' id_ky.Text, so they must run after it is set above.
                     in_sub_entag() : in_sub_entag_ent()
-                    msgbox_f0("تم حفظ الجرد بنجاح ")
+                    msgbox_f0("تم حفظ امر انتاج بنجاح ")
                 End If
                 Conn.Close()
             Catch ex As Exception
@@ -115,7 +115,7 @@ Partial Public Class entag
                 Dim cm_ad As New SqlCommandBuilder(DG1_ad)
                 ' This commits the grid's pending cell edit into DSet2 so that HasChanges and
                 ' GetChanges include it.
-                Me.BindingContext(DSet2, "sub_entag1").EndCurrentEdit()
+                If DSet2.Tables.Contains("sub_entag1") Then Me.BindingContext(DSet2, "sub_entag1").EndCurrentEdit()
                 If DSet2.HasChanges Then
                     DG1_changes = DSet2.GetChanges()
                     ' Modified, added and deleted rows are sent in three separate passes, each on
@@ -149,7 +149,7 @@ Partial Public Class entag
                 Dim new_DG1 As New DataSet
                 Dim DG1_ad As New SqlDataAdapter(SQLstr_sub_entag2, Conn)
                 Dim cm_ad As New SqlCommandBuilder(DG1_ad)
-                Me.BindingContext(DSet22, "sub_entag2").EndCurrentEdit()
+                If DSet22.Tables.Contains("sub_entag2") Then Me.BindingContext(DSet22, "sub_entag2").EndCurrentEdit()
                 If DSet22.HasChanges Then
                     DG1_changes = DSet22.GetChanges()
                     new_DG1 = DG1_changes.GetChanges(DataRowState.Modified)
@@ -179,7 +179,7 @@ Partial Public Class entag
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
         ' A save needs both entag_kind and stor_name_ent to be non-empty.
         If String.IsNullOrEmpty(entag_kind.Text) Or String.IsNullOrEmpty(stor_name_ent.Text) Then
-            msgbox_f0("يجب اختيار اسم المخزن ونوع الجرد قبل الحفظ")
+            msgbox_f0("يجب اختيار اسم المخزن ونوع أمر الإنتاج قبل الحفظ")
             Exit Sub
         End If
         sav()

@@ -57,9 +57,9 @@ Partial Public Class entag
         ' over added 20 gives a cost of 15. The string "0" is converted to index 0.
         dg.Rows("0").Cells("sf_cost").Value = TotalAmount_ent.Text / dg.Rows("0").Cells("added").Value
         dg.Rows("0").Cells("sf_total").Value = TotalAmount_ent.Text
-        ' This overwrites the value re_sum_gard put in TotalAmount, so call this after
-        ' re_sum_gard.
-        TotalAmount.Text = TotalAmount_ent.Text
+        ' The product's full value follows its new cost, then the order totals are re-summed.
+        dg.Rows("0").Cells("sf_total_rel").Value = dg.Rows("0").Cells("sf_cost").Value * dg.Rows("0").Cells("sf_count").Value
+        re_sum_gard()
     End Sub
     Private Sub fs_khasm_c_Click(sender As System.Object, e As System.EventArgs)
         f_sumery.fs_total.Text = fs_total.Text
@@ -74,7 +74,7 @@ Partial Public Class entag
 
         ' Both the store and the count kind must be chosen before anything is saved.
         If String.IsNullOrEmpty(entag_kind.Text) Or String.IsNullOrEmpty(stor_name_ent.Text) Then
-            msgbox_f0("يجب اختيار اسم المخزن ونوع الجرد قبل الحفظ")
+            msgbox_f0("يجب اختيار اسم المخزن ونوع أمر الإنتاج قبل الحفظ")
         Else
             sav()
             s_date.EditValue = Date.Today
@@ -107,7 +107,7 @@ Partial Public Class entag
         rpt_CRD.et1.Text = eta_t
         rpt_CRD.fs_code.Text = fs_code.Text
         rpt_CRD.fs_date.Text = s_date.Text
-        rpt_CRD.stor_name.Text = stor_name_ent.Text
+        rpt_CRD.stor_name.Text = stor_name.Text
         rpt_CRD.user_name.Text = My.Settings.user_in
         rpt_CRD.fs_memo.Text = fs_memo.Text
         Dim sqlquery As String = ""

@@ -21,6 +21,21 @@ Partial Public Class entag
             Exit Sub
         End If
 
+        ' The stock total is reset before refilling, so an entry that skips the condition
+        ' below leaves 0. When u_fasl is set, the sum covers only the current year; either
+        ' way it is limited to the current branch.
+        chk_raseed_ent.Text = 0
+        If p_rassed = False Or ent_p_cost = "3" Then
+
+            If u_fasl = True Then
+
+                ' "#.00" formats zero as ".00", which Val reads back as 0.
+                chk_raseed_ent.Text = Val(Dsum("raseed", "f_in_2", "k_code='" & SqlLiteral(k_n_nom0_ent.Text) & "' and k_unit_name='" & SqlLiteral(k_unit_name0_ent.Text) & "' and yr ='" & curnt_year & "' and branch_id = '" & c_Branch_Id & "'")).ToString("#.00")
+
+            Else
+                chk_raseed_ent.Text = Val(Dsum("raseed", "f_in_2", "k_code='" & SqlLiteral(k_n_nom0_ent.Text) & "' and k_unit_name='" & SqlLiteral(k_unit_name0_ent.Text) & "' and branch_id = '" & c_Branch_Id & "'")).ToString("#.00")
+            End If
+        End If
         ' The stock check runs only when p_rassed is False or in weighted-average mode. Available
         ' stock is the recorded balance minus what earlier lines already hold for the same code
         ' and unit. For example, with a balance of 10 and 4 already entered, entering 7 is
@@ -166,19 +181,13 @@ Partial Public Class entag
                     x.Cells("sf_total_ent").Value = (CDbl(x.Cells("sf_count_ent").Value) * Val(x.Cells("sf_cost_ent").Value)).ToString("#.00")
                     x.Cells("sf_total_rel_ent").Value = x.Cells("sf_total_ent").Value
                 End If
-                ' The entry fields are cleared before the totals are re-summed. TotalAmount_ent is
-                ' then read below to update dg and TotalAmount.
+                ' The entry fields are cleared before the totals are re-summed; re_sum_gard_ent
+                ' puts the components' total on the product line (row 0 of dg).
                 cleartxt_ent()
                 re_sum_gard_ent()
 
                 kind_in.Close()
                 dg_ent.ClearSelection()
-                ' Row 0 of dg carries the whole entry. Its cost is the entry total divided by its
-                ' added quantity, for example 300 over 20 gives 15. The division is on Doubles, so
-                ' an added value of 0 yields Infinity or NaN, not an exception.
-                dg.Rows("0").Cells.Item("sf_cost").Value = TotalAmount_ent.Text / dg.Rows("0").Cells.Item("added").Value
-                dg.Rows("0").Cells.Item("sf_total").Value = TotalAmount_ent.Text
-                TotalAmount.Text = TotalAmount_ent.Text
 
             Case "edit"
                 Dim _r As Integer = checkGrid(tot0_ent.Text, dg_ent, 11)
@@ -228,9 +237,6 @@ Partial Public Class entag
                 re_sum_gard_ent()
                 kind_in.Close()
                 dg_ent.ClearSelection()
-                dg.Rows("0").Cells.Item("sf_cost").Value = TotalAmount_ent.Text / dg.Rows("0").Cells.Item("added").Value
-                dg.Rows("0").Cells.Item("sf_total").Value = TotalAmount_ent.Text
-                TotalAmount.Text = TotalAmount_ent.Text
         End Select
     End Sub
 

@@ -259,7 +259,7 @@ Partial Class entag
                     row.Cells("sf_total").Value = (Val(row.Cells("Added").Value) * sale_p.Text + CDbl(row.Cells("sf_total").Value)).ToString("#.00")
                 End If
                 Call cleartxt()
-                re_sum_gard()
+                re_sum_gard_ent()
                 kind_in.Close()
                 dg.ClearSelection()
             Case "edit"
@@ -305,7 +305,7 @@ Partial Class entag
                     row.Cells("sf_total").Value = (Val(row.Cells("Added").Value) * sale_p.Text + CDbl(row.Cells("sf_total").Value)).ToString("#.00")
                 End If
                 Call cleartxt()
-                re_sum_gard()
+                re_sum_gard_ent()
                 kind_in.Close()
                 dg.ClearSelection()
 

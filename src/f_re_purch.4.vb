@@ -50,6 +50,10 @@ Partial Public Class f_re_purch
                     dg.SelectedRows(0).Cells("sf_sale").Value = .sf_sale.Text
                     dg.SelectedRows(0).Cells("sf_b_total").Value = .sf_b_total.Text
                     dg.SelectedRows(0).Cells("sf_tax").Value = .sf_tax.Text
+                    dg.SelectedRows(0).Cells("sf_a_total").Value = .sf_total.Text
+                    ' The row total includes tax: gross minus discount plus tax, e.g. 100 - 10 +
+                    ' 13.5 = 113.5.
+                    dg.SelectedRows(0).Cells("sf_total").Value = .sf_b_total.Text - .k_khasm0_c.Text + .sf_tax.Text
 
                     ' The cost method comes from u_p_cost; any value other than "1", "2" or "3"
                     ' leaves cost and profit untouched.
@@ -68,12 +72,10 @@ Partial Public Class f_re_purch
                             dg.SelectedRows(0).Cells("sf_cost").Value = Math.Round(NZ(DLookup("av", "purch_av", "sf_k_code= '" & SqlLiteral(dg.SelectedRows(0).Cells("sf_k_code").Value) & "' and sf_k_unit_name= '" & SqlLiteral(dg.SelectedRows(0).Cells("sf_k_unit_name").Value) & "'")), 2) * dg.SelectedRows(0).Cells("sf_count").Value
                             dg.SelectedRows(0).Cells("sf_reph").Value = dg.SelectedRows(0).Cells("sf_total").Value - dg.SelectedRows(0).Cells("sf_cost").Value
                     End Select
-                    ' The row total includes tax: gross minus discount plus tax, e.g. 100 - 10 +
-                    ' 13.5 = 113.5.
-                    dg.SelectedRows(0).Cells("sf_total").Value = .sf_b_total.Text - .k_khasm0_c.Text + .sf_tax.Text
                     fs_total.Text = gerTotal(dg, 7) - Val(gerTotal(dg, 9)).ToString("#.00")
                     TotalAmount.Text = CDbl(gerTotal(dg, 12)) - NZ(fs_khasm_c.Text)
                     fs_safi.Text = TotalAmount.Text
+                    fs_safi_a.Text = TotalAmount.Text
                     unit_count.Text = CDbl(gerTotal(dg, 5))
                     f_tax.Text = CDbl(gerTotal(dg, 11))
                     ' A cash return marks the whole net as paid, leaving a balance of zero. A

@@ -100,6 +100,13 @@ Partial Public Class f_sale
             msgbox_f0("لا يمكن حفظ فاتورة لا تحتوي على أصناف")
             Exit Sub
         End If
+        ' A new cash sale is paid in full, as F12 presets it.
+        If hala.Text = "new" And u_cash Then
+            fs_madfo.Text = fs_safi_a.Text
+            cash.Text = fs_safi_a.Text
+            fs_baki.Text = 0
+            pcash.Text = fs_safi_a.Text
+        End If
         sav()
         lok_b()
         hala.Text = "view"

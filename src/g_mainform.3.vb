@@ -208,7 +208,7 @@ Partial Public Class g_mainform
     Sub new_kinds()
         ' Rows left from the previously shown item are cleared before the form switches to the
         ' "new" state.
-        kinds.dg1.Rows.Clear()
+        kinds.dg1.DataSource = Nothing
         kinds.hala.Text = "new"
         kinds.hala2.Text = "صنف جديد"
         kinds.Show()

@@ -334,7 +334,7 @@ Partial Public Class gard
                 Dim OleDBad_sub_gard As New SqlDataAdapter(GlobalVariables.SQLstr_sub_gard, Conn)
                 Dim cb As New SqlCommandBuilder(OleDBad_sub_gard)
                 ' Commits any cell still being edited so that HasChanges sees it.
-                BindingContext(DSet2, "sub_gard").EndCurrentEdit()
+                If DSet2.Tables.Contains("sub_gard") Then BindingContext(DSet2, "sub_gard").EndCurrentEdit()
                 If DSet2.HasChanges Then
                     DSnew_GLOBAL_Temp = DSet2.GetChanges
                     ' Sub-lines are written in three passes: modified rows, then added rows, then
@@ -379,6 +379,7 @@ Partial Public Class gard
 
         Else
             sav()
+            If dg.RowCount = 0 Then Exit Sub
             lok_b()
             ' After the first save the form switches to edit mode, so the next save updates this
             ' sheet rather than inserting a new one.

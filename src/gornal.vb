@@ -84,6 +84,9 @@ Public Class gornal
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         dg.EndEdit()
+        For Each r As DataRow In sub_t.Select("ac_name IS NULL OR ac_name = ''")
+            r.Delete()
+        Next
         sum_all()
         Dim tt = CType(totals.Tag, Double())
         If tt(0) = 0 Or Math.Round(tt(0) - tt(1), 2) <> 0 Then

@@ -126,7 +126,6 @@ Partial Class list_f
         'dg
         '
         Me.dg.AllowUserToAddRows = False
-        Me.dg.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dg.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dg.Name = "dg"
         '

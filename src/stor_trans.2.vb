@@ -283,7 +283,7 @@ My.Settings.user_in
 
                 ' Commits any edit still open in the bound grid row into DSet2. Without this, the
                 ' last typed change would not count in HasChanges.
-                Me.BindingContext(DSet2, "sub_stor_trans").EndCurrentEdit()
+                If DSet2.Tables.Contains("sub_stor_trans") Then Me.BindingContext(DSet2, "sub_stor_trans").EndCurrentEdit()
                 If DSet2.HasChanges Then
                     dsChanges = DSet2.GetChanges
                     ' This code handles modified records in the DataSet      

@@ -233,8 +233,6 @@ Partial Public Class stor_trans
         Dim Binding5 As New DevExpress.XtraReports.UI.XRBinding("Text", SetReportDs, "sub_stor_trans.sf_total")
         xtraReport.sf_total.DataBindings.Add(Binding5)
 
-        Dim Binding6 As New DevExpress.XtraReports.UI.XRBinding("Text", SetReportDs, "sub_stor_trans.sf_raseed")
-        xtraReport.t_sf_count.DataBindings.Add(Binding6)
         Dim Binding7 As New DevExpress.XtraReports.UI.XRBinding("Text", SetReportDs, "sub_stor_trans.sf_count")
         xtraReport.t_sf_count.DataBindings.Add(Binding7)
         Dim Binding8 As New DevExpress.XtraReports.UI.XRBinding("Text", SetReportDs, "sub_stor_trans.sf_total")

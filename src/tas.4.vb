@@ -206,7 +206,7 @@ Partial Public Class tas
                 Dim builder As New SqlCommandBuilder(dataAdapter) 'are the SQL statements we need
                 ' Ends any pending grid edit so that HasChanges also sees the row still being
                 ' edited.
-                Me.BindingContext(DSet2, "sub_tas").EndCurrentEdit() '(BindingContex needed since data is bound to myDataGridView)
+                If DSet2.Tables.Contains("sub_tas") Then Me.BindingContext(DSet2, "sub_tas").EndCurrentEdit() '(BindingContex needed since data is bound to myDataGridView)
                 If DSet2.HasChanges() Then
                     DSet = DSet2.GetChanges()
                     ' Changes are sent in this order: modified rows, then added rows, then deleted
