@@ -12,8 +12,9 @@ Public Module Mod2
         msgbox_3.ShowDialog()
     End Sub
 
-    Public Function DLookup(ByVal field As String, ByVal table As String, ByVal criteria As String) As Object
-        Return FirstValue("SELECT TOP 1 " & field & " FROM " & table & " WHERE " & criteria)
+    ''' <summary>criteria may name values @p0, @p1, ... passed after it.</summary>
+    Public Function DLookup(ByVal field As String, ByVal table As String, ByVal criteria As String, ByVal ParamArray values() As Object) As Object
+        Return FirstValue("SELECT TOP 1 " & field & " FROM " & table & " WHERE " & criteria, values)
     End Function
 
     ''' <summary>Nothing, DBNull and empty text give 0; anything else comes back as it is.</summary>

@@ -53,12 +53,12 @@ Partial Public Class g_mainform
     End Sub
 
     ''' <summary>The sales or purchases list for the current year.</summary>
-    Private Sub year_list(ByVal f As Object)
+    Private Sub year_list(ByVal f As Form)
         f.MdiParent = Me
         f.Show()
-        f.reng.Text = "العام الحالي"
-        f.date_from.Text = "01/01/" & curnt_year
-        f.date_to.Text = "31/12/" & curnt_year
+        f.Controls.Find("reng", True)(0).Text = "العام الحالي"
+        f.Controls.Find("date_from", True)(0).Text = "01/01/" & curnt_year
+        f.Controls.Find("date_to", True)(0).Text = "31/12/" & curnt_year
     End Sub
 
     Private Sub open_site()

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Partial Public Class gard
     Inherits System.Windows.Forms.Form
 
@@ -46,10 +45,10 @@ Partial Public Class gard
         Dim c As Integer = checkGrid(tot0.Text, dg, 11)
         If repet = False Then c = -1
         If c = -1 Then
-            Dim cmd As New SqlCommand("SELECT wasf, model FROM kinds WHERE k_code = @k_code", Conn)
+            Dim cmd As New SqlClient.SqlCommand("SELECT wasf, model FROM kinds WHERE k_code = @k_code", Conn)
             cmd.Parameters.AddWithValue("@k_code", k_n_nom0.Text)
             Dim t As New DataTable
-            Dim da As New SqlDataAdapter(cmd)
+            Dim da As New SqlClient.SqlDataAdapter(cmd)
             da.Fill(t)
             Dim v As New Dictionary(Of String, Object) From {{"sf_k_code", k_n_nom0.Text}, {"sf_k_name", k_name0.Text},
                 {"sf_k_unit_name", k_unit_name0.Text}, {"sf_raseed", Val(s_raseed.Text)}, {"sf_count", Val(countt.Text)},

@@ -10,9 +10,12 @@ Public Module mod_main
         Return cipher.Trim()
     End Function
 
-    ''' <summary>Runs a query on a connection of its own (callers hold Conn open) and gives the first value, DBNull.Value when no row.</summary>
-    Friend Function FirstValue(ByVal sql As String) As Object
+    ''' <summary>Runs a query on a connection of its own (callers hold Conn open) and gives the first value, DBNull.Value when no row; values go in as @p0, @p1, ...</summary>
+    Friend Function FirstValue(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Using cn As New SqlConnection(Conn.ConnectionString), cmd As New SqlCommand(sql, cn)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
             cn.Open()
             Dim v As Object = cmd.ExecuteScalar()
             If v Is Nothing Then Return DBNull.Value
@@ -24,12 +27,12 @@ Public Module mod_main
         Return FirstValue("SELECT TOP 1 " & field & " FROM " & table)
     End Function
 
-    Public Function DLast(ByVal orderField As String, ByVal valueField As String, ByVal table As String, ByVal criteria As String) As Object
-        Return FirstValue("SELECT TOP 1 " & valueField & " FROM " & table & " WHERE " & criteria & " ORDER BY " & orderField & " DESC")
+    Public Function DLast(ByVal orderField As String, ByVal valueField As String, ByVal table As String, ByVal criteria As String, ByVal ParamArray values() As Object) As Object
+        Return FirstValue("SELECT TOP 1 " & valueField & " FROM " & table & " WHERE " & criteria & " ORDER BY " & orderField & " DESC", values)
     End Function
 
-    Public Function Dsum(ByVal field As String, ByVal table As String, ByVal criteria As String) As Double
-        Dim v As Object = FirstValue("SELECT SUM(" & field & ") FROM " & table & " WHERE " & criteria)
+    Public Function Dsum(ByVal field As String, ByVal table As String, ByVal criteria As String, ByVal ParamArray values() As Object) As Double
+        Dim v As Object = FirstValue("SELECT SUM(" & field & ") FROM " & table & " WHERE " & criteria, values)
         If IsDBNull(v) Then Return 0
         Return CDbl(v)
     End Function

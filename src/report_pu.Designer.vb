@@ -275,42 +275,49 @@ Partial Public Class report_pu
         '
         Me.t_fs_total.LocationFloat = New DevExpress.Utils.PointFloat(1784.0!, 80.0!)
         Me.t_fs_total.Name = "t_fs_total"
+        Me.t_fs_total.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_fs_total.SizeF = New System.Drawing.SizeF(254.0!, 60.0!)
         '
         't_fs_khasm_c
         '
         Me.t_fs_khasm_c.LocationFloat = New DevExpress.Utils.PointFloat(1530.0!, 80.0!)
         Me.t_fs_khasm_c.Name = "t_fs_khasm_c"
+        Me.t_fs_khasm_c.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_fs_khasm_c.SizeF = New System.Drawing.SizeF(254.0!, 60.0!)
         '
         't_fs_safi
         '
         Me.t_fs_safi.LocationFloat = New DevExpress.Utils.PointFloat(1276.0!, 80.0!)
         Me.t_fs_safi.Name = "t_fs_safi"
+        Me.t_fs_safi.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_fs_safi.SizeF = New System.Drawing.SizeF(254.0!, 60.0!)
         '
         't_f_tax
         '
         Me.t_f_tax.LocationFloat = New DevExpress.Utils.PointFloat(1022.0!, 80.0!)
         Me.t_f_tax.Name = "t_f_tax"
+        Me.t_f_tax.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_f_tax.SizeF = New System.Drawing.SizeF(254.0!, 60.0!)
         '
         't_fs_safi_a
         '
         Me.t_fs_safi_a.LocationFloat = New DevExpress.Utils.PointFloat(768.0!, 80.0!)
         Me.t_fs_safi_a.Name = "t_fs_safi_a"
+        Me.t_fs_safi_a.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_fs_safi_a.SizeF = New System.Drawing.SizeF(254.0!, 60.0!)
         '
         't_fs_madfo
         '
         Me.t_fs_madfo.LocationFloat = New DevExpress.Utils.PointFloat(514.0!, 80.0!)
         Me.t_fs_madfo.Name = "t_fs_madfo"
+        Me.t_fs_madfo.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_fs_madfo.SizeF = New System.Drawing.SizeF(254.0!, 60.0!)
         '
         't_fs_baki
         '
         Me.t_fs_baki.LocationFloat = New DevExpress.Utils.PointFloat(260.0!, 80.0!)
         Me.t_fs_baki.Name = "t_fs_baki"
+        Me.t_fs_baki.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_fs_baki.SizeF = New System.Drawing.SizeF(254.0!, 60.0!)
         '
         'report_pu

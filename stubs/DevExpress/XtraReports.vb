@@ -84,9 +84,11 @@ Namespace DevExpress.XtraReports.UI
     End Enum
     Public Enum SummaryFunc
         RecordNumber = 1
+        Sum = 2
     End Enum
     Public Enum SummaryRunning
         Group = 1
+        Report = 2
     End Enum
 
     Public Class StylePriority
@@ -122,6 +124,16 @@ Namespace DevExpress.XtraReports.UI
             Dim r = If(t Is reportTable, row, 0)
             If r >= t.Rows.Count OrElse IsDBNull(t.Rows(r)(col)) Then Return ""
             Return If(String.IsNullOrEmpty(FormatString), Convert.ToString(t.Rows(r)(col)), String.Format(FormatString, t.Rows(r)(col)))
+        End Function
+
+        ' The column's sum over the report's rows (a Sum summary).
+        Friend Function Total(report As XtraReport) As String
+            Dim t = report.ReportTable(), col = DataMember.Substring(DataMember.LastIndexOf("."c) + 1), s As Double = 0
+            If t Is Nothing OrElse Not t.Columns.Contains(col) Then Return ""
+            For Each r As DataRow In t.Rows
+                If Not IsDBNull(r(col)) Then s += Val(r(col).ToString())
+            Next
+            Return If(String.IsNullOrEmpty(FormatString), s.ToString(), String.Format(FormatString, s))
         End Function
     End Class
     Public Class XRBindingCollection
@@ -179,6 +191,8 @@ Namespace DevExpress.XtraReports.UI
         Public Property Summary As XRSummary
         Friend Overrides Function DisplayText(report As XtraReport, row As Integer) As String
             If Summary IsNot Nothing AndAlso Summary.Func = SummaryFunc.RecordNumber Then Return (row + 1).ToString()
+            Dim b = DataBindings.Find(Function(x) x.PropertyName = "Text")
+            If Summary IsNot Nothing AndAlso Summary.Func = SummaryFunc.Sum AndAlso b IsNot Nothing Then Return b.Total(report)
             Return MyBase.DisplayText(report, row)
         End Function
     End Class
