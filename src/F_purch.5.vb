@@ -19,6 +19,7 @@ Partial Public Class f_purch
             Dim DS As New DataSet
             ' The adapter opens and closes Conn itself if it is closed on entry.
             Dim DA As New SqlDataAdapter(SQLstr_f_purch, Conn)
+            DA.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             DS.Clear()
             DA.Fill(DS, "f_slae")
             oto.DataBindings.Add("Text", DS, "f_slae.oto")
@@ -71,6 +72,7 @@ Partial Public Class f_purch
             ' Conn must be closed here, because Open throws if the connection is already open.
             Conn.Open()
             Dim DA2 As New SqlDataAdapter(SQLstr_sub_purch, Conn)
+            DA2.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             ' Fill adds to any rows already held in DSet2's sub_purch table.
             DA2.Fill(DSet2, "sub_purch")
             Conn.Close()

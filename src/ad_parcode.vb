@@ -18,7 +18,8 @@ Public Class ad_parcode
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        n_units.k_unit_barcode.Text = all_P.Text.Trim
+        ' The item card opens n_units as New: the list goes to the one shown.
+        CType(If(kind_in.shown_form("n_units"), n_units), n_units).k_unit_barcode.Text = all_P.Text.Trim
         Me.Close()
     End Sub
 End Class

@@ -140,14 +140,14 @@ Partial Public Class all_f_purch
                 Exit Sub
             End If
         End If
-        Dim oto_q As String = oto00.Text.Replace("'", "''"), ky_q As String = id_ky0.Text.Replace("'", "''")
         If returns() Then
             If Application.OpenForms.OfType(Of f_re_purch).Any Then
                 msgbox_f0(" مفتوح مسبقا  ... يرجى الإغلاق قبل الاستمرار")
                 Exit Sub
             End If
-            SQLstr_f_re_purch = "SELECT * FROM f_re_purch WHERE oto='" & oto_q & "'"
-            SQLstr_sub_re_purch = "SELECT * FROM sub_re_purch WHERE id_ky='" & ky_q & "'"
+            SQLstr_f_re_purch = "SELECT * FROM f_re_purch WHERE id_ky = @id_ky"
+            SQLstr_sub_re_purch = "SELECT * FROM sub_re_purch WHERE id_ky = @id_ky"
+            f_re_purch.id_ky.Text = id_ky0.Text
             f_re_purch.hala.Text = If(edit, "edit", "view")
             f_re_purch.hala2.Text = If(edit, "تعديل", "عرض")
             f_re_purch.MdiParent = g_mainform
@@ -159,8 +159,9 @@ Partial Public Class all_f_purch
                 msgbox_f0(" مفتوح مسبقا  ... يرجى الإغلاق قبل الاستمرار")
                 Exit Sub
             End If
-            SQLstr_f_purch = "SELECT * FROM f_purch WHERE oto='" & oto_q & "'"
-            SQLstr_sub_purch = "SELECT * FROM sub_purch WHERE id_ky='" & ky_q & "'"
+            SQLstr_f_purch = "SELECT * FROM f_purch WHERE id_ky = @id_ky"
+            SQLstr_sub_purch = "SELECT * FROM sub_purch WHERE id_ky = @id_ky"
+            f_purch.id_ky.Text = id_ky0.Text
             f_purch.hala.Text = If(edit, "edit", "view")
             f_purch.hala2.Text = If(edit, "تعديل", "عرض")
             f_purch.MdiParent = g_mainform

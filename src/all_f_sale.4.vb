@@ -11,7 +11,7 @@ Partial Public Class all_f_sale
             fs_code0.Text = ListView1.SelectedItems(0).SubItems(4).Text
             id_ky0.Text = ListView1.SelectedItems(0).SubItems(20).Text
             lok0.Text = ListView1.SelectedItems(0).SubItems(21).Text
-            ac_code_am.Text = DLookup("ac_code", "acounts", "ac_name='" & Replace(ListView1.SelectedItems(0).SubItems(6).Text, "'", "''") & "'")
+            ac_code_am.Text = DLookup("ac_code", "acounts", "ac_name=@p0", ListView1.SelectedItems(0).SubItems(6).Text)
             Select Case g_kind0.EditValue
                 Case "فواتير البيع"
                     fil_sf_sale()
@@ -51,16 +51,19 @@ Partial Public Class all_f_sale
         Dim oto_q As String = oto00.Text.Replace("'", "''"), ky_q As String = id_ky0.Text.Replace("'", "''")
         Select Case g_kind0.EditValue
             Case "فواتير البيع"
-                SQLstr_f_sale = "SELECT * FROM f_sale WHERE oto='" & oto_q & "'"
-                SQLstr_sf_sale = "SELECT * FROM sf_sale WHERE id_ky='" & ky_q & "'"
                 If mode = "view" Then
+                    SQLstr_f_sale = "SELECT * FROM f_sale WHERE id_ky = @id_ky"
+                    SQLstr_sf_sale = "SELECT * FROM sf_sale WHERE id_ky = @id_ky"
                     If Application.OpenForms.OfType(Of res).Any Then res.Close()
+                    res.id_ky.Text = id_ky0.Text
                     res.MdiParent = g_mainform
                     res.Show()
                     res.t_Open_f_sale()
                     res.lok_b()
                     Exit Sub
                 End If
+                SQLstr_f_sale = "SELECT * FROM f_sale WHERE oto='" & oto_q & "'"
+                SQLstr_sf_sale = "SELECT * FROM sf_sale WHERE id_ky='" & ky_q & "'"
                 Dim child As New f_sale
                 child.hala.Text = If(edit, "edit", "view")
                 child.hala2.Text = If(edit, "تعديل", "عرض")

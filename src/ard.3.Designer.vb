@@ -1,7 +1,8 @@
 Partial Class ard
     Inherits System.Windows.Forms.Form
 
-    'The layout of f_sale (same controls and types) without the controls ard does not have, plus hagz.
+    'The layout of f_sale (same controls and types) without the controls ard does not have, plus hagz;
+    'the image lists stay empty (no resources), so no control is tied to them.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -212,7 +213,6 @@ Partial Class ard
         '
         Me.ChkB1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ChkB1.ImageIndex = 1
-        Me.ChkB1.ImageList = Me.ImageList1
         Me.ChkB1.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleLeft
         Me.ChkB1.Location = New System.Drawing.Point(714, 94)
         Me.ChkB1.Name = "ChkB1"
@@ -513,7 +513,6 @@ Partial Class ard
         Me.Button9.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button9.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button9.ImageKey = "icons8-Receive Cash-64.png"
-        Me.Button9.ImageList = Me.ImageList1
         Me.Button9.Location = New System.Drawing.Point(55, 2)
         Me.Button9.Margin = New System.Windows.Forms.Padding(0)
         Me.Button9.Name = "Button9"
@@ -544,7 +543,6 @@ Partial Class ard
         Me.Button7.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button7.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button7.ImageKey = "gear.png"
-        Me.Button7.ImageList = Me.ImageList1
         Me.Button7.Location = New System.Drawing.Point(7, 2)
         Me.Button7.Margin = New System.Windows.Forms.Padding(0)
         Me.Button7.Name = "Button7"
@@ -655,7 +653,6 @@ Partial Class ard
         Me.Button10.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button10.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button10.ImageKey = "Shutdown-482.png"
-        Me.Button10.ImageList = Me.ImageList1
         Me.Button10.Location = New System.Drawing.Point(12, 47)
         Me.Button10.Margin = New System.Windows.Forms.Padding(0)
         Me.Button10.Name = "Button10"
@@ -677,7 +674,6 @@ Partial Class ard
         Me.Button6.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button6.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button6.ImageKey = "add2.png"
-        Me.Button6.ImageList = Me.ImageList1
         Me.Button6.Location = New System.Drawing.Point(901, 47)
         Me.Button6.Margin = New System.Windows.Forms.Padding(0)
         Me.Button6.Name = "Button6"
@@ -699,7 +695,6 @@ Partial Class ard
         Me.Button5.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button5.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button5.ImageKey = "printer.png"
-        Me.Button5.ImageList = Me.ImageList1
         Me.Button5.Location = New System.Drawing.Point(1022, 47)
         Me.Button5.Margin = New System.Windows.Forms.Padding(0)
         Me.Button5.Name = "Button5"
@@ -720,7 +715,6 @@ Partial Class ard
         Me.Button4.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button4.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button4.ImageKey = "tick.png"
-        Me.Button4.ImageList = Me.ImageList1
         Me.Button4.Location = New System.Drawing.Point(1143, 47)
         Me.Button4.Margin = New System.Windows.Forms.Padding(0)
         Me.Button4.Name = "Button4"
@@ -824,7 +818,6 @@ Partial Class ard
         Me.Button11.FlatAppearance.BorderSize = 0
         Me.Button11.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button11.ImageKey = "bullet_arrow_right.png"
-        Me.Button11.ImageList = Me.ImageList1
         Me.Button11.Location = New System.Drawing.Point(784, 40)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(32, 24)
@@ -906,7 +899,6 @@ Partial Class ard
         '
         Me.But7.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.But7.ImageIndex = 17
-        Me.But7.ImageList = Me.ImageList1
         Me.But7.Location = New System.Drawing.Point(767, 94)
         Me.But7.Name = "But7"
         Me.But7.Size = New System.Drawing.Size(42, 43)
@@ -1036,7 +1028,6 @@ Partial Class ard
         Me.Button8.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button8.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button8.ImageKey = "icons8-Cash in Hand-50.png"
-        Me.Button8.ImageList = Me.ImageList1
         Me.Button8.Location = New System.Drawing.Point(11, 6)
         Me.Button8.Margin = New System.Windows.Forms.Padding(0)
         Me.Button8.Name = "Button8"
@@ -1580,7 +1571,6 @@ Partial Class ard
         Me.Button2.FlatAppearance.BorderSize = 0
         Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button2.ImageKey = "bullet_arrow_right.png"
-        Me.Button2.ImageList = Me.ImageList1
         Me.Button2.Location = New System.Drawing.Point(784, 11)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(32, 24)
@@ -1642,7 +1632,6 @@ Partial Class ard
         Me.Button1.BackColor = System.Drawing.SystemColors.Control
         Me.Button1.FlatAppearance.BorderSize = 0
         Me.Button1.ImageKey = "arrow_turn_right.png"
-        Me.Button1.ImageList = Me.ImageList1
         Me.Button1.Location = New System.Drawing.Point(415, 94)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(66, 43)

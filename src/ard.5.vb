@@ -50,6 +50,7 @@ Partial Public Class ard
                 dg.SelectedRows(0).Cells("sf_sale").Value = edit_count.sf_sale.Text
                 dg.SelectedRows(0).Cells("sf_b_total").Value = edit_count.sf_b_total.Text
                 dg.SelectedRows(0).Cells("sf_tax").Value = edit_count.sf_tax.Text
+                dg.SelectedRows(0).Cells("sf_a_total").Value = edit_count.sf_total.Text
                 ' The cost basis depends on u_p_cost: "1" uses the f_in unit price, "2" takes the
                 ' DLast of sub_purch keyed on oto, and "3" uses the purch_av average rounded to 2
                 ' places (4.567 becomes 4.57). Each is multiplied by the count. Any other value
@@ -58,13 +59,13 @@ Partial Public Class ard
 
                     Case "1"
                         dg.SelectedRows(0).Cells("sf_cost").Value = NZ(DLookup("k_uint_puy", "f_in", "k_code='" & sql_text(dg.SelectedRows(0).Cells("sf_k_code").Value) & "' and k_unit_name ='" & sql_text(dg.SelectedRows(0).Cells("sf_k_unit_name").Value) & "'")) * dg.SelectedRows(0).Cells("sf_count").Value
-                        dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
+                        dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_a_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
                     Case "2"
                         dg.SelectedRows(0).Cells("sf_cost").Value = NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code='" & sql_text(dg.SelectedRows(0).Cells("sf_k_code").Value) & "' and sf_k_unit_name='" & sql_text(dg.SelectedRows(0).Cells("sf_k_unit_name").Value) & "'")) * dg.SelectedRows(0).Cells("sf_count").Value
-                        dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
+                        dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_a_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
                     Case "3"
                         dg.SelectedRows(0).Cells("sf_cost").Value = Math.Round(NZ(DLookup("av", "purch_av", "sf_k_code= '" & sql_text(dg.SelectedRows(0).Cells("sf_k_code").Value) & "' and sf_k_unit_name= '" & sql_text(dg.SelectedRows(0).Cells("sf_k_unit_name").Value) & "'")), 2) * dg.SelectedRows(0).Cells("sf_count").Value
-                        dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
+                        dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_a_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
                 End Select
                 ' Line total is before-discount total minus discount plus tax. The example gives
                 ' 30 - 1.5 + 3.99 = 32.49.
@@ -88,6 +89,7 @@ Partial Public Class ard
                 ElseIf fs_pmethod.EditValue = "آجل" Then
                     fs_baki.Text = (NZ(fs_safi.Text) - NZ(fs_madfo.Text))
                 End If
+                sum_all_invoice()
                 edit_count.n_count.Text = ""
             End If
         Else

@@ -71,7 +71,7 @@ Partial Public Class f_purch
                 sale_p.Text = 0
                 k_khasm0.Text = 0
                 k_tax.Checked = True
-                k_tax_valu.Text = 0
+                k_tax_valu.Text = DLookup("k_tax_valu", "f_in", "k_code=@p0", k_n_nom0.Text)
                 k_khasm0_c.Text = 0
                 tot0.Text = k_n_nom0.Text & "-" & k_unit_name0.Text
 
@@ -106,7 +106,7 @@ Partial Public Class f_purch
         If GlobalVariables.tax_ok0 = True Then
             If ac_tax.Checked = False Then
                 If k_tax.Checked = True Then
-                    pu_tax.Text = Math.Round((CountT.Text * sale_p.Text - pu_k.Text) * k_tax_valu.Text / 100, 2, MidpointRounding.AwayFromZero)
+                    pu_tax.Text = Math.Round((CountT.Text * (sale_p.Text - pu_k.Text)) * k_tax_valu.Text / 100, 2, MidpointRounding.AwayFromZero)
                 Else
                     pu_tax.Text = 0
                 End If
@@ -233,7 +233,7 @@ Partial Public Class f_purch
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
 
         If dg.SelectedRows.Count > 0 Then
-            dg.Rows.Remove(dg.SelectedRows(0))
+            If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
             resun_count()
             dg.ClearSelection()
         Else

@@ -54,7 +54,7 @@ Partial Public Class f_purch
                 scom.Parameters.Add("@pcash", SqlDbType.Decimal).Value = pcash.Text
                 scom.Parameters.Add("@back", SqlDbType.Decimal).Value = back.Text
                 scom.Parameters.Add("@f_hala", SqlDbType.NVarChar).Value = f_hala.Text
-                scom.Parameters.Add("@box_code", SqlDbType.NVarChar).Value = DLookup("ac_code", "acounts", "ac_name='" & box_name.Text.Replace("'", "''") & "' and ac_kind='صندوق'") & ""
+                scom.Parameters.Add("@box_code", SqlDbType.NVarChar).Value = DLookup("ac_code", "acounts", "ac_name=@p0 and ac_kind='صندوق'", box_name.Text) & ""
                 scom.Parameters.Add("@net_code", SqlDbType.NVarChar).Value = p_net_code & ""
                 scom.Parameters.Add("@resale_code", SqlDbType.NVarChar).Value = ac_code0.Text
                 scom.Parameters.Add("@tax_code", SqlDbType.NVarChar).Value = p_tax_code & ""
@@ -113,7 +113,7 @@ Partial Public Class f_purch
                 cmd.Parameters.AddWithValue("@f_tax", Val(f_tax.Text))
                 cmd.Parameters.AddWithValue("@user_mod", My.Settings.user_in & "")
                 cmd.Parameters.Add("@date_mod", SqlDbType.DateTime).Value = DateTime.Now
-                cmd.Parameters.AddWithValue("@box_code", DLookup("ac_code", "acounts", "ac_name='" & box_name.Text.Replace("'", "''") & "' and ac_kind='صندوق'") & "")
+                cmd.Parameters.AddWithValue("@box_code", DLookup("ac_code", "acounts", "ac_name=@p0 and ac_kind='صندوق'", box_name.Text) & "")
                 cmd.Parameters.AddWithValue("@net_code", p_net_code & "")
                 cmd.Parameters.AddWithValue("@resale_code", ac_code0.Text)
                 cmd.Parameters.AddWithValue("@tax_code", p_tax_code & "")
@@ -134,6 +134,7 @@ Partial Public Class f_purch
                 Dim MyDs As New DataSet
                 Dim myds_changes As New DataSet
                 Dim adapter_sub_purch As New SqlDataAdapter(SQLstr_sub_purch, Conn)
+                adapter_sub_purch.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
                 Dim cb As New SqlCommandBuilder(adapter_sub_purch)
                 Me.BindingContext(DSet2, "sub_purch").EndCurrentEdit()
                 If DSet2.HasChanges = True Then

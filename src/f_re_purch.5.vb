@@ -6,6 +6,7 @@ Partial Public Class f_re_purch
         Try
             Dim DSet2 As New DataSet
             Dim DAdap2 As New SqlDataAdapter(SQLstr_f_re_purch, Conn)
+            DAdap2.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             DSet2.Clear()
             ' Conn has not been opened here, so Fill opens and closes it itself. Every binding
             ' below names the table "f_slae", so that name must match this Fill.
@@ -66,6 +67,7 @@ Partial Public Class f_re_purch
             ' Conn is opened explicitly, so Fill leaves it open and the Close below is needed.
             Conn.Open()
             Dim daf_re_purch2 As New SqlDataAdapter(SQLstr_sub_re_purch, Conn)
+            daf_re_purch2.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             daf_re_purch2.Fill(DSet2, "sub_re_purch")
             Conn.Close()
             ' With AutoGenerateColumns off, only the designer's columns appear, and each index

@@ -37,20 +37,20 @@ Partial Public Class f_re_purch
         Dim a_total As Double = Val(countt.Text) * Val(sale_p.Text) - Val(k_khasm0_c.Text)
         Dim tax As Double = 0
         If tax_ok0 = True And ac_tax.Checked = False And k_tax.Checked = True Then tax = Math.Round(a_total * Val(k_tax_valu.Text) / 100, 2)
-        Dim crit As String = "k_code='" & SqlLiteral(k_n_nom0.Text) & "' and k_unit_name ='" & SqlLiteral(k_unit_name0.Text) & "'"
+        Dim k As String = k_n_nom0.Text, u As String = k_unit_name0.Text
         Dim cost As Double = 0
         Select Case u_p_cost
             Case "1"
-                cost = NZ(DLookup("k_uint_puy", "f_in", crit))
+                cost = NZ(DLookup("k_uint_puy", "f_in", "k_code=@p0 and k_unit_name=@p1", k, u))
             Case "2"
-                cost = NZ(DLast("oto", "sf_cost", "sub_purch", "sf_" & crit.Replace(" and k_unit_name", " and sf_k_unit_name")))
+                cost = NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code=@p0 and sf_k_unit_name=@p1", k, u))
             Case "3"
-                cost = Math.Round(NZ(DLookup("av", "purch_av", "sf_" & crit.Replace(" and k_unit_name", " and sf_k_unit_name"))), 2)
+                cost = Math.Round(NZ(DLookup("av", "purch_av", "sf_k_code=@p0 and sf_k_unit_name=@p1", k, u)), 2)
         End Select
         cost = cost * Val(countt.Text)
         Dim names() As String = {"sf_k_code", "sf_k_name", "sf_k_unit_name", "sf_raseed", "sf_count", "sf_sale", "sf_b_total", "sf_khasm_p", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total", "sf_cost", "sf_reph", "serials", "shohna", "tot", "fs_code1", "wasf", "model"}
         Dim vals() As Object = {k_n_nom0.Text, k_name0.Text, k_unit_name0.Text, 0, Val(countt.Text), Val(sale_p.Text), Val(countt.Text) * Val(sale_p.Text), Val(k_khasm0.Text), Val(k_khasm0_c.Text), a_total, tax, a_total + tax, cost, a_total - cost, "", "", tot0.Text, fs_code.Text,
-            NZ(DLookup("wasf", "kinds", "k_code='" & SqlLiteral(k_n_nom0.Text) & "'")), NZ(DLookup("model", "kinds", "k_code='" & SqlLiteral(k_n_nom0.Text) & "'"))}
+            NZ(DLookup("wasf", "kinds", "k_code=@p0", k)), NZ(DLookup("model", "kinds", "k_code=@p0", k))}
         Select Case hala.Text
             Case "new"
                 dg.Rows.Add()
@@ -101,8 +101,8 @@ Partial Public Class f_re_purch
             If String.IsNullOrEmpty(btuch1.Tag) Then
                 For i As Integer = 1 To 20
                     Dim b As Button = CType(Controls.Find("btuch" & i, True)(0), Button)
-                    b.Tag = NZ(DLookup("k_unit_barcode", "kinds_units", "touch='" & i & "'"))
-                    If b.Tag <> "0" Then b.Text = DLookup("k_name", "f_in", "k_unit_barcode='" & SqlLiteral(b.Tag) & "'")
+                    b.Tag = NZ(DLookup("k_unit_barcode", "kinds_units", "touch=@p0", CStr(i)))
+                    If b.Tag <> "0" Then b.Text = DLookup("k_name", "f_in", "k_unit_barcode=@p0", b.Tag)
                 Next
             End If
         Else
@@ -113,7 +113,7 @@ Partial Public Class f_re_purch
 
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         If dg.SelectedRows.Count > 0 Then
-            dg.Rows.Remove(dg.SelectedRows(0))
+            If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
             sum_all_invoice()
             dg.ClearSelection()
         Else
@@ -136,15 +136,15 @@ Partial Public Class f_re_purch
         ElseIf IsNumeric(k_n_nom.Text) And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
         ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
-            Dim crit As String = "k_unit_barcode like '%" & SqlLiteral(k_n_nom.Text) & "%'"
-            If NZ(DLookup("k_code", "f_in", crit)) <> 0 Then
-                k_n_nom0.Text = DLookup("k_code", "f_in", crit)
-                k_name0.Text = DLookup("k_name", "f_in", crit)
-                k_unit_name0.Text = DLookup("k_unit_name", "f_in", crit)
+            Dim crit As String = "k_unit_barcode like '%' + @p0 + '%'", b As String = k_n_nom.Text
+            If NZ(DLookup("k_code", "f_in", crit, b)) <> 0 Then
+                k_n_nom0.Text = DLookup("k_code", "f_in", crit, b)
+                k_name0.Text = DLookup("k_name", "f_in", crit, b)
+                k_unit_name0.Text = DLookup("k_unit_name", "f_in", crit, b)
                 sale_p.Text = 0
                 k_khasm0.Text = 0
                 k_tax.Checked = True
-                k_tax_valu.Text = 0
+                k_tax_valu.Text = DLookup("k_tax_valu", "f_in", "k_code=@p0", k_n_nom0.Text)
                 k_khasm0_c.Text = 0
                 tot0.Text = k_n_nom0.Text & "-" & k_unit_name0.Text
                 k_n_nom.Text = k_name0.Text

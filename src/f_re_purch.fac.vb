@@ -165,6 +165,7 @@ Partial Public Class f_re_purch
                 Dim MyDs As New DataSet
                 Dim myds_changes As New DataSet
                 Dim adapter_sub_re_sale As New SqlDataAdapter(GlobalVariables.SQLstr_sub_re_purch, Conn)
+                adapter_sub_re_sale.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
                 Dim cb As New SqlCommandBuilder(adapter_sub_re_sale)
                 ' Commits a cell edit still in progress, so HasChanges and GetChanges include it.
                 Me.BindingContext(DSet2, "sub_re_purch").EndCurrentEdit()

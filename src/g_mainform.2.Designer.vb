@@ -41,6 +41,7 @@ Partial Class g_mainform
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator
         Me.كشفحسابToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.كشفحساببالأصنافToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.رسائلالجوالToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.الفواتيرToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.فاتورةمبيعاتToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.مرتجعمبيعاتToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -292,7 +293,7 @@ Partial Class g_mainform
         '
         'ViewMenu
         '
-        Me.ViewMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.الحساباتToolStripMenuItem, Me.ToolStripSeparator7, Me.كشفحسابToolStripMenuItem, Me.كشفحساببالأصنافToolStripMenuItem})
+        Me.ViewMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.الحساباتToolStripMenuItem, Me.ToolStripSeparator7, Me.كشفحسابToolStripMenuItem, Me.كشفحساببالأصنافToolStripMenuItem, Me.رسائلالجوالToolStripMenuItem})
         Me.ViewMenu.Name = "ViewMenu"
         Me.ViewMenu.Size = New System.Drawing.Size(161, 20)
         Me.ViewMenu.Text = "الحسابات - العملاء - الموردين"
@@ -319,6 +320,12 @@ Partial Class g_mainform
         Me.كشفحساببالأصنافToolStripMenuItem.Name = "كشفحساببالأصنافToolStripMenuItem"
         Me.كشفحساببالأصنافToolStripMenuItem.Size = New System.Drawing.Size(254, 22)
         Me.كشفحساببالأصنافToolStripMenuItem.Text = "كشف حساب بالأصناف"
+        '
+        'رسائلالجوالToolStripMenuItem
+        '
+        Me.رسائلالجوالToolStripMenuItem.Name = "رسائلالجوالToolStripMenuItem"
+        Me.رسائلالجوالToolStripMenuItem.Size = New System.Drawing.Size(254, 22)
+        Me.رسائلالجوالToolStripMenuItem.Text = "رسائل الجوال"
         '
         'الفواتيرToolStripMenuItem
         '
@@ -811,4 +818,5 @@ Partial Class g_mainform
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents رسائلالجوالToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

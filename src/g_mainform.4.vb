@@ -69,6 +69,11 @@ Partial Public Class g_mainform
         End Try
     End Sub
 
+    Private Sub رسائلالجوالToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles رسائلالجوالToolStripMenuItem.Click
+        sendsms.MdiParent = Me
+        sendsms.Show()
+    End Sub
+
     Private Sub الخزينةToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles الخزينةToolStripMenuItem.Click
         If no_right(u_d01) Then Exit Sub
         kashf_h.MdiParent = Me

@@ -75,7 +75,7 @@ Public Class pass
             u_print_kind = r("inv_s_kind").ToString
             c_print = u_print_count
             view_user2 = r("view_user2") : reph_view = r("reph_view") : p_v_t = r("p_v")
-            v_chk2 = r("chk2") : v_chk3 = r("chk3") : v_chk8 = r("chk8")
+            v_chk2 = r("chk2") : v_chk3 = r("chk3") : v_chk8 = r("chk8") : repet = r("chk1")
             tax_view0 = r("tax_view") : tax_view_a0 = r("tax_view_a")
             ard_kind = "ورقة كاملة a4" : purch_kind = ard_kind : re_purch_kind = ard_kind : re_sale_kind = ard_kind
             Dim y = row1("SELECT max(yr) AS yr FROM user_year WHERE U_username=@p", My.Settings.user_in)

@@ -70,7 +70,8 @@ Public Class sim_kind
                     sav_unts()
                     isert_stors()
                     msgbox_f0("تم حفظ الصنف بنجاح ")
-
+                    ' An open picker, refreshed when new_kind closes, lists the new item by its name.
+                    kind_in.s1.Text = k_name.Text
                     new_kind.Close()
                     Me.Close()
 

@@ -108,6 +108,8 @@ Partial Public Class touch
     End Sub
     Private Sub f_sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Split1.Panel2Collapsed = True
+        ' The log-in opens this screen without a date; a sale takes its year from it.
+        If s_date.EditValue Is Nothing Then s_date.EditValue = Date.Today : s_time.EditValue = Date.Now
         k_n_nom.Focus()
         ' Setting this to True raises CheckedChanged only if the box was unchecked before, and in
         ' that case the handler sets icon 0.

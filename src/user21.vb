@@ -8,7 +8,7 @@ Imports System.Data.SqlClient
 Public Class user21
     ' users bit column, caption
     Shared ReadOnly flag_cols(,) As String = {{"p_v", "معاينة قبل الطباعة"}, {"cash", "البيع نقدي افتراضياً"}, {"chk2", "فتح خصائص الصنف بعد إضافته"},
-        {"chk3", "استخدام آخر سعر بيع للعميل"}, {"chk8", "إضافة الصنف تلقائياً"}, {"v_f1", "إظهار عمود الوحدة"}, {"v_f2", "إظهار عمود الموديل"},
+        {"chk3", "استخدام آخر سعر بيع للعميل"}, {"chk8", "إضافة الصنف تلقائياً"}, {"chk1", "دمج الأصناف المتكررة في سطر واحد"}, {"v_f1", "إظهار عمود الوحدة"}, {"v_f2", "إظهار عمود الموديل"},
         {"v_f3", "إظهار عمود الرصيد"}, {"v_f4", "إظهار عمود نسبة الخصم"}, {"v_f5", "إظهار عمود قيمة الخصم"}, {"v_f6", "إظهار عمود السيريال"},
         {"v_f7", "إظهار عمود الشحنة"}, {"v_f_hala", "إظهار حالة الفاتورة"}, {"tax_view", "إظهار إجمالي الضريبة"}, {"tax_view_a", "إظهار عمود الضريبة"},
         {"am_raseed", "إظهار رصيد العميل"}, {"v_image", "إظهار صورة الصنف"}, {"end_prog", "إغلاق البرنامج مع الشاشة الافتراضية"}}
@@ -79,7 +79,7 @@ Public Class user21
         If uu.Text = My.Settings.user_in Then
             Dim f = Function(n As String) CType(flags.Controls(n), CheckBox).Checked
             u_invoice_printer = invoice_printer.Text : u_print_kind = inv_s_kind.Text : u_defult_form = defult_form.Text : u_print_count = print_count.Value
-            p_v_t = f("p_v") : u_cash = f("cash") : v_chk2 = f("chk2") : v_chk3 = f("chk3") : v_chk8 = f("chk8")
+            p_v_t = f("p_v") : u_cash = f("cash") : v_chk2 = f("chk2") : v_chk3 = f("chk3") : v_chk8 = f("chk8") : repet = f("chk1")
             u_v_f1 = f("v_f1") : u_v_f2 = f("v_f2") : u_v_f3 = f("v_f3") : u_v_f4 = f("v_f4") : u_v_f5 = f("v_f5") : u_v_f6 = f("v_f6") : u_v_f7 = f("v_f7")
             u_v_f_hala = f("v_f_hala") : tax_view0 = f("tax_view") : tax_view_a0 = f("tax_view_a") : u_am_raseed = f("am_raseed") : u_v_image = f("v_image") : u_end_prog = f("end_prog")
         End If

@@ -257,7 +257,7 @@ GO
 INSERT INTO prop (copmpany_a, copmpany_e, acount1, acount2, acount3, acount4, nombers, curncy, sub_curncy, tax_valu, tax_kind, lbl_sale1, lbl_sale2, lbl_sale3, v_hed_1, v_hed_2, v_hed_3)
 VALUES (N'المحل', N'Shop', N'10001', N'20001', N'30001', N'40001', N'إنجليزية', N'ريال', N'هللة', 15, N'الإستحقاق', N'سعر 1', N'سعر 2', N'سعر 3', 1, 1, 1)
 GO
-INSERT INTO stors (stor_id, stor_name, default_box, Branch_ShowHeadInInvoice) VALUES (1, N'المخزن الرئيسي', N'الصندوق الرئيسي', 1)
+INSERT INTO stors (stor_id, stor_name, default_box, g_send, g_name, g_pass, Branch_ShowHeadInInvoice) VALUES (1, N'المخزن الرئيسي', N'الصندوق الرئيسي', N'WELNEREX', N'966500000000', N'demo', 1)
 GO
 INSERT INTO acounts (ac_code, ac_name, ac_kind) VALUES (N'40001', N'الصندوق الرئيسي', N'صندوق')
 GO

@@ -9,27 +9,28 @@ Friend Module Screens
         End Get
     End Property
 
-    ''' <summary>Logged in as admin, tax on; customer علي (20001); items 10 دفتر and 1 قلم (unit حبة, barcodes 62810, 62811, prices 50/45/40 and 20/18/15, cost 30 and 12, 15 % tax on قلم) with 100 in the main store and 5 in a second one.</summary>
+    ''' <summary>Logged in as admin, tax on; customers علي (20001) and شركة النور (20002, no tax); items 10 دفتر and 1 قلم (unit حبة, barcodes 62822222, 62811111, prices 50/45/40 and 20/18/15, cost 30 and 12, 15 % tax on قلم) with 100 in the main store and 5 in a second one.</summary>
     Sub Seed()
         LogInAdmin()
         Sql("UPDATE prop SET tax_ok=1")
         tax_ok0 = True
-        Sql("INSERT INTO stors (stor_id, stor_name) VALUES (2, N'المخزن الفرعي')")
-        Sql("INSERT INTO acounts (ac_code, ac_name, ac_kind, tax) VALUES (N'20001', N'علي', N'عميل', 0)")
-        For Each k In {"10|دفتر|62810|50|45|40|30|0", "1|قلم|62811|20|18|15|12|15"}
-            Dim v = k.Split("|"c)
-            Sql("INSERT INTO kinds (k_code, k_name, tax, k_tax_valu) VALUES (N'" & v(0) & "', N'" & v(1) & "', " & If(v(7) = "0", 0, 1) & ", " & v(7) & ")")
-            Sql("INSERT INTO kinds_units (k_code, k_unit_name, k_unit_barcode, k_unit_price1, k_unit_price2, k_unit_price3, k_uint_puy, k_unit_pasic) VALUES (N'" & v(0) & "', N'حبة', N'" & v(2) & "', " & v(3) & ", " & v(4) & ", " & v(5) & ", " & v(6) & ", N'نعم')")
-            Sql("INSERT INTO kinds_frist_r (k_code, k_unit_name, stor_id, stor_name, raseed, yr, branch_id) VALUES (N'" & v(0) & "', N'حبة', 1, N'المخزن الرئيسي', 100, YEAR(GETDATE()), 1)")
-            Sql("INSERT INTO kinds_frist_r (k_code, k_unit_name, stor_id, stor_name, raseed, yr, branch_id) VALUES (N'" & v(0) & "', N'حبة', 2, N'المخزن الفرعي', 5, YEAR(GETDATE()), 2)")
+        Sql("INSERT INTO stors (stor_id, stor_name) VALUES (2, @p0)", "المخزن الفرعي")
+        Sql("INSERT INTO acounts (ac_code, ac_name, ac_kind, tax) VALUES ('20001', @p0, @p2, 0), ('20002', @p1, @p2, 1)", "علي", "شركة النور", "عميل")
+        For Each v In {New Object() {"10", "دفتر", "62822222", 50, 45, 40, 30, 0}, New Object() {"1", "قلم", "62811111", 20, 18, 15, 12, 15}}
+            Sql("INSERT INTO kinds (k_code, k_name, tax, k_tax_valu) VALUES (@p0, @p1, @p2, @p3)", v(0), v(1), v(7) > 0, v(7))
+            Sql("INSERT INTO kinds_units (k_code, k_unit_name, k_unit_barcode, k_unit_price1, k_unit_price2, k_unit_price3, k_uint_puy, k_unit_pasic) VALUES (@p0, @p8, @p2, @p3, @p4, @p5, @p6, @p9)", v.Concat({"حبة", "نعم"}).ToArray())
+            Sql("INSERT INTO kinds_frist_r (k_code, k_unit_name, stor_id, stor_name, raseed, yr, branch_id) VALUES (@p0, @p1, 1, @p2, 100, @p4, 1), (@p0, @p1, 2, @p3, 5, @p4, 2)", v(0), "حبة", "المخزن الرئيسي", "المخزن الفرعي", curnt_year)
         Next
         Fm.g_mainform.Show()
     End Sub
 
-    Sub Sql(ByVal text As String)
+    Sub Sql(ByVal text As String, ByVal ParamArray values() As Object)
         Conn.Open()
         Try
             Dim c As New SqlCommand(text, Conn)
+            For i As Integer = 0 To values.Length - 1
+                c.Parameters.AddWithValue("@p" & i, values(i))
+            Next
             c.ExecuteNonQuery()
         Finally
             Conn.Close()
@@ -111,32 +112,82 @@ Friend Module Screens
     End Sub
 End Module
 
-''' <summary>The dialogs that the invoice screens share: payment summary, customer picker, line edit, line options.</summary>
+''' <summary>The dialogs that the invoice screens share: payment summary (F6/F12), customer picker, line edit (F5), line options (F7).</summary>
 Public Class DialogTests
     Implements IDisposable
+    ReadOnly s As f_sale
 
+    ''' <summary>A new sales invoice from the menu with 2 قلم at 20 + 15 % tax = 46.</summary>
     Public Sub New()
         Seed()
+        s = NewSale()
+        Answer(Sub() AddLine(s, "62811111", 2))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
     End Sub
 
+    ''' <summary>F12: the summary takes cash, card and tendered cash, gives change, and the invoice is saved with them.</summary>
+    Private Function Pay(ByVal cash As String, ByVal card As String, ByVal tendered As String) As List(Of String)
+        Return Answer(Sub() Key(s, Keys.F12), Sub(f As f_sumery)
+                                                  f.cash.Text = cash
+                                                  f.net.Text = card
+                                                  f.pcash.Text = tendered
+                                                  f.cprint.Checked = False
+                                                  f.Button2.PerformClick()
+                                              End Sub)
+    End Function
+
+    <Theory>
+    <InlineData("46", "0", "50", "46 0 46 0 50 4")>
+    <InlineData("26", "20", "30", "46 0 26 20 30 4")>
+    Public Sub PaysInCashWithChangeOrSplitWithCard(ByVal cash As String, ByVal card As String, ByVal tendered As String, ByVal saved As String)
+        Assert.Equal({"تم حفظ الفاتورة بنجاح "}, Pay(cash, card, tendered))
+        Assert.Equal(saved, Vals("SELECT fs_madfo, fs_baki, cash, net, pcash, back FROM f_sale"))
+        Assert.Equal(0, s.dg.RowCount)
+    End Sub
+
     <Fact>
-    Public Sub Explore()
-        Dim s = NewSale()
-        Console.WriteLine("sale: code=" & s.fs_code.Text & " stor=" & s.stor_name.Text & " idx=" & s.sale_price.SelectedIndex & " ac=" & s.ac_code0.Text)
-        AddLine(s, "62811", 2)
-        Console.WriteLine("rows=" & s.dg.RowCount & " total=" & s.fs_safi_a.Text)
-        Dim msgs = Answer(Sub() Key(s, Keys.F12), Sub(f As f_sumery)
-                                                      Console.WriteLine("sumery: " & f.fs_safi_a.Text & " cash=" & f.cash.Text)
-                                                      f.cash.Text = f.fs_safi_a.Text
-                                                      f.pcash.Text = "50"
-                                                      f.cprint.Checked = False
-                                                      f.Button2.PerformClick()
-                                                  End Sub)
-        Console.WriteLine("msgs: " & String.Join("|", msgs))
-        Console.WriteLine(Vals("SELECT fs_safi_a, fs_madfo, fs_baki, cash, pcash, back FROM f_sale"))
+    Public Sub CreditSaleToACustomerPickedFromTheList()
+        Answer(Sub() s.Button2.PerformClick(), Sub(a As acount_in)
+                                                   a.s1.Text = "علي"
+                                                   a.Button1.PerformClick()
+                                               End Sub)
+        s.fs_pmethod.EditValue = "آجل"
+        Pay("0", "0", "0")
+        Assert.Equal("20001 علي آجل 0 46", Vals("SELECT ac_code, ac_name, fs_pmethod, fs_madfo, fs_baki FROM f_sale"))
+    End Sub
+
+    <Fact>
+    Public Sub EnterInTheCustomerNamePicksIntoTheInvoiceShown()
+        s.ac_name0.Text = "النور"
+        Answer(Sub() Raise(s.ac_name0, "OnKeyUp", New KeyEventArgs(Keys.Enter)), Sub(a As acount_in) Key(a.ListView1, Keys.Enter))
+        Assert.Equal({"20002", "شركة النور", "True"}, {s.ac_code0.Text, s.ac_name0.Text, s.ac_tax.Checked.ToString})
+    End Sub
+
+    <Fact>
+    Public Sub EditingCountAndDiscountRecomputesTheLineAndTheInvoice()
+        s.dg.Rows(0).Selected = True
+        Answer(Sub() Key(s, Keys.F5), Sub(f As edit_count)
+                                          f.n_count.Text = "3"
+                                          f.k_khasm0.Text = "10"
+                                          Assert.Equal("62.1", Val(f.sf_total.Text).ToString)
+                                          f.Button1.PerformClick()
+                                      End Sub)
+        Dim line = String.Join(" ", {"sf_count", "sf_b_total", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"}.Select(Function(c) Val(s.dg.Rows(0).Cells(c).Value)))
+        Assert.Equal("3 60 6 54 8.1 62.1", line)
+        Assert.Equal("62.10", s.fs_safi_a.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SerialOfALineIsSavedWithIt()
+        s.dg.Rows(0).Selected = True
+        Answer(Sub() Key(s, Keys.F7), Sub(f As kind_prop)
+                                          f.serials.Text = "SN-001"
+                                          f.Button1.PerformClick()
+                                      End Sub)
+        Pay("46", "0", "46")
+        Assert.Equal("1 SN-001", Vals("SELECT sf_k_code, serials FROM sf_sale"))
     End Sub
 End Class
