@@ -57,6 +57,7 @@ Partial Public Class gard
                 Next
 
                 ssm.Text = sum_sf_count
+                chk_raseed.Text = s_raseed.Text
 
                 ' g_cost in prop picks the cost method: 1 uses the item's purchase price, 2 uses
                 ' the last purchase cost from sub_purch by oto, and 3 uses the weighted average

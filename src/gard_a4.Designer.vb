@@ -275,24 +275,28 @@ Partial Public Class gard_a4
         '
         Me.t_sf_raseed.LocationFloat = New DevExpress.Utils.PointFloat(428.57142857142856!, 0.0!)
         Me.t_sf_raseed.Name = "t_sf_raseed"
+        Me.t_sf_raseed.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_raseed.SizeF = New System.Drawing.SizeF(107.14!, 25.0!)
         '
         't_sf_count
         '
         Me.t_sf_count.LocationFloat = New DevExpress.Utils.PointFloat(321.42857142857144!, 0.0!)
         Me.t_sf_count.Name = "t_sf_count"
+        Me.t_sf_count.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_count.SizeF = New System.Drawing.SizeF(107.14!, 25.0!)
         '
         't_Added
         '
         Me.t_Added.LocationFloat = New DevExpress.Utils.PointFloat(214.28571428571433!, 0.0!)
         Me.t_Added.Name = "t_Added"
+        Me.t_Added.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_Added.SizeF = New System.Drawing.SizeF(107.14!, 25.0!)
         '
         't_sf_total
         '
         Me.t_sf_total.LocationFloat = New DevExpress.Utils.PointFloat(0.0!, 0.0!)
         Me.t_sf_total.Name = "t_sf_total"
+        Me.t_sf_total.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_total.SizeF = New System.Drawing.SizeF(107.14!, 25.0!)
         '
         'gard_a4

@@ -259,18 +259,21 @@ Partial Public Class stor_trans_a4
         '
         Me.t_sf_count.LocationFloat = New DevExpress.Utils.PointFloat(300.0!, 0.0!)
         Me.t_sf_count.Name = "t_sf_count"
+        Me.t_sf_count.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_count.SizeF = New System.Drawing.SizeF(150.0!, 25.0!)
         '
         't_sf_cost
         '
         Me.t_sf_cost.LocationFloat = New DevExpress.Utils.PointFloat(150.0!, 0.0!)
         Me.t_sf_cost.Name = "t_sf_cost"
+        Me.t_sf_cost.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_cost.SizeF = New System.Drawing.SizeF(150.0!, 25.0!)
         '
         't_sf_total
         '
         Me.t_sf_total.LocationFloat = New DevExpress.Utils.PointFloat(0.0!, 0.0!)
         Me.t_sf_total.Name = "t_sf_total"
+        Me.t_sf_total.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_total.SizeF = New System.Drawing.SizeF(150.0!, 25.0!)
         '
         'stor_trans_a4

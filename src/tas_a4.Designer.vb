@@ -259,18 +259,21 @@ Partial Public Class tas_a4
         '
         Me.t_sf_raseed.LocationFloat = New DevExpress.Utils.PointFloat(375.0!, 0.0!)
         Me.t_sf_raseed.Name = "t_sf_raseed"
+        Me.t_sf_raseed.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_raseed.SizeF = New System.Drawing.SizeF(125.0!, 25.0!)
         '
         't_sf_count
         '
         Me.t_sf_count.LocationFloat = New DevExpress.Utils.PointFloat(250.0!, 0.0!)
         Me.t_sf_count.Name = "t_sf_count"
+        Me.t_sf_count.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_count.SizeF = New System.Drawing.SizeF(125.0!, 25.0!)
         '
         't_sf_total
         '
         Me.t_sf_total.LocationFloat = New DevExpress.Utils.PointFloat(0.0!, 0.0!)
         Me.t_sf_total.Name = "t_sf_total"
+        Me.t_sf_total.Summary = New DevExpress.XtraReports.UI.XRSummary() With {.Func = DevExpress.XtraReports.UI.SummaryFunc.Sum, .Running = DevExpress.XtraReports.UI.SummaryRunning.Report}
         Me.t_sf_total.SizeF = New System.Drawing.SizeF(125.0!, 25.0!)
         '
         'tas_a4

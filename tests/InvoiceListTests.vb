@@ -14,7 +14,7 @@ Public Class InvoiceListTests
             Exec("INSERT INTO acounts (ac_code, ac_name, ac_kind, tax) VALUES (@p0, @p1, @p2, 0)", v(0), v(1), "عميل")
             Fm.g_mainform.فاتورةمبيعاتToolStripMenuItem.PerformClick()
             Dim s = CType(Fm.g_mainform.ActiveMdiChild, f_sale)
-            Choose(s.Button2, v(1))
+            PickAccount(s.Button2, v(1))
             Scan(s.k_n_nom, "62820001")
             s.countt.Text = v(2)
             s.Button1.PerformClick()
@@ -63,7 +63,7 @@ Public Class InvoiceListTests
     <Fact>
     Public Sub ListsNarrowByCustomerSupplierAndDate()
         Dim s = Sales()
-        Choose(s.btn_k, "سالم")
+        PickAccount(s.btn_k, "سالم")
         s.Button9.PerformClick()
         Assert.Equal("سالم", Column(s.ListView1, 6))
         Dim p = Purchases()
@@ -71,7 +71,7 @@ Public Class InvoiceListTests
         p.date_to.Text = Date.Today.ToString("dd/MM/yyyy")
         p.Button9.PerformClick()
         Assert.Equal("مورد الأقلام مورد الورق", Column(p.ListView1, 6))
-        Choose(p.btn_k, "مورد الأقلام")
+        PickAccount(p.btn_k, "مورد الأقلام")
         p.Button9.PerformClick()
         Assert.Equal({"مورد الأقلام", "30"}, {Column(p.ListView1, 6), p.g1.Text})
         p.reng.Text = "اليوم"
@@ -101,7 +101,7 @@ Public Class InvoiceListTests
     <Fact>
     Public Sub ASaleOpensFromTheListToViewAndToEditAndSave()
         Dim s = Sales()
-        Choose(s.btn_k, "سالم")
+        PickAccount(s.btn_k, "سالم")
         s.Button9.PerformClick()
         s.ListView1.Items(0).Selected = True
         Raise(s.ListView1, "OnDoubleClick", EventArgs.Empty)

@@ -18,7 +18,7 @@ Public Class PurchaseReturnTests
     ''' <summary>A return of 2 مسطرة at 10 (scanned) and 3 ممحاة at 3 (picked by code) from مورد الورق.</summary>
     Private Function TwoLines() As f_re_purch
         Dim r = NewReturn()
-        Choose(r.Button2)
+        PickAccount(r.Button2)
         Scan(r.k_n_nom, "62820001")
         r.countt.Text = "2" : r.sale_p.Text = "10"
         r.Button1.PerformClick()
@@ -71,6 +71,35 @@ Public Class PurchaseReturnTests
         Assert.Equal("2 5 29", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_re_purch"))
         Assert.Equal("48 47", Stock())
         Assert.Equal({"new", "2", "0"}, {r.hala.Text, r.fs_code.Text, r.dg.RowCount.ToString})
+    End Sub
+
+    <Fact>
+    Public Sub SavedReturnOpensFromThePurchasesListAndIsChanged()
+        Dim r = TwoLines()
+        Answer(Sub() Key(r, Keys.F9))
+        r.Close()
+        Fm.g_mainform.تقريرتحليلالمشترياتToolStripMenuItem.PerformClick()
+        Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_purch)
+        l.g_kind0.EditValue = "مردودات المشتريات"
+        l.Button9.PerformClick()
+        l.ListView1.Items(0).Selected = True
+        Assert.Equal(2, l.List2.Items.Count)
+        Assert.Empty(Answer(Sub() l.Button2.PerformClick()))
+        r = Fm.f_re_purch
+        Assert.Equal({"edit", "1", "2"}, {r.hala.Text, r.fs_code.Text, r.dg.RowCount.ToString})
+        r.dg.Rows(0).Selected = True
+        Answer(Sub() Key(r, Keys.F5), Sub(f As edit_count)
+                                          f.n_count.Text = "4"
+                                          f.Button1.PerformClick()
+                                      End Sub)
+        r.dg.ClearSelection()
+        r.dg.Rows(1).Selected = True
+        Key(r, Keys.F8)
+        Scan(r.k_n_nom, "62821002") : r.countt.Text = "1" : r.sale_p.Text = "3" : r.Button1.PerformClick()
+        Assert.Equal({"تم حفظ الفاتورة بنجاح "}, Answer(Sub() Key(r, Keys.F9)))
+        Assert.Equal("43 43", Vals("SELECT fs_total, fs_safi_a FROM f_re_purch"))
+        Assert.Equal("2 5 43", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_re_purch"))
+        Assert.Equal("46 49", Stock())
     End Sub
 
     <Fact>

@@ -36,7 +36,7 @@ Friend Module Goods
     End Function
 
     ''' <summary>A supplier or customer button, answered by picking the account found by name from the account list.</summary>
-    Sub Choose(ByVal button As Button, Optional ByVal name As String = "مورد الورق")
+    Sub PickAccount(ByVal button As Button, Optional ByVal name As String = "مورد الورق")
         Answer(Sub() button.PerformClick(), Sub(f As acount_in)
                                                 f.s1.Text = name
                                                 f.Button1.PerformClick()
@@ -57,7 +57,7 @@ Friend Module Goods
     End Sub
 
     ''' <summary>Typed into a box and left, as the user tabs through the line fields.</summary>
-    Sub Type(ByVal box As Control, ByVal text As String)
+    Sub TypeIn(ByVal box As Control, ByVal text As String)
         box.Text = text
         Raise(box, "OnLeave", EventArgs.Empty)
     End Sub
@@ -65,7 +65,7 @@ Friend Module Goods
     ''' <summary>A purchase saved with F9; lines "code count cost", picked from the list.</summary>
     Sub SavePurchase(ByVal day As Date, ByVal supplier As String, ByVal ParamArray lines() As String)
         Dim p = NewPurchase()
-        Choose(p.Button2, supplier)
+        PickAccount(p.Button2, supplier)
         For Each l In lines
             Dim v = l.Split(" "c)
             Pick(p.k_n_nom, v(0))
@@ -117,7 +117,7 @@ Public Class PurchaseTests
     Public Sub SupplierAndLinesByBarcodeAndPickerMakeTheTotals()
         Dim p = NewPurchase()
         Assert.Equal({"new", "1", "المخزن الرئيسي"}, {p.hala.Text, p.fs_code.Text, p.stor_name.Text})
-        Choose(p.Button2)
+        PickAccount(p.Button2)
         Assert.Equal("30001 مورد الورق", p.ac_code0.Text & " " & p.ac_name0.Text)
         Scan(p.k_n_nom, "62820001")
         Assert.Equal("20 مسطرة", p.k_n_nom0.Text & " " & p.k_name0.Text)
@@ -136,9 +136,9 @@ Public Class PurchaseTests
     Public Sub WithTaxOnEachLineIsTaxedOnItsNetAfterDiscount()
         tax_ok0 = True
         Dim p = NewPurchase()
-        Choose(p.Button2)
+        PickAccount(p.Button2)
         Scan(p.k_n_nom, "62820001")
-        Type(p.countt, "4") : Type(p.sale_p, "9") : Type(p.pu_k, "1")
+        TypeIn(p.countt, "4") : TypeIn(p.sale_p, "9") : TypeIn(p.pu_k, "1")
         Assert.Equal("4.8", p.pu_tax.Text)
         p.Button1.PerformClick()
         Assert.Equal("32 4.8 36.8", Cells(p.dg, 0, "sf_a_total", "sf_tax", "sf_total"))
@@ -173,7 +173,7 @@ Public Class PurchaseTests
     <Fact>
     Public Sub F9SavesTheInvoiceAndTheStockViewShowsTheGoodsIn()
         Dim p = NewPurchase()
-        Choose(p.Button2)
+        PickAccount(p.Button2)
         Pick(p.k_n_nom, "مسطرة") : p.countt.Text = "4" : p.sale_p.Text = "9" : p.Button1.PerformClick()
         Scan(p.k_n_nom, "62821002") : p.countt.Text = "10" : p.sale_p.Text = "3" : p.Button1.PerformClick()
         Assert.Equal({"تم حفظ الفاتورة بنجاح "}, Answer(Sub() Key(p, Keys.F9)))
@@ -188,7 +188,7 @@ Public Class PurchaseTests
     <Fact>
     Public Sub F12TakesThePaymentPrintsAndStartsTheNextInvoice()
         Dim p = NewPurchase()
-        Choose(p.Button2)
+        PickAccount(p.Button2)
         Pick(p.k_n_nom, "مسطرة") : p.countt.Text = "5" : p.sale_p.Text = "8" : p.Button1.PerformClick()
         Dim shown As String = Nothing
         Answer(Sub() Key(p, Keys.F12), Sub(f As f_sumery)
@@ -219,7 +219,7 @@ Public Class PurchaseTests
     <Fact>
     Public Sub LastCostAndCardSalePriceFollowThePurchase()
         Dim p = NewPurchase()
-        Choose(p.Button2)
+        PickAccount(p.Button2)
         Pick(p.k_n_nom, "مسطرة")
         p.countt.Text = "5" : p.sale_p.Text = "9" : p.pu_k.Text = "1" : p.sale_p2.Text = "17"
         p.Button1.PerformClick()
