@@ -66,11 +66,11 @@ Public Class all_gornal
         Me.Close()
     End Sub
     Sub fill_all_gornal()
-        ListView1.Items.Clear()
         If Not IsDate(date_from.Text) Or Not IsDate(date_to.Text) Then
             msgbox_f0("تاريخ غير صالح")
             Exit Sub
         End If
+        ListView1.Items.Clear()
         Conn.Open()
         Dim SQL = String.Empty
         Dim DATE_from_S As String

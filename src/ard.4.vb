@@ -61,7 +61,7 @@ Partial Public Class ard
 
 
         ' The lookup below runs only for numeric text longer than 8 characters.
-        If IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length > 8 Then
+        If IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
             ' Single quotes are doubled because the barcode is placed inside SQL string literals
             ' below.
             Dim bc As String = k_n_nom.Text.Replace("'", "''")

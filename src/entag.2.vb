@@ -167,9 +167,9 @@ Partial Public Class entag
                 k_unit_name0_ent.Text = DLookup("k_unit_name", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%'")
                 Dim ssm0 As String = 0
                 For i = 0 To dg_ent.RowCount - 1
-                    If (dg_ent.Rows(i).Cells("sf_k_code").Value) = k_n_nom0_ent.Text And (dg_ent.Rows(i).Cells("sf_k_unit_name").Value) = k_unit_name0_ent.Text Then
+                    If (dg_ent.Rows(i).Cells("sf_k_code_ent").Value) = k_n_nom0_ent.Text And (dg_ent.Rows(i).Cells("sf_k_unit_name_ent").Value) = k_unit_name0_ent.Text Then
 
-                        ssm0 += Val(dg_ent.Rows(i).Cells("sf_count").Value)
+                        ssm0 += Val(dg_ent.Rows(i).Cells("sf_count_ent").Value)
                     End If
                 Next
                 ssm_ent.Text = ssm0

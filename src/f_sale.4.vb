@@ -129,7 +129,7 @@ Partial Public Class f_sale
     Private Sub Button14_Click(sender As System.Object, e As System.EventArgs) Handles Button14.Click
         If dg.SelectedRows.Count > 0 Then
             ' Only the first selected row is removed, even when several rows are selected.
-            dg.Rows.Remove(dg.SelectedRows(0))
+            If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
 
             ' The totals are recalculated after the row is removed, so they no longer include it.
             resum_count()

@@ -317,7 +317,7 @@ Partial Public Class f_sale
         Dim sql As String = ""
         Dim ds As New System.Data.DataSet()
         ' safii is the unit price less the line discount amount.
-        sql = "SELECT * ,sf_sale - sf_khasm_c AS safii from  sf_sale "
+        sql = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         sql = sql + " WHERE id_ky = @id_ky"
 
         Dim da = New SqlClient.SqlDataAdapter(sql, Conn)
@@ -395,7 +395,7 @@ Partial Public Class f_sale
         Dim ds As New System.Data.DataSet()
         ' ssr joins name and serials. In SQL Server, + with a NULL operand gives NULL by default,
         ' so a line with NULL serials shows an empty name.
-        sql = "SELECT * ,sf_sale - sf_khasm_c AS safii ,sf_sale.sf_k_name + ' ' + sf_sale.serials as ssr from  sf_sale "
+        sql = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii ,sf_sale.sf_k_name + ' ' + sf_sale.serials as ssr from  sf_sale "
         sql = sql + " WHERE id_ky = @id_ky"
 
         Dim da = New SqlClient.SqlDataAdapter(sql, Conn)

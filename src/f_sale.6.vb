@@ -62,7 +62,7 @@ Partial Public Class f_sale
         ' safii is sf_sale minus sf_khasm_c per line, e.g. 50 and 5 give 45. ssr joins the item
         ' name and its serials with a space. Under SQL Server's default null concatenation, a NULL
         ' serials makes ssr NULL.
-        SQL = "SELECT * ,sf_sale - sf_khasm_c AS safii ,sf_sale.sf_k_name + ' ' + sf_sale.serials as ssr from  sf_sale "
+        SQL = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii ,sf_sale.sf_k_name + ' ' + sf_sale.serials as ssr from  sf_sale "
         SQL += " WHERE id_ky = @id_ky"
         Dim Da As New SqlDataAdapter(SQL, Conn)
         ' Only the lines of the invoice whose id_ky is in the form are loaded. If id_ky is empty
@@ -155,7 +155,7 @@ Partial Public Class f_sale
         Dim Ds As New DataSet
 
         ' Same safii rule as the receipt: sf_sale minus sf_khasm_c.
-        SQL = "SELECT * , sf_sale - sf_khasm_c AS safii from  sf_sale "
+        SQL = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         SQL += " WHERE id_ky = @id_ky"
         Dim Da As New SqlDataAdapter(SQL, Conn)
         Da.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)

@@ -47,7 +47,7 @@ Partial Public Class f_sale
         Dim DsR As New DataSet
         ' safii is the line price less its discount amount, for example 100 - 15 = 85. The item
         ' price cell is bound to it.
-        str = "SELECT * , sf_sale - sf_khasm_c AS safii from  sf_sale "
+        str = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         str += " WHERE id_ky = @id_ky"
         Dim DAR As New SqlDataAdapter(str, Conn)
         DAR.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
@@ -132,7 +132,7 @@ Partial Public Class f_sale
         Dim str As String = ""
         Dim DsR As New DataSet
         str = " SELECT sf_sale.oto, sf_sale.fs_code, sf_sale.sf_k_code, sf_sale.sf_k_name, sf_sale.sf_k_unit_name, sf_sale.sf_count, sf_sale.sf_sale, sf_sale.sf_b_total, sf_sale.sf_khasm_p "
-        str += ",sf_sale.sf_khasm_c,sf_sale.sf_a_total, sf_sale.sf_tax, sf_sale.sf_total, sf_sale.sf_sale - sf_sale.sf_khasm_c AS safii, kinds_units.k_unit_price3 "
+        str += ",sf_sale.sf_khasm_c,sf_sale.sf_a_total, sf_sale.sf_tax, sf_sale.sf_total, sf_sale.sf_sale - sf_sale.sf_khasm_c / sf_sale.sf_count AS safii, kinds_units.k_unit_price3 "
         ' The inner join leaves out any sale line with no kinds_units row matching both code and
         ' unit name, so that line does not print.
         str += " From sf_sale INNER JOIN dbo.kinds_units ON dbo.sf_sale.sf_k_code = dbo.kinds_units.k_code AND dbo.sf_sale.sf_k_unit_name = dbo.kinds_units.k_unit_name "
@@ -219,7 +219,7 @@ Partial Public Class f_sale
         ' default null handling, a NULL wasf makes the whole value NULL, and the item cell prints
         ' empty.
         str = " SELECT sf_sale.oto,sf_sale.wasf ,sf_sale.fs_code, sf_sale.sf_k_code, sf_sale.sf_k_name, sf_sale.sf_k_name +  CHAR(13) + sf_sale.wasf as disk,sf_sale.sf_k_unit_name  , sf_sale.sf_count, sf_sale.sf_sale, sf_sale.sf_b_total, sf_sale.sf_khasm_p "
-        str += ",sf_sale.sf_khasm_c,sf_sale.sf_a_total, sf_sale.sf_tax, sf_sale.sf_total, sf_sale.sf_sale - sf_sale.sf_khasm_c AS safii, kinds_units.k_unit_price3 "
+        str += ",sf_sale.sf_khasm_c,sf_sale.sf_a_total, sf_sale.sf_tax, sf_sale.sf_total, sf_sale.sf_sale - sf_sale.sf_khasm_c / sf_sale.sf_count AS safii, kinds_units.k_unit_price3 "
         str += " From sf_sale INNER JOIN dbo.kinds_units ON dbo.sf_sale.sf_k_code = dbo.kinds_units.k_code AND dbo.sf_sale.sf_k_unit_name = dbo.kinds_units.k_unit_name "
 
 

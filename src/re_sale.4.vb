@@ -62,7 +62,7 @@ Partial Public Class re_sale
 
         ElseIf IsNumeric(k_n_nom.Text) And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
-        ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length > 8 Then
+        ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
             ' Single quotes are doubled because the barcode is placed inside SQL string literals
             ' below.
             Dim barcode As String = k_n_nom.Text.Replace("'", "''")

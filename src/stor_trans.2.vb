@@ -335,6 +335,8 @@ My.Settings.user_in
         End If
 
         sav()
+        ' A transfer refused for a missing store stays new and open for entry.
+        If String.IsNullOrEmpty(stor_name.Text) Or String.IsNullOrEmpty(to_stor.Text) Then Exit Sub
 
 
         lok_b()

@@ -110,7 +110,7 @@ Partial Public Class touch
         ElseIf IsNumeric(k_n_nom.Text) And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
 
-        ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length > 8 Then
+        ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
 
 
             If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")) <> 0 Then

@@ -285,7 +285,7 @@ Partial Public Class touch
 
         Dim ds3 As New DataSet
         ' safii is sf_sale minus sf_khasm_c for each line. For example, 50 and 5 give 45.
-        c_string0 = "SELECT * ,sf_sale - sf_khasm_c AS safii from  sf_sale "
+        c_string0 = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         c_string0 += " WHERE id_ky = @id_ky"
 
         Dim da3 As New SqlDataAdapter(c_string0, Conn)
@@ -369,7 +369,7 @@ Partial Public Class touch
 
         Dim ds3 As New DataSet
         ' safii is sf_sale minus sf_khasm_c for each line, as in print_invoice.
-        c_string0 = "SELECT * ,sf_sale - sf_khasm_c AS safii from  sf_sale "
+        c_string0 = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         c_string0 += " WHERE id_ky = @id_ky"
 
         Dim da3 As New SqlDataAdapter(c_string0, Conn)

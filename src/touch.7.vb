@@ -83,7 +83,7 @@ Partial Public Class touch
 
 
         ' safii is the unit price less the line discount, e.g. sf_sale 10 and sf_khasm_c 2 give 8.
-        strSQL = "SELECT * , sf_sale - sf_khasm_c AS safii from  sf_sale "
+        strSQL = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         strSQL = strSQL & " WHERE id_ky = @id_ky"
 
         Dim adapter5 As New SqlDataAdapter(strSQL, Conn)
@@ -407,7 +407,7 @@ Partial Public Class touch
         Dim m_ds5 As New DataSet
 
 
-        strSQL = "SELECT * , sf_sale - sf_khasm_c AS safii from  sf_sale "
+        strSQL = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         strSQL = strSQL & " WHERE id_ky = @id_ky"
 
         Dim adapter5 As New SqlDataAdapter(strSQL, Conn)

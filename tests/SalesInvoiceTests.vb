@@ -51,12 +51,12 @@ Public Class SalesInvoiceTests
         CloseAll()
     End Sub
 
-    ''' <summary>2 دفتر scanned with 10 % off (90), 3 قلم picked by code (60 + 9 tax), 1 دفتر picked by name (50).</summary>
+    ''' <summary>3 قلم scanned (60 + 9 tax), 2 دفتر picked by code with 10 % off (90), 1 قلم picked by name (20 + 3 tax).</summary>
     Private Function ThreeLines() As f_sale
         Dim s = NewSale()
-        Sell(s, "62822222", "2", "10")
-        Sell(s, "1", "3")
-        Sell(s, "دفتر", "1")
+        Sell(s, "62811111", "3")
+        Sell(s, "10", "2", "10")
+        Sell(s, "قلم", "1")
         Return s
     End Function
 
@@ -66,20 +66,20 @@ Public Class SalesInvoiceTests
         Assert.Equal({"new", "1", nakd, "الصندوق الرئيسي", "المخزن الرئيسي", "الصندوق الرئيسي"}, {s.hala.Text, s.fs_code.Text, s.ac_code0.Text, s.ac_name0.Text, s.stor_name.Text, s.box_name.Text})
         s.Close()
         s = ThreeLines()
-        Assert.Equal("10 1 10", String.Join(" ", s.dg.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("sf_k_code").Value)))
-        Assert.Equal("2 50 10 90 0 90", Cells(s.dg, 0, "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
-        Assert.Equal("3 20 0 60 9 69", Cells(s.dg, 1, "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
-        Assert.Equal({"200.00", "9.00", "209.00", "6"}, {s.fs_total.Text, s.f_tax.Text, s.fs_safi_a.Text, s.unit_count.Text})
+        Assert.Equal("1 10 1", String.Join(" ", s.dg.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("sf_k_code").Value)))
+        Assert.Equal("3 20 0 60 9 69", Cells(s.dg, 0, "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
+        Assert.Equal("2 50 10 90 0 90", Cells(s.dg, 1, "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
+        Assert.Equal({"170.00", "12.00", "182.00", "6"}, {s.fs_total.Text, s.f_tax.Text, s.fs_safi_a.Text, s.unit_count.Text})
     End Sub
 
     <Fact>
     Public Sub LinesAreEditedWithF5AndDeletedWithF8()
         Dim s = ThreeLines()
-        ChangeLine(s, s.dg, 1, "5", "18")
-        Assert.Equal("5 90 13.5 103.5", Cells(s.dg, 1, "sf_count", "sf_a_total", "sf_tax", "sf_total"))
-        DropLine(s, s.dg, 0)
+        ChangeLine(s, s.dg, 0, "5", "18")
+        Assert.Equal("5 90 13.5 103.5", Cells(s.dg, 0, "sf_count", "sf_a_total", "sf_tax", "sf_total"))
+        DropLine(s, s.dg, 1)
         Assert.Equal(2, s.dg.RowCount)
-        Assert.Equal({"140.00", "13.50", "153.50", "6"}, {s.fs_total.Text, s.f_tax.Text, s.fs_safi_a.Text, s.unit_count.Text})
+        Assert.Equal({"110.00", "16.50", "126.50", "6"}, {s.fs_total.Text, s.f_tax.Text, s.fs_safi_a.Text, s.unit_count.Text})
     End Sub
 
     <Fact>
@@ -87,9 +87,9 @@ Public Class SalesInvoiceTests
         Dim s = ThreeLines()
         Assert.Equal({"تم حفظ الفاتورة بنجاح "}, Answer(Sub() Key(s, Keys.F9)))
         Assert.Equal({"view", "False"}, {s.hala.Text, s.Button1.Enabled.ToString})
-        Assert.Equal("1 " & nakd & " 200 9 209 1-1-" & Now.Year & " " & Now.Year, Vals("SELECT fs_code, ac_code, fs_total, f_tax, fs_safi_a, id_ky, yr FROM f_sale"))
-        Assert.Equal("3 6 209", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sf_sale"))
-        Assert.Equal("97 97", MainStock())
+        Assert.Equal("1 " & nakd & " 170 12 182 1-1-" & Now.Year & " " & Now.Year, Vals("SELECT fs_code, ac_code, fs_total, f_tax, fs_safi_a, id_ky, yr FROM f_sale"))
+        Assert.Equal("3 6 182", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sf_sale"))
+        Assert.Equal("98 96", MainStock())
         u_print_kind = "ورقة رول"
         Dim text = Printed(Sub() Key(s, Keys.F11))
         Assert.Contains("قلم | 3 | 20 | 69", text)
@@ -101,6 +101,13 @@ Public Class SalesInvoiceTests
     <Theory>
     <InlineData("ورقة رول")>
     <InlineData("ورقة كاملة a4")>
+    <InlineData("ورقة رول2")>
+    <InlineData("طباعة نقطية A4")>
+    <InlineData("طباعة نقطية A4-2")>
+    <InlineData("ورقة كاملة a4_2")>
+    <InlineData("ورقة كاملة a4_3")>
+    <InlineData("فاتورة نطاق المملكة")>
+    <InlineData("فاتورة أصناف شاملة الضريبة بدون تفعيل")>
     Public Sub F12TakesThePaymentAndPrintsByTheUsersPrintKind(ByVal kind As String)
         u_print_kind = kind
         Dim s = ThreeLines()
@@ -109,8 +116,8 @@ Public Class SalesInvoiceTests
                                                                     f.cprint.Checked = True
                                                                     f.Button2.PerformClick()
                                                                 End Sub))
-        Console.WriteLine(text)
-        Assert.Equal("209 209 0 250 41", Vals("SELECT fs_safi_a, fs_madfo, fs_baki, pcash, back FROM f_sale"))
+        Console.WriteLine("KIND " & kind & vbLf & text)
+        Assert.Equal("182 182 0 250 68", Vals("SELECT fs_safi_a, fs_madfo, fs_baki, pcash, back FROM f_sale"))
         Assert.Contains("دفتر | 2 | 45 | 90", text)
         Assert.Equal({"new", "2", "0"}, {s.hala.Text, s.fs_code.Text, s.dg.RowCount.ToString})
     End Sub
@@ -118,7 +125,7 @@ Public Class SalesInvoiceTests
     <Fact>
     Public Sub CreditSaleToACustomerKeepsTheRemainingAmount()
         Dim s = NewSale()
-        Choose(s.Button2, "علي")
+        PickAccount(s.Button2, "علي")
         s.fs_pmethod.EditValue = "آجل"
         Sell(s, "62811111", "10")
         Answer(Sub() Key(s, Keys.F12), Sub(f As f_sumery)
@@ -151,12 +158,12 @@ Public Class SalesInvoiceTests
         l.ListView1.Items(0).Selected = True
         Assert.Empty(Answer(Sub() l.Button2.PerformClick()))
         s = CType(Fm.g_mainform.ActiveMdiChild, f_sale)
-        Assert.Equal({"edit", "1", "3", "209.00"}, {s.hala.Text, s.fs_code.Text, s.dg.RowCount.ToString, s.fs_safi_a.Text})
+        Assert.Equal({"edit", "1", "3", "182"}, {s.hala.Text, s.fs_code.Text, s.dg.RowCount.ToString, Val(s.fs_safi_a.Text).ToString})
         DropLine(s, s.dg, 2)
-        Sell(s, "62811111", "1")
-        Assert.Equal({"تم حفظ الفاتورة بنجاح "}, Answer(Sub() Key(s, Keys.F9)))
-        Assert.Equal("1 182 12 admin", Vals("SELECT count(*), fs_safi_a, f_tax, user_mod FROM f_sale"))
-        Assert.Equal("3 6 182", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sf_sale"))
-        Assert.Equal("98 96", MainStock())
+        Sell(s, "62822222", "1")
+        Assert.Equal({"تم الحفظ بنجاح.."}, Answer(Sub() Key(s, Keys.F9)))
+        Assert.Equal("1 209 9 admin", Vals("SELECT count(*), fs_safi_a, f_tax, user_mod FROM f_sale"))
+        Assert.Equal("3 6 209", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sf_sale"))
+        Assert.Equal("97 97", MainStock())
     End Sub
 End Class

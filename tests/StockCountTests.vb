@@ -19,6 +19,14 @@ Friend Module Stores
         Return Vals(String.Format("SELECT (SELECT ISNULL(SUM(raseed), 0) FROM f_in_2 WHERE k_code='{0}' AND stor_name=N'{1}'), (SELECT ISNULL(SUM(raseed), 0) FROM f_in_2 WHERE k_code='{0}' AND stor_name=N'{2}')", code, Main, Second))
     End Function
 
+    ''' <summary>The stock screens closed with their close button (a reopened one does not close otherwise: its empty fs_khasm_p fails validation), then every form.</summary>
+    Sub CloseStock()
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is gard OrElse TypeOf x Is tas OrElse TypeOf x Is stor_trans OrElse TypeOf x Is entag).ToList()
+            CType(f.Controls.Find("Button10", True)(0), Button).PerformClick()
+        Next
+        CloseAll()
+    End Sub
+
     ''' <summary>A line scanned by barcode with its count and added (Button1).</summary>
     Sub ScanLine(ByVal box As Control, ByVal count As Control, ByVal add As Button, ByVal barcode As String, ByVal n As Double)
         Scan(box, barcode)
@@ -36,7 +44,7 @@ Public Class StockCountTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
+        CloseStock()
     End Sub
 
     Private Function NewCount() As gard
@@ -51,12 +59,15 @@ Public Class StockCountTests
 
     <Fact>
     Public Sub CountAgainstTheBookStockIsSavedPrintedAndTheStockFollows()
+        repet = True
         Dim g = NewCount()
         Assert.Equal({"new", "1", Main}, {g.hala.Text, g.fs_code.Text, g.stor_name.Text})
         Scan(g.k_n_nom, "628300011")
         Assert.Equal({"30", "40", "8"}, {g.k_n_nom0.Text, Val(g.s_raseed.Text).ToString, g.sale_p.Text})
-        g.countt.Text = "37" : g.Button1.PerformClick()
+        g.countt.Text = "30" : g.Button1.PerformClick()
         ScanLine(g.k_n_nom, g.countt, g.Button1, "628310022", 27)
+        ScanLine(g.k_n_nom, g.countt, g.Button1, "628300011", 7)
+        Assert.Equal(2, g.dg.RowCount)
         Assert.Equal("40 37 -3 8 -24 296", Cells(g.dg, 0, "sf_raseed", "sf_count", "added", "sf_cost", "sf_total", "sf_total_rel"))
         Assert.Equal({"-16.00", "404.00", "64"}, {g.fs_total.Text, g.fs_safi.Text, g.unit_count.Text})
         g.gard_kind.SelectedIndex = 0
@@ -142,7 +153,6 @@ Public Class StockCountTests
     <Fact>
     Public Sub EmptyCountAndSettlementAreRefused()
         Dim g = NewCount()
-        Console.WriteLine("DBG " & g.dg.RowCount & "|" & g.gard_kind.Text & "|" & g.hala.Text & "|" & g.stor_name.Text & "|" & g.IsDisposed)
         Assert.Equal({"يجب اختيار اسم المخزن ونوع الجرد قبل الحفظ"}, Answer(Sub() Key(g, Keys.F9)))
         g.gard_kind.SelectedIndex = 0
         Assert.Equal({"لا يمكن حفظ جرد لا تحتوي على أصناف"}, Answer(Sub() Key(g, Keys.F9)))
