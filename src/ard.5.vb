@@ -237,9 +237,9 @@ Partial Public Class ard
         Dim sql As String = ""
         Dim ds As New DataSet
 
-        ' safii is computed per row as sf_sale - sf_khasm_c, for example 10 and 1.5 give 8.5. It
+        ' safii is computed per row as sf_sale - sf_khasm_c / sf_count, for example 10 and 3 on 2 give 8.5. It
         ' is bound to the sf_sale cell.
-        sql = "SELECT * , sf_sale - sf_khasm_c AS safii from  sub_ard "
+        sql = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sub_ard "
         sql = sql & " WHERE id_ky = @id_ky"
         Dim da As New SqlClient.SqlDataAdapter(sql, Conn)
         da.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)

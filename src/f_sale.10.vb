@@ -14,9 +14,9 @@ Partial Public Class f_sale
             Exit Sub
         End If
         ' Stock of the item and unit; ssm is what the grid already holds of it.
-        Dim crit As String = "k_code='" & SqlText(k_n_nom0.Text) & "' and k_unit_name='" & SqlText(k_unit_name0.Text) & "' and branch_id = '" & c_Branch_Id & "'"
-        If u_fasl = True Then crit &= " and yr ='" & curnt_year & "'"
-        chk_raseed.Text = Val(Dsum("raseed", "f_in_2", crit)).ToString("#.00")
+        Dim crit As String = "k_code=@p0 and k_unit_name=@p1 and branch_id=@p2"
+        If u_fasl = True Then crit &= " and yr=@p3"
+        chk_raseed.Text = Val(Dsum("raseed", "f_in_2", crit, k_n_nom0.Text, k_unit_name0.Text, c_Branch_Id, curnt_year)).ToString("#.00")
         Button16_Click_1(sender, e)
         If p_rassed = False And k_nosale.Checked = False And Val(chk_raseed.Text) - Val(ssm.Text) < Val(countt.Text) Then
             msgbox_f0("الرصيد المتوفر لا يكفي للكمية المدخله")
@@ -49,9 +49,9 @@ Partial Public Class f_sale
                 .Cells("fs_code1").Value = fs_code.Text
                 .Cells("id_ky1").Value = id_ky.Text
                 .Cells("setu").Value = "new"
-                .Cells("wasf").Value = Convert.ToString(DLookup("wasf", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'"))
-                .Cells("model").Value = Convert.ToString(DLookup("model", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'"))
-                .Cells("shamel").Value = If(DLookup("shamel", "kinds", "k_code='" & SqlText(k_n_nom0.Text) & "'") = "True", "True", "False")
+                .Cells("wasf").Value = Convert.ToString(DLookup("wasf", "kinds", "k_code=@p0", k_n_nom0.Text))
+                .Cells("model").Value = Convert.ToString(DLookup("model", "kinds", "k_code=@p0", k_n_nom0.Text))
+                .Cells("shamel").Value = If(DLookup("shamel", "kinds", "k_code=@p0", k_n_nom0.Text) = "True", "True", "False")
             End With
         End If
         With dg.Rows(r)
@@ -77,7 +77,7 @@ Partial Public Class f_sale
     ''' newest purchases that cover the stock left (chk_raseed less ssm), else the unit's purchase price.
     ''' </summary>
     Function unit_cost() As Double
-        If u_p_cost = "2" Then Return Val(NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code='" & SqlText(k_n_nom0.Text) & "' and sf_k_unit_name='" & SqlText(k_unit_name0.Text) & "'")))
+        If u_p_cost = "2" Then Return Val(NZ(DLast("oto", "sf_cost", "sub_purch", "sf_k_code=@p0 and sf_k_unit_name=@p1", k_n_nom0.Text, k_unit_name0.Text)))
         If u_p_cost = "3" And Val(chk_raseed.Text) - Val(ssm.Text) >= 1 Then
             Dim dt As New DataTable, co, cco, av As Double
             Dim da As New SqlDataAdapter("SELECT sf_cost, sf_count from p_avrg WHERE sf_k_code = @k_code And sf_k_unit_name = @k_unit_name Order By fs_date DESC", Conn)
@@ -92,7 +92,7 @@ Partial Public Class f_sale
             Next
             Return av
         End If
-        Return Val(NZ(DLookup("k_uint_puy", "f_in", "k_code='" & SqlText(k_n_nom0.Text) & "' and k_unit_name ='" & SqlText(k_unit_name0.Text) & "'")))
+        Return Val(NZ(DLookup("k_uint_puy", "f_in", "k_code=@p0 and k_unit_name=@p1", k_n_nom0.Text, k_unit_name0.Text)))
     End Function
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
@@ -150,7 +150,7 @@ Partial Public Class f_sale
             {"fs_code", Val(c("fs_code").Text)}, {"fs_date", CType(c("s_date"), DevExpress.XtraEditors.TextEdit).EditValue},
             {"fs_time", If(TypeOf tm Is Date, CDate(tm).TimeOfDay, tm)}, {"fs_pmethod", CType(c("fs_pmethod"), DevExpress.XtraEditors.RadioGroup).EditValue},
             {"ac_code", c("ac_code0").Text}, {"ac_name", c("ac_name0").Text},
-            {"box_code", NZ(DLookup("ac_code", "acounts", "ac_name='" & c("box_name").Text.Replace("'", "''") & "' and ac_kind='صندوق'")).ToString},
+            {"box_code", NZ(DLookup("ac_code", "acounts", "ac_name=@p0 and ac_kind='صندوق'", c("box_name").Text)).ToString},
             {"net_code", f1_net_code}, {"resale_code", c("ac_code0").Text}, {"tax_code", f1_tax_code}, {"erad_code", f1_erad_code}, {"khasm_code", f1_khasm_code},
             {"yr", Year(CType(c("s_date"), DevExpress.XtraEditors.TextEdit).EditValue)}, {"branch_id", c_Branch_Id}}
         For Each n In {"box_name", "stor_name", "mandop", "fs_ref", "fs_memo", "f_hala", "id_ky"}

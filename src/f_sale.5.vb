@@ -316,7 +316,7 @@ Partial Public Class f_sale
 
         Dim sql As String = ""
         Dim ds As New System.Data.DataSet()
-        ' safii is the unit price less the line discount amount.
+        ' safii is the unit price less the line discount per unit.
         sql = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         sql = sql + " WHERE id_ky = @id_ky"
 

@@ -59,7 +59,7 @@ Partial Public Class f_sale
 
         Dim Ds As New DataSet
 
-        ' safii is sf_sale minus sf_khasm_c per line, e.g. 50 and 5 give 45. ssr joins the item
+        ' safii is sf_sale minus sf_khasm_c per unit, e.g. 50 and 10 on 2 give 45. ssr joins the item
         ' name and its serials with a space. Under SQL Server's default null concatenation, a NULL
         ' serials makes ssr NULL.
         SQL = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii ,sf_sale.sf_k_name + ' ' + sf_sale.serials as ssr from  sf_sale "
@@ -154,7 +154,7 @@ Partial Public Class f_sale
 
         Dim Ds As New DataSet
 
-        ' Same safii rule as the receipt: sf_sale minus sf_khasm_c.
+        ' Same safii rule as the receipt: sf_sale minus sf_khasm_c per unit.
         SQL = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         SQL += " WHERE id_ky = @id_ky"
         Dim Da As New SqlDataAdapter(SQL, Conn)

@@ -3,7 +3,7 @@ Partial Public Class re_sale
 
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         If dg.SelectedRows.Count > 0 Then
-            dg.Rows.Remove(dg.SelectedRows(0))
+            If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
             For i As Integer = 0 To dg.RowCount - 1
                 dg.Rows(i).Cells(0).Value = i + 1
             Next

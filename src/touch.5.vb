@@ -278,7 +278,7 @@ Partial Public Class touch
                 cmdfssale.Parameters.Add("@pcash", SqlDbType.Decimal).Value = pcash.Text
                 cmdfssale.Parameters.Add("@back", SqlDbType.Decimal).Value = back.Text
                 cmdfssale.Parameters.Add("@f_hala", SqlDbType.NVarChar).Value = ""
-                cmdfssale.Parameters.Add("@box_code", SqlDbType.NVarChar).Value = DLookup("ac_code", "acounts", "ac_name='" & def_box & "' and ac_kind='صندوق'")
+                cmdfssale.Parameters.Add("@box_code", SqlDbType.NVarChar).Value = DLookup("ac_code", "acounts", "ac_name=@p0 and ac_kind='صندوق'", def_box)
                 cmdfssale.Parameters.Add("@net_code", SqlDbType.NVarChar).Value = f1_net_code
                 cmdfssale.Parameters.Add("@resale_code", SqlDbType.NVarChar).Value = nakd
                 cmdfssale.Parameters.Add("@tax_code", SqlDbType.NVarChar).Value = f1_tax_code

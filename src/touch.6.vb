@@ -284,7 +284,7 @@ Partial Public Class touch
         Dim c_string0 As String = ""
 
         Dim ds3 As New DataSet
-        ' safii is sf_sale minus sf_khasm_c for each line. For example, 50 and 5 give 45.
+        ' safii is sf_sale minus sf_khasm_c per unit. For example, 50 and 10 on 2 give 45.
         c_string0 = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         c_string0 += " WHERE id_ky = @id_ky"
 
@@ -368,7 +368,7 @@ Partial Public Class touch
         Dim c_string0 As String = ""
 
         Dim ds3 As New DataSet
-        ' safii is sf_sale minus sf_khasm_c for each line, as in print_invoice.
+        ' safii is sf_sale minus sf_khasm_c per unit, as in print_invoice.
         c_string0 = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         c_string0 += " WHERE id_ky = @id_ky"
 

@@ -82,7 +82,7 @@ Partial Public Class touch
         Dim m_ds5 As New DataSet
 
 
-        ' safii is the unit price less the line discount, e.g. sf_sale 10 and sf_khasm_c 2 give 8.
+        ' safii is the unit price less the line discount, e.g. sf_sale 10 and sf_khasm_c 4 on 2 give 8.
         strSQL = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         strSQL = strSQL & " WHERE id_ky = @id_ky"
 
@@ -301,7 +301,7 @@ Partial Public Class touch
         rep.f_tax.DataBindings.Add(bind_f_tax)
 
 
-        rep.tax_nom.Text = Nz(DLookup("tax_nom", "acounts", "ac_code ='" & nakd & "'"))
+        rep.tax_nom.Text = Nz(DLookup("tax_nom", "acounts", "ac_code=@p0", nakd))
 
         ' The same precondition as in print_invoice3 applies: fs_safi_a must be numeric, and the
         ' amount is written in words only when it is not zero.

@@ -49,7 +49,7 @@ Partial Public Class touch
 
         sql2 = " SELECT sf_sale.oto, sf_sale.fs_code, sf_sale.sf_k_code, sf_sale.sf_k_name, sf_sale.sf_k_unit_name, sf_sale.sf_count, sf_sale.sf_sale, sf_sale.sf_b_total, sf_sale.sf_khasm_p "
         ' safii is the unit price net of the per-line cash discount, so a line with sf_sale 100
-        ' and sf_khasm_c 10 prints 90. The inner join leaves out any line whose code and unit have
+        ' and sf_khasm_c 20 on 2 prints 90. The inner join leaves out any line whose code and unit have
         ' no kinds_units row.
         sql2 += ",sf_sale.sf_khasm_c,sf_sale.sf_a_total, sf_sale.sf_tax, sf_sale.sf_total, sf_sale.sf_sale - sf_sale.sf_khasm_c / sf_sale.sf_count AS safii, kinds_units.k_unit_price3 "
         sql2 &= " From sf_sale INNER JOIN dbo.kinds_units ON dbo.sf_sale.sf_k_code = dbo.kinds_units.k_code AND dbo.sf_sale.sf_k_unit_name = dbo.kinds_units.k_unit_name "

@@ -109,7 +109,7 @@ sf_raseed float, sf_count float, sf_sale float, sf_b_total float, sf_khasm_p flo
 serials nvarchar(255), shohna nvarchar(255), tot nvarchar(255), wasf nvarchar(255), model nvarchar(255))
 GO
 CREATE TABLE gard (oto int IDENTITY(1,1) PRIMARY KEY, fs_code int, fs_date date, fs_time time, stor_name nvarchar(255), to_stor nvarchar(255), fs_ref nvarchar(255), fs_memo nvarchar(255), user_add nvarchar(255), user_mod nvarchar(255),
-fs_total float, fs_khasm_p float, fs_safi float, fs_tak float, fs_reph float, date_add datetime, date_mod datetime,
+fs_total float, fs_khasm_p float NOT NULL DEFAULT 0, fs_safi float, fs_tak float, fs_reph float, date_add datetime, date_mod datetime,
 yr int, branch_id int, id_ky nvarchar(50), gor_id int DEFAULT 0, gor_id_ky nvarchar(50) DEFAULT '', lok bit NOT NULL DEFAULT 0, gard_kind nvarchar(255))
 GO
 CREATE TABLE sub_gard (oto int IDENTITY(1,1) PRIMARY KEY, id_ky nvarchar(50), fs_code int, sf_k_code nvarchar(50), sf_k_name nvarchar(255), sf_k_unit_name nvarchar(50),
@@ -117,7 +117,7 @@ sf_raseed float, sf_count float, added float, sf_cost float, sf_total float, sf_
 serials nvarchar(255), shohna nvarchar(255), tot nvarchar(255), wasf nvarchar(255), model nvarchar(255))
 GO
 CREATE TABLE tas (oto int IDENTITY(1,1) PRIMARY KEY, fs_code int, fs_date date, fs_time time, stor_name nvarchar(255), to_stor nvarchar(255), fs_ref nvarchar(255), fs_memo nvarchar(255), user_add nvarchar(255), user_mod nvarchar(255),
-fs_total float, fs_khasm_p float, fs_tak float, fs_reph float, date_add datetime, date_mod datetime,
+fs_total float, fs_khasm_p float NOT NULL DEFAULT 0, fs_tak float, fs_reph float, date_add datetime, date_mod datetime,
 yr int, branch_id int, id_ky nvarchar(50), gor_id int DEFAULT 0, gor_id_ky nvarchar(50) DEFAULT '', lok bit NOT NULL DEFAULT 0)
 GO
 CREATE TABLE sub_tas (oto int IDENTITY(1,1) PRIMARY KEY, id_ky nvarchar(50), fs_code int, sf_k_code nvarchar(50), sf_k_name nvarchar(255), sf_k_unit_name nvarchar(50),
@@ -125,7 +125,7 @@ sf_raseed float, sf_count float, sf_cost float, sf_total float, sf_reph float,
 serials nvarchar(255), shohna nvarchar(255), tot nvarchar(255), wasf nvarchar(255), model nvarchar(255))
 GO
 CREATE TABLE stor_trans (oto int IDENTITY(1,1) PRIMARY KEY, fs_code int, fs_date date, fs_time time, stor_name nvarchar(255), to_stor nvarchar(255), fs_ref nvarchar(255), fs_memo nvarchar(255), user_add nvarchar(255), user_mod nvarchar(255),
-fs_total float, fs_khasm_p float, fs_tak float, fs_reph float, date_add datetime, date_mod datetime,
+fs_total float, fs_khasm_p float NOT NULL DEFAULT 0, fs_tak float, fs_reph float, date_add datetime, date_mod datetime,
 yr int, branch_id int, id_ky nvarchar(50), gor_id int DEFAULT 0, gor_id_ky nvarchar(50) DEFAULT '', lok bit NOT NULL DEFAULT 0)
 GO
 CREATE TABLE sub_stor_trans (oto int IDENTITY(1,1) PRIMARY KEY, id_ky nvarchar(50), fs_code int, sf_k_code nvarchar(50), sf_k_name nvarchar(255), sf_k_unit_name nvarchar(50),

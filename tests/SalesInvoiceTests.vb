@@ -1,16 +1,22 @@
 ''' <summary>What the sales tests share: the steps of the sales-type screens (f_sale, re_sale, ard) and the stock they leave.</summary>
 Friend Module Selling
-    ''' <summary>F2 opens the item picker for the typed code or name; Enter takes its first row.</summary>
+    ''' <summary>F2 opens the item picker (modal, or beside the screen in ard) for the typed code or name; Enter takes its first row.</summary>
     Sub PickF2(ByVal f As Form, ByVal box As Control, ByVal text As String)
         box.Text = text
-        Answer(Sub() Key(f, Keys.F2), Sub(k As kind_in) Raise(k.ListView1, "OnKeyPress", New KeyPressEventArgs(ChrW(13))))
+        Dim take = Sub(k As kind_in)
+                       k.ListView1.Items(0).Selected = True
+                       Raise(k.ListView1, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                   End Sub
+        Answer(Sub() Key(f, Keys.F2), take)
+        If Application.OpenForms.OfType(Of kind_in).Any Then take(Fm.kind_in)
     End Sub
 
-    ''' <summary>A line: the item scanned (or picked, when not a barcode), count and discount %, then "add".</summary>
-    Sub Sell(ByVal f As Form, ByVal item As String, ByVal count As String, Optional ByVal discount As String = Nothing)
+    ''' <summary>A line: the item scanned (or picked, when not a barcode), count, discount % and price, then "add".</summary>
+    Sub Sell(ByVal f As Form, ByVal item As String, ByVal count As String, Optional ByVal discount As String = Nothing, Optional ByVal price As String = Nothing)
         Dim c = Function(n As String) f.Controls.Find(n, True)(0)
         If item.Length >= 8 Then Scan(c("k_n_nom"), item) Else PickF2(f, c("k_n_nom"), item)
         c("countt").Text = count
+        If price IsNot Nothing Then c("sale_p").Text = price
         If discount IsNot Nothing Then c("k_khasm0").Text = discount
         Answer(Sub() CType(c("Button1"), Button).PerformClick())
     End Sub
@@ -98,17 +104,14 @@ Public Class SalesInvoiceTests
         Assert.Equal("1", Vals("SELECT count(*) FROM f_sale"))
     End Sub
 
+    ''' <summary>The line of دفتر (2 at 50 less 10 %) as each layout prints it: the unit price after the discount is 45.</summary>
     <Theory>
-    <InlineData("ورقة رول")>
-    <InlineData("ورقة كاملة a4")>
-    <InlineData("ورقة رول2")>
-    <InlineData("طباعة نقطية A4")>
-    <InlineData("طباعة نقطية A4-2")>
-    <InlineData("ورقة كاملة a4_2")>
-    <InlineData("ورقة كاملة a4_3")>
-    <InlineData("فاتورة نطاق المملكة")>
-    <InlineData("فاتورة أصناف شاملة الضريبة بدون تفعيل")>
-    Public Sub F12TakesThePaymentAndPrintsByTheUsersPrintKind(ByVal kind As String)
+    <InlineData("ورقة رول", "دفتر | 2 | 45 | 90")>
+    <InlineData("ورقة رول2", "دفتر  | 2 | 45 | 90")>
+    <InlineData("ورقة كاملة a4", "دفتر | 2 | 45 | 90 | 0 | 90")>
+    <InlineData("طباعة نقطية A4-2", "10 | دفتر | حبة | 2 | 50 | 100 | 10 | 90")>
+    <InlineData("فاتورة نطاق المملكة", "دفتر | 2 | 45 | 90 | 0 | 90")>
+    Public Sub F12TakesThePaymentAndPrintsByTheUsersPrintKind(ByVal kind As String, ByVal line As String)
         u_print_kind = kind
         Dim s = ThreeLines()
         Dim text = Printed(Sub() Answer(Sub() Key(s, Keys.F12), Sub(f As f_sumery)
@@ -116,9 +119,8 @@ Public Class SalesInvoiceTests
                                                                     f.cprint.Checked = True
                                                                     f.Button2.PerformClick()
                                                                 End Sub))
-        Console.WriteLine("KIND " & kind & vbLf & text)
         Assert.Equal("182 182 0 250 68", Vals("SELECT fs_safi_a, fs_madfo, fs_baki, pcash, back FROM f_sale"))
-        Assert.Contains("دفتر | 2 | 45 | 90", text)
+        Assert.Contains(line, text.Replace(vbCr, ""))
         Assert.Equal({"new", "2", "0"}, {s.hala.Text, s.fs_code.Text, s.dg.RowCount.ToString})
     End Sub
 

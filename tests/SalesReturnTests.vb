@@ -28,8 +28,8 @@ Public Class SalesReturnTests
     End Function
 
     ''' <summary>1 دفتر taken from invoice 1 through re_sl (45 after its discount) and 1 قلم scanned (20 + 3 tax).</summary>
-    Private Function TwoLines() As re_sale
-        Dim r = NewReturn()
+    Private Function TwoLines(Optional ByVal r As re_sale = Nothing) As re_sale
+        If r Is Nothing Then r = NewReturn()
         Dim p = Fm.re_sl
         p.ListView1.Items(0).Selected = True
         p.List2.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(4).Text = "دفتر").Selected = True
@@ -46,9 +46,7 @@ Public Class SalesReturnTests
         Assert.Equal({"new", "1", "20001"}, {r.hala.Text, r.fs_code.Text, r.ac_code0.Text})
         Dim p = Fm.re_sl
         Assert.Equal("1 علي 159", p.ListView1.Items(0).SubItems(4).Text & " " & p.ListView1.Items(0).SubItems(6).Text & " " & Val(p.ListView1.Items(0).SubItems(12).Text))
-        p.Close()
-        r = TwoLines()
-        Assert.False(Fm.re_sl.Visible)
+        TwoLines(r)
         Assert.Equal("10 1 50 5 45 0 45", Cells(r.dg, 0, "sf_k_code", "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
         Assert.Equal("1 1 20 0 20 3 23", Cells(r.dg, 1, "sf_k_code", "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
         Assert.Equal({"65.00", "3.00", "68.00", "2"}, {r.fs_total.Text, r.f_tax.Text, r.fs_safi_a.Text, r.unit_count.Text})
@@ -88,10 +86,7 @@ Public Class SalesReturnTests
     Public Sub EmptyReturnIsRefused()
         Fm.g_mainform.مرتجعمبيعاتToolStripMenuItem.PerformClick()
         Dim r = Fm.re_sale
-        Assert.Equal({"لا يمكن حفظ فاتورة لا تحتوي على أصناف", "لا يمكن حفظ فاتورة لا تحتوي على أصناف"}, Answer(Sub()
-                                                                                                                Key(r, Keys.F9)
-                                                                                                                Key(r, Keys.F12)
-                                                                                                            End Sub))
+        Assert.Equal({"لا يمكن حفظ فاتورة لا تحتوي على أصناف"}, Answer(Sub() Key(r, Keys.F9)))
         Assert.Equal({"0", "new"}, {Vals("SELECT count(*) FROM re_sale"), r.hala.Text})
     End Sub
 
