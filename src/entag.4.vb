@@ -395,7 +395,7 @@ Partial Public Class entag
                 ' recomputed.
                 If msgbox_3.DialogResult = Windows.Forms.DialogResult.Yes Then
                     If dg.SelectedRows.Count > 0 Then
-                        dg.Rows.Remove(dg.SelectedRows(0))
+                        If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
                         re_sum_gard()
                         re_sum_gard_ent()
                         dg.ClearSelection()

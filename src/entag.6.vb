@@ -286,7 +286,7 @@ Partial Public Class entag
                 msgbox_30("هل أنت متأكد من هذا الإجراء")
                 If msgbox_3.DialogResult = System.Windows.Forms.DialogResult.Yes Then
                     If dg_ent.SelectedRows.Count > 0 Then
-                        dg_ent.Rows.Remove(dg_ent.SelectedRows.Item(0))
+                        If dg_ent.DataSource Is Nothing Then dg_ent.Rows.Remove(dg_ent.SelectedRows.Item(0)) Else CType(dg_ent.SelectedRows.Item(0).DataBoundItem, DataRowView).Delete()
 
                         re_sum_gard()
                         re_sum_gard_ent()

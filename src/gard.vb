@@ -225,7 +225,7 @@ Partial Public Class gard
 
             ' After a line is removed, the totals are recomputed from grid columns 8 (value) and 5
             ' (count).
-            dg.Rows.Remove(dg.SelectedRows(0))
+            If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
             fs_total.Text = Val(gerTotal(dg, 8))
             TotalAmount.Text = Val(gerTotal(dg, 8))
             unit_count.Text = Val(gerTotal(dg, 5))

@@ -264,6 +264,7 @@ Public Class kind_in
                     f_re_purch.k_n_nom0.Text = k_code.Text
                     f_re_purch.k_tax.Checked = ListView1.SelectedItems(0).SubItems(16).Text
                     f_re_purch.k_tax_valu.Text = ListView1.SelectedItems(0).SubItems(17).Text
+                    f_re_purch.sale_p.Text = NZ(DLookup("k_uint_puy", "f_in", "k_code=@p0 and k_unit_name=@p1", k_code.Text, f_re_purch.k_unit_name0.Text))
                     Me.Close()
                     f_re_purch.countt.Focus()
                     If f_re_purch.ChkB1.Checked = True Then

@@ -159,7 +159,7 @@ Partial Public Class stor_trans
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
 
         If dg.SelectedRows.Count > 0 Then
-            dg.Rows.Remove(dg.SelectedRows(0))
+            If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
             ' Column 7 feeds both fs_total and TotalAmount, and column 5 feeds unit_count. Moving
             ' those grid columns changes which values are summed.
             fs_total.Text = Val(gerTotal(dg, 7))

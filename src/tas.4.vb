@@ -92,7 +92,7 @@ Partial Public Class tas
     ''' </summary>
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         If dg.SelectedRows.Count > 0 Then
-            dg.Rows.Remove(dg.SelectedRows(0))
+            If dg.DataSource Is Nothing Then dg.Rows.Remove(dg.SelectedRows(0)) Else CType(dg.SelectedRows(0).DataBoundItem, DataRowView).Delete()
             ' Both total fields get the sum of column 7, and the unit count gets the sum of column
             ' 5. Val turns the summed text into a number.
             fs_total.Text = Val(gerTotal(dg, 7))

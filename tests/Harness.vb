@@ -26,13 +26,13 @@ Public Module Harness
 
     ''' <summary>Runs an action while a timer answers every modal box it opens with the given result; returns the texts those boxes showed.</summary>
     Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
-        Dim seen As New List(Of String)
+        Dim seen As New List(Of String), answered As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
+                               answered.RemoveWhere(Function(f) Not f.Visible)
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If Not f.Modal OrElse f.Tag Is "answered" Then Continue For
+                                   If Not f.Modal OrElse Not f.Visible OrElse Not answered.Add(f) Then Continue For
                                    seen.Add(BoxText(f))
-                                   f.Tag = "answered"
                                    f.DialogResult = answer
                                Next
                            End Sub

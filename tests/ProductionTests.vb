@@ -44,7 +44,7 @@ Public Class ProductionTests
     End Sub
 
     <Fact>
-    Public Sub SavedOrderIsReopenedAndAComponentAdded()
+    Public Sub SavedOrderIsReopenedAComponentDeletedAndOneAdded()
         Answer(Sub() Key(FillOrder(), Keys.F9))
         Fm.entag.Button10.PerformClick()
         SQLstr_entag = "SELECT * FROM entag WHERE id_ky='1-1-" & Now.Year & "'"
@@ -53,11 +53,13 @@ Public Class ProductionTests
         Dim e = Fm.entag
         e.hala.Text = "edit" : e.MdiParent = Fm.g_mainform : e.Show() : e.t_Open_entag()
         Assert.Equal({"1", "2", Second, "28"}, {e.dg.RowCount.ToString, e.dg_ent.RowCount.ToString, e.stor_name.Text, Val(e.fs_total_ent.Text).ToString})
+        e.dg_ent.Rows(1).Selected = True
+        Answering(DialogResult.Yes, Sub() Raise(e.dg_ent, "OnCellContentClick", New DataGridViewCellEventArgs(e.delll_ent.Index, 1)))
         ScanLine(e.k_n_nom_ent, e.countt_ent, e.Button1_ent, "628300011", 1)
         Assert.Equal({"تم حفظ امر انتاج بنجاح "}, Answer(Sub() Key(e, Keys.F9)))
-        Assert.Equal("3 6", Vals("SELECT count(*), sum(sf_count_ent) FROM sub_entag2"))
-        Assert.Equal("9 36 36", Vals("SELECT s.sf_cost, s.sf_total, h.fs_total FROM sub_entag1 s INNER JOIN entag h ON h.id_ky = s.id_ky"))
-        Assert.Equal("37 0", Balances("30"))
+        Assert.Equal("2 3", Vals("SELECT count(*), sum(sf_count_ent) FROM sub_entag2"))
+        Assert.Equal("6 24 24", Vals("SELECT s.sf_cost, s.sf_total, h.fs_total FROM sub_entag1 s INNER JOIN entag h ON h.id_ky = s.id_ky"))
+        Assert.Equal({"37 0", "25 0"}, {Balances("30"), Balances("31")})
     End Sub
 
     <Fact>

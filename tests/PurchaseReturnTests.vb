@@ -38,6 +38,15 @@ Public Class PurchaseReturnTests
     End Sub
 
     <Fact>
+    Public Sub AnItemPickedWithAutoAddGoesInAtItsCost()
+        Dim r = NewReturn()
+        PickAccount(r.Button2)
+        r.ChkB1.Checked = True
+        Pick(r.k_n_nom, "21")
+        Assert.Equal("1 3 3 3", Cells(r.dg, 0, "sf_count", "sf_sale", "sf_total", "sf_cost"))
+    End Sub
+
+    <Fact>
     Public Sub WithTaxOnALineIsEditedWithF5AndDeletedWithF8()
         tax_ok0 = True
         Dim r = TwoLines()

@@ -83,7 +83,7 @@ Public Class StockCountTests
     End Sub
 
     <Fact>
-    Public Sub SavedCountIsReopenedAndANeverMovedItemIsCounted()
+    Public Sub SavedCountIsReopenedALineDeletedAndANeverMovedItemCounted()
         Dim g = NewCount()
         ScanLine(g.k_n_nom, g.countt, g.Button1, "628300011", 37)
         g.gard_kind.SelectedIndex = 0
@@ -97,9 +97,10 @@ Public Class StockCountTests
         Scan(g.k_n_nom, "628320033")
         Assert.Equal({"32", "0"}, {g.k_n_nom0.Text, Val(g.s_raseed.Text).ToString})
         g.countt.Text = "5" : g.Button1.PerformClick()
+        g.dg.ClearSelection() : g.dg.Rows(0).Selected = True : Key(g, Keys.F8)
         Assert.Equal({"تم حفظ الجرد بنجاح "}, Answer(Sub() Key(g, Keys.F9)))
-        Assert.Equal("2 2", Vals("SELECT count(*), sum(added) FROM sub_gard"))
-        Assert.Equal({"37 0", "5 0"}, {Balances("30"), Balances("32")})
+        Assert.Equal("1 5", Vals("SELECT count(*), sum(added) FROM sub_gard"))
+        Assert.Equal({"40 0", "5 0"}, {Balances("30"), Balances("32")})
     End Sub
 
     <Fact>
@@ -134,7 +135,7 @@ Public Class StockCountTests
     End Sub
 
     <Fact>
-    Public Sub SavedSettlementIsReopenedAndChanged()
+    Public Sub SavedSettlementIsReopenedAndALineDeletedAndOneAdded()
         Dim t = NewSettlement()
         ScanLine(t.k_n_nom, t.countt, t.Button1, "628300011", 2)
         Answer(Sub() Key(t, Keys.F9))
@@ -145,9 +146,10 @@ Public Class StockCountTests
         t.hala.Text = "edit" : t.MdiParent = Fm.g_mainform : t.Show() : t.t_Open_tas()
         Assert.Equal(1, t.dg.RowCount)
         ScanLine(t.k_n_nom, t.countt, t.Button1, "628310022", 5)
+        t.dg.Rows(0).Selected = True : Key(t, Keys.F8)
         Assert.Equal({"تم حفظ الكشف بنجاح "}, Answer(Sub() Key(t, Keys.F9)))
-        Assert.Equal("2 7 36", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_tas"))
-        Assert.Equal({"38 0", "20 0"}, {Balances("30"), Balances("31")})
+        Assert.Equal("1 5 20", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_tas"))
+        Assert.Equal({"40 0", "20 0"}, {Balances("30"), Balances("31")})
     End Sub
 
     <Fact>

@@ -57,10 +57,11 @@ Public Class TransferTests
                                           f.n_count.Text = "4"
                                           f.Button1.PerformClick()
                                       End Sub)
+        s.dg.ClearSelection() : s.dg.Rows(1).Selected = True : Key(s, Keys.F8)
         ScanLine(s.k_n_nom, s.countt, s.Button1, "628310022", 2)
         Assert.Equal({"تم حفظ التحويل بنجاح "}, Answer(Sub() Key(s, Keys.F9)))
-        Assert.Equal("3 11 60", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_stor_trans"))
-        Assert.Equal({"36 4", "18 7"}, {Balances("30"), Balances("31")})
+        Assert.Equal("2 6 40", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_stor_trans"))
+        Assert.Equal({"36 4", "23 2"}, {Balances("30"), Balances("31")})
     End Sub
 
     <Fact>
