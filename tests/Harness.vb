@@ -5,8 +5,11 @@ Imports System.Reflection
 
 ''' <summary>What the tests share: a fresh database on the SQL Server stand-in, and answers to the program's modal boxes.</summary>
 Public Module Harness
-    ''' <summary>Starts the stand-in in-process on a free port with a new database made from the shipped schema, and points mod_main.Conn at it.</summary>
+    ''' <summary>Leaves no screen of an earlier test open, starts the stand-in in-process on a free port with a new database made from the shipped schema, and points mod_main.Conn at it.</summary>
     Public Sub FreshDatabase()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+            f.Dispose()
+        Next
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
         Dim db As String = Path.Combine(Path.GetTempPath(), "welnerex_test_" & Guid.NewGuid().ToString("N") & ".db")
         Dim port As Integer = SqlServer.Program.Start(0, db, Path.Combine(dir, "welnerex_db.sql"))

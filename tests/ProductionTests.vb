@@ -54,7 +54,7 @@ Public Class ProductionTests
         e.hala.Text = "edit" : e.MdiParent = Fm.g_mainform : e.Show() : e.t_Open_entag()
         Assert.Equal({"1", "2", Second, "28"}, {e.dg.RowCount.ToString, e.dg_ent.RowCount.ToString, e.stor_name.Text, Val(e.fs_total_ent.Text).ToString})
         e.dg_ent.Rows(1).Selected = True
-        Answering(DialogResult.Yes, Sub() Raise(e.dg_ent, "OnCellContentClick", New DataGridViewCellEventArgs(e.delll_ent.Index, 1)))
+        Answer(Sub() Raise(e.dg_ent, "OnCellContentClick", New DataGridViewCellEventArgs(e.delll_ent.Index, 1)), Sub(m As msgbox_3) m.Button1.PerformClick())
         ScanLine(e.k_n_nom_ent, e.countt_ent, e.Button1_ent, "628300011", 1)
         Assert.Equal({"تم حفظ امر انتاج بنجاح "}, Answer(Sub() Key(e, Keys.F9)))
         Assert.Equal("2 3", Vals("SELECT count(*), sum(sf_count_ent) FROM sub_entag2"))
