@@ -101,7 +101,7 @@ Public Class MainWindowTests
             {g.تهيئةالحساباتالإفتراضيةللقوائمالماليةوالختاميةToolStripMenuItem, "all_edahat"},
             {g.إعداداتحساباتالقيودالآليةللسنداتوالبضاعةToolStripMenuItem, "all_edahat"},
             {g.معلوماتالإتصالبناToolStripMenuItem, "موقع البرنامج على الإنترنت : http://www.vendor.example"},
-            {g.حولالبرنامجToolStripMenuItem, g.Text & vbCrLf & "الإصدار : "},
+            {g.حولالبرنامجToolStripMenuItem, g.Text & vbCrLf & "الإصدار : 1.0.0.0"},
             {g.تصميمملصقاتالباركودللاصنافToolStripMenuItem, "barcode_disin"},
             {g.تغييرشكلفاتورةالمبيعاتToolStripMenuItem, "inv_kind_f"},
             {g.إضافةصنفجديدToolStripMenuItem, "kinds hala=new k_code=10001 kham01=صنف عادي"},
