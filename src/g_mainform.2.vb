@@ -294,8 +294,9 @@ Partial Public Class g_mainform
             re_sale.hala.Text = "new"
             re_sale.hala2.Text = "جديد"
             re_sale.mandop.Text = ""
-
-
+            re_sale.ac_code0.Text = nakd
+            re_sale.ac_name0.Text = nakd_t
+            re_sale.ac_tax.Checked = nakd_tax
             re_sale.MdiParent = Me
             re_sale.Show()
             ' The code is read after Show, so the new number reflects the table at the moment the

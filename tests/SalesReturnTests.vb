@@ -91,6 +91,23 @@ Public Class SalesReturnTests
     End Sub
 
     <Fact>
+    Public Sub ReturnSavedWithoutACustomerIsOnTheCashAccountAndReopensFromTheList()
+        Fm.g_mainform.مرتجعمبيعاتToolStripMenuItem.PerformClick()
+        Dim r = Fm.re_sale
+        Sell(r, "62811111", "1")
+        Answer(Sub() Key(r, Keys.F9))
+        r.Close()
+        Assert.Equal("40001 الصندوق الرئيسي 23", Vals("SELECT ac_code, ac_name, fs_safi_a FROM re_sale"))
+        Fm.g_mainform.تقريرتحليلالمبيعاتToolStripMenuItem.PerformClick()
+        Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_sale)
+        l.g_kind0.EditValue = "مرتجع البيع"
+        l.Button9.PerformClick()
+        l.ListView1.Items(0).Selected = True
+        Assert.Empty(Answer(Sub() Raise(l.ListView1, "OnDoubleClick", EventArgs.Empty)))
+        Assert.Equal({"1", "23"}, {Fm.re_sale.dg.RowCount.ToString, Fm.re_sale.fs_safi_a.Text})
+    End Sub
+
+    <Fact>
     Public Sub ADoubleClickInThePickerShowsTheWholeInvoiceInRes()
         NewReturn()
         Dim p = Fm.re_sl
