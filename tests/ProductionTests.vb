@@ -63,6 +63,21 @@ Public Class ProductionTests
     End Sub
 
     <Fact>
+    Public Sub SavedOrderOpensFromTheListWithItsLinesAndTotals()
+        Answer(Sub() Key(FillOrder(), Keys.F9))
+        Fm.entag.Button10.PerformClick()
+        Fm.g_mainform.بحثاستعراضأوامرالإنتاجToolStripMenuItem.PerformClick()
+        Dim list = Fm.all_entag
+        list.dg.CurrentCell = list.dg.Rows(0).Cells(0)
+        Raise(list.dg, "OnDoubleClick", EventArgs.Empty)
+        Dim e = Fm.entag
+        Assert.Equal({"view", "1-1-" & Now.Year, Second, Main}, {e.hala.Text, e.id_ky.Text, e.stor_name.Text, e.stor_name_ent.Text})
+        Assert.Equal("1 4 4 7 28 28", e.dg.RowCount & " " & Cells(e.dg, 0, "sf_count", "added", "sf_cost", "sf_total", "sf_total_rel"))
+        Assert.Equal("2 2 8 16 3 4 12", e.dg_ent.RowCount & " " & Cells(e.dg_ent, 0, "sf_count_ent", "sf_cost_ent", "sf_total_ent") & " " & Cells(e.dg_ent, 1, "sf_count_ent", "sf_cost_ent", "sf_total_ent"))
+        Assert.Equal({"28", "28"}, {Val(e.fs_total.Text).ToString, Val(e.fs_total_ent.Text).ToString})
+    End Sub
+
+    <Fact>
     Public Sub EmptyOrderASecondProductAndAComponentBeyondItsStockAreRefused()
         Dim e = NewOrder()
         Assert.Equal({"لا يمكن حفظ أمر إنتاج لا تحتوي على أصناف"}, Answer(Sub() Key(e, Keys.F9)))
