@@ -113,6 +113,7 @@ Public Class kinds
             Conn.Open()
             cmd.ExecuteNonQuery()
             Conn.Close()
+            BindingContext(DSet3.Tables("ku")).EndCurrentEdit()
             Dim cb1 As New SqlCommandBuilder(da_u), cb2 As New SqlCommandBuilder(da_f)
             da_u.Update(DSet3, "ku")
             da_f.Update(DSet3, "kf")

@@ -22,7 +22,7 @@ s17 bit NOT NULL DEFAULT 0, s18 bit NOT NULL DEFAULT 0, s19 bit NOT NULL DEFAULT
 par_printer nvarchar(255) NOT NULL DEFAULT '', invoice_printer nvarchar(255) NOT NULL DEFAULT '', invoice_printer_2 nvarchar(255) NOT NULL DEFAULT '', else_printer nvarchar(255) NOT NULL DEFAULT '',
 p_v bit NOT NULL DEFAULT 0, chk1 bit NOT NULL DEFAULT 0, chk2 bit NOT NULL DEFAULT 0, chk3 bit NOT NULL DEFAULT 0, chk4 nvarchar(255) NOT NULL DEFAULT '1', chk5 bit NOT NULL DEFAULT 0, chk6 bit NOT NULL DEFAULT 0, chk7 bit NOT NULL DEFAULT 0, chk8 bit NOT NULL DEFAULT 0, print_count int NOT NULL DEFAULT 1,
 v_f_hala bit NOT NULL DEFAULT 0, tax_view bit NOT NULL DEFAULT 0, tax_view_a bit NOT NULL DEFAULT 0, v_f1 bit NOT NULL DEFAULT 0, v_f2 bit NOT NULL DEFAULT 0, v_f3 bit NOT NULL DEFAULT 0, v_f4 bit NOT NULL DEFAULT 0, v_f5 bit NOT NULL DEFAULT 0, v_f6 bit NOT NULL DEFAULT 0, v_f7 bit NOT NULL DEFAULT 0, v_f8 bit NOT NULL DEFAULT 0, cost_view bit NOT NULL DEFAULT 0,
-defult_form nvarchar(255) NOT NULL DEFAULT N'بلا', view_user2 bit NOT NULL DEFAULT 0, inv_s_kind nvarchar(255) NOT NULL DEFAULT N'فاتورة نطاق المملكة',
+defult_form nvarchar(255) NOT NULL DEFAULT N'بلا', view_user2 bit NOT NULL DEFAULT 0, inv_s_kind nvarchar(255) NOT NULL DEFAULT N'ورقة رول',
 h_aten bit NOT NULL DEFAULT 0, l01 bit NOT NULL DEFAULT 0, m01 bit NOT NULL DEFAULT 0, tar bit NOT NULL DEFAULT 0, rep03 bit NOT NULL DEFAULT 0, rep04 bit NOT NULL DEFAULT 0, am_raseed bit NOT NULL DEFAULT 0, end_prog bit NOT NULL DEFAULT 0, cash bit NOT NULL DEFAULT 1, v_image bit NOT NULL DEFAULT 0,
 ent_open bit NOT NULL DEFAULT 0, ent_add bit NOT NULL DEFAULT 0, ent_edit bit NOT NULL DEFAULT 0, ent_dell bit NOT NULL DEFAULT 0, ent_tas bit NOT NULL DEFAULT 0)
 GO

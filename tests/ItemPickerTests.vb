@@ -95,6 +95,21 @@ Public Class ItemPickerTests
     End Sub
 
     <Fact>
+    Public Sub EditedUnitPriceIsSavedWithTheItem()
+        Fm.g_mainform.البضاعةالأصنافToolStripMenuItem.PerformClick()
+        Dim list = CType(Fm.g_mainform.ActiveMdiChild, all_kinds)
+        list.dg.CurrentCell = list.dg.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "1").Cells(0)
+        Raise(list.dg, "OnDoubleClick", EventArgs.Empty)
+        Fm.kinds.dg1.Rows(0).Selected = True
+        Answer(Sub() Fm.kinds.Button2.PerformClick(), Sub(n As n_units)
+                                                          n.k_unit_price1.Text = "2.75"
+                                                          n.Button2.PerformClick()
+                                                      End Sub)
+        Answer(Sub() Fm.kinds.Button3.PerformClick())
+        Assert.Equal("2.75", Vals("SELECT k_unit_price1 FROM kinds_units WHERE k_code='1'"))
+    End Sub
+
+    <Fact>
     Public Sub QuickItemFromAnUnknownBarcodeIsListedInThePickerAndPicked()
         Dim s = NewSale()
         s.k_n_nom.Text = "62844444"

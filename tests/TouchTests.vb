@@ -3,14 +3,14 @@ Public Class TouchTests
     Implements IDisposable
     ReadOnly t As touch
 
-    ''' <summary>Group 1 قرطاسية holds دفتر (10 % off its unit) and قلم, group 2 أدوات is empty; the cashier كاشير (roll receipts) logs in.</summary>
+    ''' <summary>Group 1 قرطاسية holds دفتر (10 % off its unit) and قلم, group 2 أدوات is empty; the cashier كاشير (the schema's default receipt layout) logs in.</summary>
     Public Sub New()
         Seed()
         Sql("UPDATE kinds SET k_kind1=@p0", "قرطاسية")
         Sql("UPDATE kinds_units SET k_khasm=10 WHERE k_code=@p0", "10")
         Sql("INSERT INTO t_group (g_nom, g_name) VALUES (1, @p0), (2, @p1)", "قرطاسية", "أدوات")
-        Sql("INSERT INTO users (U_username, U_pasward, u_level, defult_box_name, defult_Branch_Name, defult_form, inv_s_kind) VALUES (@p0, '1', @p1, @p2, @p3, @p4, @p5)",
-            "كاشير", "مستخدم", "الصندوق الرئيسي", "المخزن الرئيسي", "نقطة بيع لمس", "ورقة رول")
+        Sql("INSERT INTO users (U_username, U_pasward, u_level, defult_box_name, defult_Branch_Name, defult_form) VALUES (@p0, '1', @p1, @p2, @p3, @p4)",
+            "كاشير", "مستخدم", "الصندوق الرئيسي", "المخزن الرئيسي", "نقطة بيع لمس")
         Dim p As New pass
         p.Show()
         p.U_username.Text = "كاشير"
