@@ -84,6 +84,22 @@ Public Class InvoiceListTests
     End Sub
 
     <Fact>
+    Public Sub CashMenuStatementListsThePaidAmountsThroughTheBoxWithTheirTotals()
+        Dim p = NewPurchase()
+        PickAccount(p.Button2)
+        Pick(p.k_n_nom, "مسطرة") : p.countt.Text = "5" : p.sale_p.Text = "8" : p.Button1.PerformClick()
+        Answer(Sub() Key(p, Keys.F12), Sub(f As f_sumery)
+                                           f.cash.Text = "25"
+                                           f.cprint.Checked = False
+                                           f.Button2.PerformClick()
+                                       End Sub)
+        Fm.g_mainform.الخزينةToolStripMenuItem.PerformClick()
+        Dim k = Fm.kashf_h
+        Assert.Equal({"مبيعات 30 0", "مبيعات 45 0", "مشتريات 0 0", "مشتريات 0 25"}, k.dg.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("المستند").Value & " " & r.Cells("مدين").Value & " " & r.Cells("دائن").Value).OrderBy(Function(x) x))
+        Assert.Equal("مدين : 75   دائن : 25", k.totals.Text)
+    End Sub
+
+    <Fact>
     Public Sub ASelectedDocumentShowsItsLines()
         Dim s = Sales()
         s.Button9.PerformClick()
