@@ -33,7 +33,7 @@ Partial Public Class all_f_sale
             g_tax_l.Visible = True
         Else
             ' Columns are hidden by setting their width to zero rather than removing them, because
-            ' code here addresses them by fixed index (10, 12, 19, 15). Reordering the columns
+            ' code here addresses them by fixed index (11, 12, 19, 15). Reordering the columns
             ' would hide the wrong ones.
             ListView1.Columns(11).Width = 0
             List2.Columns(12).Width = 0

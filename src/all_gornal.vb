@@ -74,8 +74,8 @@ Public Class all_gornal
         Conn.Open()
         Dim SQL = String.Empty
         Dim DATE_from_S As String
-        ' The text is converted with the current culture. A text that is not a date throws here,
-        ' because the Leave handlers only warn.
+        ' The text is converted with the current culture. A text that is not a date was refused
+        ' above, since the Leave handlers only warn.
         Dim fromDate As Date = date_from.Text
         DATE_from_S = Format(fromDate, "MM/dd/yyyy")
 

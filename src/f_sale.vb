@@ -42,8 +42,8 @@ Partial Class f_sale
     Friend WithEvents Label11 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' The datasets, the adapter and CON are not created where they are declared, so they are
-    ''' Nothing until assigned. Any use before assignment raises NullReferenceException.
+    ''' DSet2 and CON are created where they are declared; DSet1 and the adapter are Nothing until
+    ''' assigned, and any use of them before that raises NullReferenceException.
     ''' </summary>
     Private DSet1 As DataSet
     Private DSet2 As New DataSet

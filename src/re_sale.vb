@@ -28,7 +28,7 @@ Partial Public Class re_sale
 
     ''' <summary>
     ''' Both names get the DataSet type, since one As clause covers every name in a VB Dim list.
-    ''' Class-level Dim is Private, and each field stays Nothing until code assigns it.
+    ''' Class-level Dim is Private, and both are created where they are declared.
     ''' </summary>
     Dim DSet1, DSet2 As New DataSet
     ''' <summary>

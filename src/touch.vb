@@ -82,8 +82,8 @@ Partial Public Class touch
     Friend WithEvents chk_raseed As System.Windows.Forms.TextBox
 
     ''' <summary>
-    ''' Dim at class level makes these fields Private. Nothing in this declaration creates them, so
-    ''' they hold Nothing until assigned, and reading a member first throws NullReferenceException.
+    ''' Dim at class level makes these fields Private. Only DSet2 is created here; DSet1 holds
+    ''' Nothing until assigned, and reading a member first throws NullReferenceException.
     ''' </summary>
     Dim DSet1 As DataSet
     Dim DSet2 As New DataSet
