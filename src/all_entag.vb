@@ -15,16 +15,16 @@ Public Class all_entag
         dg.Columns("id_ky").Visible = False
     End Sub
 
-    ''' <summary>Opens the order to view; t_Open_entag and entag's adapters take no parameters, so the id_ky goes into the text as in all_f_sale.</summary>
+    ''' <summary>Opens the order to view.</summary>
     Protected Overrides Sub open_row(ByVal r As DataRow)
         If Application.OpenForms().OfType(Of entag).Any Then
             msgbox_f0(" مفتوح مسبقا  ... يرجى الإغلاق قبل الاستمرار")
             Exit Sub
         End If
-        Dim ky_q As String = r("id_ky").ToString.Replace("'", "''")
-        SQLstr_entag = "SELECT * FROM entag WHERE id_ky='" & ky_q & "'"
-        SQLstr_sub_entag1 = "SELECT * FROM sub_entag1 WHERE id_ky='" & ky_q & "'"
-        SQLstr_sub_entag2 = "SELECT * FROM sub_entag2 WHERE id_ky_ent='" & ky_q & "'"
+        SQLstr_entag = "SELECT * FROM entag WHERE id_ky = @id_ky"
+        SQLstr_sub_entag1 = "SELECT * FROM sub_entag1 WHERE id_ky = @id_ky"
+        SQLstr_sub_entag2 = "SELECT * FROM sub_entag2 WHERE id_ky_ent = @id_ky"
+        entag.id_ky.Text = r("id_ky").ToString
         entag.hala.Text = "view"
         entag.hala2.Text = "عرض"
         entag.MdiParent = g_mainform

@@ -48,7 +48,6 @@ Partial Public Class all_f_sale
                 Exit Sub
             End If
         End If
-        Dim oto_q As String = oto00.Text.Replace("'", "''"), ky_q As String = id_ky0.Text.Replace("'", "''")
         Select Case g_kind0.EditValue
             Case "فواتير البيع"
                 If mode = "view" Then
@@ -62,9 +61,10 @@ Partial Public Class all_f_sale
                     res.lok_b()
                     Exit Sub
                 End If
-                SQLstr_f_sale = "SELECT * FROM f_sale WHERE oto='" & oto_q & "'"
-                SQLstr_sf_sale = "SELECT * FROM sf_sale WHERE id_ky='" & ky_q & "'"
+                SQLstr_f_sale = "SELECT * FROM f_sale WHERE id_ky = @id_ky"
+                SQLstr_sf_sale = "SELECT * FROM sf_sale WHERE id_ky = @id_ky"
                 Dim child As New f_sale
+                child.id_ky.Text = id_ky0.Text
                 child.hala.Text = If(edit, "edit", "view")
                 child.hala2.Text = If(edit, "تعديل", "عرض")
                 child.MdiParent = g_mainform
@@ -77,8 +77,9 @@ Partial Public Class all_f_sale
                     msgbox_f0(" مفتوح مسبقا  ... يرجى الإغلاق قبل الاستمرار")
                     Exit Sub
                 End If
-                SQLstr_re_sale = "SELECT * FROM re_sale WHERE oto='" & oto_q & "'"
-                SQLstr_sub_re_sale = "SELECT * FROM sub_re_sale WHERE id_ky='" & ky_q & "'"
+                SQLstr_re_sale = "SELECT * FROM re_sale WHERE id_ky = @id_ky"
+                SQLstr_sub_re_sale = "SELECT * FROM sub_re_sale WHERE id_ky = @id_ky"
+                re_sale.id_ky.Text = id_ky0.Text
                 re_sale.hala.Text = If(edit, "edit", "view")
                 re_sale.hala2.Text = If(edit, "تعديل", "عرض")
                 re_sale.MdiParent = g_mainform
@@ -91,8 +92,9 @@ Partial Public Class all_f_sale
                     msgbox_f0(" مفتوح مسبقا  ... يرجى الإغلاق قبل الاستمرار")
                     Exit Sub
                 End If
-                SQLstr_ard = "SELECT * FROM ard WHERE oto='" & oto_q & "'"
-                SQLstr_sub_ard = "SELECT * FROM sub_ard WHERE id_ky='" & ky_q & "'"
+                SQLstr_ard = "SELECT * FROM ard WHERE id_ky = @id_ky"
+                SQLstr_sub_ard = "SELECT * FROM sub_ard WHERE id_ky = @id_ky"
+                ard.id_ky.Text = id_ky0.Text
                 ard.hala.Text = If(edit, "edit", "view")
                 ard.hala2.Text = If(edit, "تعديل", "عرض")
                 ard.MdiParent = g_mainform

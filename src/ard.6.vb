@@ -10,6 +10,7 @@ Partial Public Class ard
         Try
             Dim DSet2 As New DataSet
             Dim DT_s_rec As New SqlDataAdapter(SQLstr_ard, Conn)
+            DT_s_rec.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             DSet2.Clear()
             DT_s_rec.Fill(DSet2, "f_slae")
             oto.DataBindings.Add("Text", DSet2, "f_slae.oto")
@@ -62,6 +63,7 @@ Partial Public Class ard
             Conn.Open()
 
             Dim DT_sub_fs_sale As New SqlDataAdapter(SQLstr_sub_ard, Conn)
+            DT_sub_fs_sale.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             DT_sub_fs_sale.Fill(DSet2, "sub_ard")
             Conn.Close()
             ' Only designer columns are shown, mapped by position. Columns 0, 19 and 20 get no
@@ -110,6 +112,7 @@ Partial Public Class ard
         Dim DSet3 As New DataSet
         Dim DSet4 As New DataSet
         Dim DT_sub_fs_sale2 As New SqlDataAdapter(SQLstr_sub_ard, Conn)
+        DT_sub_fs_sale2.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
 
 
         ' The command builder derives INSERT, UPDATE and DELETE from the SQLstr_sub_ard SELECT, so

@@ -112,6 +112,7 @@ Partial Public Class entag
                 Dim DG1_changes As New DataSet
                 Dim new_DG1 As New DataSet
                 Dim DG1_ad As New SqlDataAdapter(SQLstr_sub_entag1, Conn)
+                DG1_ad.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
                 Dim cm_ad As New SqlCommandBuilder(DG1_ad)
                 ' This commits the grid's pending cell edit into DSet2 so that HasChanges and
                 ' GetChanges include it.
@@ -148,6 +149,7 @@ Partial Public Class entag
                 Dim DG1_changes As New DataSet
                 Dim new_DG1 As New DataSet
                 Dim DG1_ad As New SqlDataAdapter(SQLstr_sub_entag2, Conn)
+                DG1_ad.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
                 Dim cm_ad As New SqlCommandBuilder(DG1_ad)
                 If DSet22.Tables.Contains("sub_entag2") Then Me.BindingContext(DSet22, "sub_entag2").EndCurrentEdit()
                 If DSet22.HasChanges Then

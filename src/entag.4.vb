@@ -190,6 +190,7 @@ Partial Public Class entag
         Try
             Dim DSet As New DataSet
             Dim DAdapter As New SqlClient.SqlDataAdapter(SQLstr_entag, Conn)
+            DAdapter.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
 
             DSet.Clear()
             DAdapter.Fill(DSet, "entag")
@@ -239,6 +240,7 @@ Partial Public Class entag
             ' needed.
             Conn.Open()
             Dim DAdapter As New SqlClient.SqlDataAdapter(SQLstr_sub_entag1, Conn)
+            DAdapter.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
 
             DAdapter.Fill(DSet2, "sub_entag1")
 
@@ -290,6 +292,7 @@ Partial Public Class entag
 
             Conn.Open()
             Dim DAdapter As New SqlClient.SqlDataAdapter(SQLstr_sub_entag2, Conn)
+            DAdapter.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
 
             DAdapter.Fill(DSet22, "sub_entag2")
 

@@ -304,6 +304,7 @@ Partial Public Class f_sale
         Try
             Dim ds As New DataSet
             Dim Da As New SqlDataAdapter(SQLstr_f_sale, Conn)
+            Da.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             ds.Clear()
             ' The table name here must match the "f_slae." prefix in every binding below.
             Da.Fill(ds, "f_slae")
@@ -363,6 +364,7 @@ Partial Public Class f_sale
 
 
             daark = New SqlDataAdapter(SQLstr_sf_sale, Conn)
+            daark.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             daark.Fill(DSet2, "sf_sale")
             Conn.Close()
 
@@ -427,6 +429,7 @@ Partial Public Class f_sale
         Dim daa As SqlDataAdapter
 
         daa = New SqlDataAdapter(SQLstr_sf_sale, Conn)
+        daa.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
         Dim cb As SqlCommandBuilder = New SqlCommandBuilder(daa)
         ' Commits the cell being edited, so its value is counted in HasChanges.
         Me.BindingContext(DSet2, "sf_sale").EndCurrentEdit()

@@ -242,6 +242,7 @@ Partial Public Class gard
         Try
             ds = New DataSet
             sda = New SqlDataAdapter(SQLstr_gard, Conn)
+            sda.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             ds.Clear()
             sda.Fill(ds, "gard")
             oto.DataBindings.Add("Text", ds, "gard.oto")

@@ -173,23 +173,29 @@ Public Class gornal
             msgbox_f0("لا يوجد سند مرتبط بهذا القيد")
             Exit Sub
         End If
-        Dim w = " WHERE id_ky='" & t.Rows(0)(0).ToString.Replace("'", "''") & "'"
+        Const w As String = " WHERE id_ky = @id_ky"
+        Dim ky As String = t.Rows(0)(0).ToString
         Select Case tb
             Case "f_sale"
                 SQLstr_f_sale = "SELECT * FROM f_sale" & w : SQLstr_sf_sale = "SELECT * FROM sf_sale" & w
                 Dim f As New f_sale
+                f.id_ky.Text = ky
                 f.hala.Text = "view" : f.MdiParent = g_mainform : f.Show() : f.t_Open_f_sale()
             Case "re_sale"
                 SQLstr_re_sale = "SELECT * FROM re_sale" & w : SQLstr_sub_re_sale = "SELECT * FROM sub_re_sale" & w
+                re_sale.id_ky.Text = ky
                 re_sale.hala.Text = "view" : re_sale.MdiParent = g_mainform : re_sale.Show() : re_sale.t_Open_f_sale()
             Case "f_purch"
                 SQLstr_f_purch = "SELECT * FROM f_purch" & w : SQLstr_sub_purch = "SELECT * FROM sub_purch" & w
+                f_purch.id_ky.Text = ky
                 f_purch.hala.Text = "view" : f_purch.MdiParent = g_mainform : f_purch.Show() : f_purch.t_Open_f_purch()
             Case "f_re_purch"
                 SQLstr_f_re_purch = "SELECT * FROM f_re_purch" & w : SQLstr_sub_re_purch = "SELECT * FROM sub_re_purch" & w
+                f_re_purch.id_ky.Text = ky
                 f_re_purch.hala.Text = "view" : f_re_purch.MdiParent = g_mainform : f_re_purch.Show() : f_re_purch.t_Open_f_re_purch()
             Case "gard"
                 SQLstr_gard = "SELECT * FROM gard" & w : SQLstr_sub_gard = "SELECT * FROM sub_gard" & w
+                gard.id_ky.Text = ky
                 gard.hala.Text = "view" : gard.MdiParent = g_mainform : gard.Show() : gard.t_Open_gard()
         End Select
     End Sub

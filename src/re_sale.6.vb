@@ -13,6 +13,7 @@ Partial Public Class re_sale
         Try
             Dim DSet As New DataSet
             Dim Adapter As New SqlDataAdapter(SQLstr_re_sale, Conn)
+            Adapter.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
 
             DSet.Clear()
             ' Every binding path below starts with this table name, so they must match it exactly.
@@ -75,6 +76,7 @@ Partial Public Class re_sale
             ' The connection is opened here, so Fill leaves it open. The Close after it is needed.
             Conn.Open()
             Dim Adapter2 As New SqlDataAdapter(SQLstr_sub_re_sale, Conn)
+            Adapter2.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
 
             ' DSet2 is also the set the save handler writes back, so grid edits land in the table
             ' that gets saved.
@@ -142,6 +144,7 @@ Partial Public Class re_sale
         Dim DSet2_Ch As New DataSet
         Dim Changes As New DataSet
         Dim objAdapter As New SqlDataAdapter(SQLstr_sub_re_sale, Conn)
+        objAdapter.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
         Dim objBuilder As New SqlCommandBuilder(objAdapter)
 
         ' Commits the cell still being edited, so HasChanges can see it.
