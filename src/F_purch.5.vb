@@ -239,7 +239,7 @@ Partial Public Class f_purch
     End Sub
 
     ''' <summary>
-    ''' The form receives keys typed in child controls only when KeyPreview is on. F5 does nothing.
+    ''' The form receives keys typed in child controls only when KeyPreview is on.
     ''' </summary>
     Private Sub f_sale_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 

@@ -60,7 +60,7 @@ Partial Public Class ard
         End If
 
 
-        ' The lookup below runs only for numeric text longer than 8 characters.
+        ' The lookup below runs only for numeric text of 8 characters or more.
         If IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
             ' Single quotes are doubled because the barcode is placed inside SQL string literals
             ' below.

@@ -80,9 +80,8 @@ Partial Public Class ard
                 fs_safi.Text = TotalAmount.Text
                 unit_count.Text = Convert.ToDouble(gerTotal(dg, 5))
                 f_tax.Text = Convert.ToDouble(gerTotal(dg, 11))
-                ' For a cash sale the paid amount is set to the net, so the remainder is always 0.
-                ' For a deferred sale the entered paid amount is kept and only the remainder is
-                ' recomputed. Any other choice leaves both fields as they were.
+                ' A cash sale sets the paid amount to the net and a deferred one recomputes the
+                ' remainder; sum_all_invoice below then sets both again as Button1 does.
                 If fs_pmethod.EditValue = "نقدي" Then
                     fs_madfo.Text = (fs_safi.Text)
                     fs_baki.Text = (NZ(fs_safi.Text) - NZ(fs_madfo.Text))

@@ -88,8 +88,8 @@ Partial Public Class f_sale
                 edit_count.sf_a_total.Text = (edit_count.sf_count.Text * edit_count.sf_sale.Text) - CDbl(NZ(edit_count.k_khasm0_c.Text))
                 edit_count.sf_total.Text = edit_count.sf_b_total.Text - NZ(edit_count.k_khasm0_c.Text)
 
-                ' Tax applies only when tax is enabled globally and the item is taxable. Otherwise
-                ' it is 0.
+                ' Tax applies only when tax is enabled globally, the item is taxable and ac_tax is
+                ' unchecked. Otherwise it is 0.
                 If tax_ok0 = True Then
                     If edit_count.k_tax.Checked = True And ac_tax.Checked = False Then
                         ' Tax is the after-discount total times the rate, e.g. 90 * 15 / 100 =

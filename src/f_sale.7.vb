@@ -45,7 +45,7 @@ Partial Public Class f_sale
         '----dataset--------------------
         Dim str As String = ""
         Dim DsR As New DataSet
-        ' safii is the line price less its discount amount, for example 100 - 30 / 2 = 85. The item
+        ' safii is the line price less its discount per unit, for example 100 - 30 / 2 = 85. The item
         ' price cell is bound to it.
         str = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         str += " WHERE id_ky = @id_ky"

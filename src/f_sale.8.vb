@@ -44,8 +44,8 @@ Partial Public Class f_sale
 
     End Sub
     ''' <summary>
-    ''' Each key goes through PerformClick, so it behaves exactly like its button, and a disabled or
-    ''' hidden button ignores its key.
+    ''' Each function key but F4 goes through PerformClick, so it behaves exactly like its button,
+    ''' and a disabled or hidden button ignores its key.
     ''' </summary>
     Private Sub f_sale_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F5 Then

@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Item picker for the screen named in f. fill_all_kinds loads the matching rows, and kind_in_in
-''' copies the chosen row into that screen's default form instance.
+''' copies the chosen row into that screen's default form instance (for f_sale, the one shown);
+''' a modal caller copies it itself.
 ''' </summary>
 Public Class kind_in
 

@@ -50,7 +50,7 @@ Partial Public Class re_sale
     End Sub
 
     ''' <summary>
-    ''' Only numeric input longer than 8 characters is looked up as a barcode; the branches above
+    ''' Only numeric input of 8 characters or more is looked up as a barcode; the branches above
     ''' keep focus in the field for unresolved short input.
     ''' </summary>
     Sub leave_code()

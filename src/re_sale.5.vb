@@ -237,7 +237,7 @@ Partial Public Class re_sale
         frm.ac_name.Text = ac_name0.Text
         Dim sql As String = ""
         Dim ds As New DataSet
-        ' safii is the row's sale price minus its discount amount, and it is printed in the price
+        ' safii is the row's sale price minus its discount per unit, and it is printed in the price
         ' column.
         sql = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sub_re_sale "
         sql = sql & " WHERE id_ky = @id_ky"

@@ -82,7 +82,7 @@ Partial Public Class touch
         Dim m_ds5 As New DataSet
 
 
-        ' safii is the unit price less the line discount, e.g. sf_sale 10 and sf_khasm_c 4 on 2 give 8.
+        ' safii is the unit price less the line discount per unit, e.g. sf_sale 10 and sf_khasm_c 4 on 2 give 8.
         strSQL = "SELECT * , sf_sale - sf_khasm_c / sf_count AS safii from  sf_sale "
         strSQL = strSQL & " WHERE id_ky = @id_ky"
 

@@ -48,7 +48,7 @@ Partial Public Class touch
         Dim Da As SqlDataAdapter
 
         sql2 = " SELECT sf_sale.oto, sf_sale.fs_code, sf_sale.sf_k_code, sf_sale.sf_k_name, sf_sale.sf_k_unit_name, sf_sale.sf_count, sf_sale.sf_sale, sf_sale.sf_b_total, sf_sale.sf_khasm_p "
-        ' safii is the unit price net of the per-line cash discount, so a line with sf_sale 100
+        ' safii is the unit price net of the line's cash discount per unit, so a line with sf_sale 100
         ' and sf_khasm_c 20 on 2 prints 90. The inner join leaves out any line whose code and unit have
         ' no kinds_units row.
         sql2 += ",sf_sale.sf_khasm_c,sf_sale.sf_a_total, sf_sale.sf_tax, sf_sale.sf_total, sf_sale.sf_sale - sf_sale.sf_khasm_c / sf_sale.sf_count AS safii, kinds_units.k_unit_price3 "
@@ -429,8 +429,8 @@ Partial Public Class touch
 
 
     ''' <summary>
-    ''' The form sees these keys only when KeyPreview is on. The function keys fire the same
-    ''' handlers as clicking the buttons.
+    ''' The form sees these keys only when KeyPreview is on. F8 to F12 fire the same handlers as
+    ''' clicking the buttons.
     ''' </summary>
     Private Sub f_sale_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
