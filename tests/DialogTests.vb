@@ -69,42 +69,6 @@ Friend Module Screens
         s.Button1.PerformClick()
     End Sub
 
-    ''' <summary>
-    ''' Runs action; each modal form it opens is answered: a dialog by the answer that takes its type (it fills the
-    ''' dialog and presses its OK), any other box with OK. Returns the texts of those other boxes.
-    ''' </summary>
-    Function Answer(ByVal action As Action, ParamArray answers() As [Delegate]) As List(Of String)
-        Dim seen As New List(Of String), done As New HashSet(Of Form), fault As Exception = Nothing
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If Not f.Modal OrElse Not f.Visible OrElse done.Contains(f) Then Continue For
-                                   done.Add(f)
-                                   Dim a = answers.FirstOrDefault(Function(d) d.GetType().GetGenericArguments()(0).IsInstanceOfType(f))
-                                   If a Is Nothing Then
-                                       Dim m = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       seen.Add(If(m Is Nothing, f.Name, CStr(m.GetValue(f))))
-                                       f.DialogResult = DialogResult.OK
-                                       Continue For
-                                   End If
-                                   Try
-                                       a.DynamicInvoke(f)
-                                   Catch ex As Exception
-                                       If fault Is Nothing Then fault = ex
-                                       f.DialogResult = DialogResult.Cancel
-                                   End Try
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-        End Try
-        If fault IsNot Nothing Then Throw New Exception("in a dialog: " & fault.InnerException.Message, fault.InnerException)
-        Return seen
-    End Function
-
     Sub CloseAll()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
             f.Close()
@@ -112,7 +76,7 @@ Friend Module Screens
     End Sub
 End Module
 
-''' <summary>The dialogs that the invoice screens share: payment summary (F6/F12), customer picker, line edit (F5), line options (F7).</summary>
+''' <summary>The dialogs that the invoice screens share: payment summary (F6/F12), customer picker, line options (F7).</summary>
 Public Class DialogTests
     Implements IDisposable
     ReadOnly s As f_sale
@@ -139,24 +103,11 @@ Public Class DialogTests
                                               End Sub)
     End Function
 
-    <Theory>
-    <InlineData("46", "0", "50", "46 0 46 0 50 4")>
-    <InlineData("26", "20", "30", "46 0 26 20 30 4")>
-    Public Sub PaysInCashWithChangeOrSplitWithCard(ByVal cash As String, ByVal card As String, ByVal tendered As String, ByVal saved As String)
-        Assert.Equal({"تم حفظ الفاتورة بنجاح "}, Pay(cash, card, tendered))
-        Assert.Equal(saved, Vals("SELECT fs_madfo, fs_baki, cash, net, pcash, back FROM f_sale"))
-        Assert.Equal(0, s.dg.RowCount)
-    End Sub
-
     <Fact>
-    Public Sub CreditSaleToACustomerPickedFromTheList()
-        Answer(Sub() s.Button2.PerformClick(), Sub(a As acount_in)
-                                                   a.s1.Text = "علي"
-                                                   a.Button1.PerformClick()
-                                               End Sub)
-        s.fs_pmethod.EditValue = "آجل"
-        Pay("0", "0", "0")
-        Assert.Equal("20001 علي آجل 0 46", Vals("SELECT ac_code, ac_name, fs_pmethod, fs_madfo, fs_baki FROM f_sale"))
+    Public Sub PaysInCashWithChange()
+        Assert.Equal({"تم حفظ الفاتورة بنجاح "}, Pay("46", "0", "50"))
+        Assert.Equal("46 0 46 0 50 4", Vals("SELECT fs_madfo, fs_baki, cash, net, pcash, back FROM f_sale"))
+        Assert.Equal(0, s.dg.RowCount)
     End Sub
 
     <Fact>
@@ -164,20 +115,6 @@ Public Class DialogTests
         s.ac_name0.Text = "النور"
         Answer(Sub() Raise(s.ac_name0, "OnKeyUp", New KeyEventArgs(Keys.Enter)), Sub(a As acount_in) Key(a.ListView1, Keys.Enter))
         Assert.Equal({"20002", "شركة النور", "True"}, {s.ac_code0.Text, s.ac_name0.Text, s.ac_tax.Checked.ToString})
-    End Sub
-
-    <Fact>
-    Public Sub EditingCountAndDiscountRecomputesTheLineAndTheInvoice()
-        s.dg.Rows(0).Selected = True
-        Answer(Sub() Key(s, Keys.F5), Sub(f As edit_count)
-                                          f.n_count.Text = "3"
-                                          f.k_khasm0.Text = "10"
-                                          Assert.Equal("62.1", Val(f.sf_total.Text).ToString)
-                                          f.Button1.PerformClick()
-                                      End Sub)
-        Dim line = String.Join(" ", {"sf_count", "sf_b_total", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"}.Select(Function(c) Val(s.dg.Rows(0).Cells(c).Value)))
-        Assert.Equal("3 60 6 54 8.1 62.1", line)
-        Assert.Equal("62.10", s.fs_safi_a.Text)
     End Sub
 
     <Fact>

@@ -27,16 +27,29 @@ Public Module Harness
         f.Dispose()
     End Sub
 
-    ''' <summary>Runs an action while a timer answers every modal box it opens with the given result; returns the texts those boxes showed.</summary>
-    Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
-        Dim seen As New List(Of String), answered As New HashSet(Of Form)
+    ''' <summary>
+    ''' Runs action; each modal form it opens is answered: a dialog by the answer that takes its type (it fills the
+    ''' dialog and presses its OK), any other box with result. Returns the texts of those other boxes.
+    ''' </summary>
+    Public Function Answer(ByVal result As DialogResult, ByVal action As Action, ParamArray answers() As [Delegate]) As List(Of String)
+        Dim seen As New List(Of String), answered As New HashSet(Of Form), fault As Exception = Nothing
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                answered.RemoveWhere(Function(f) Not f.Visible)
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If Not f.Modal OrElse Not f.Visible OrElse Not answered.Add(f) Then Continue For
-                                   seen.Add(BoxText(f))
-                                   f.DialogResult = answer
+                                   Dim a = answers.FirstOrDefault(Function(d) d.GetType().GetGenericArguments()(0).IsInstanceOfType(f))
+                                   If a Is Nothing Then
+                                       seen.Add(BoxText(f))
+                                       f.DialogResult = result
+                                       Continue For
+                                   End If
+                                   Try
+                                       a.DynamicInvoke(f)
+                                   Catch ex As Exception
+                                       If fault Is Nothing Then fault = ex
+                                       f.DialogResult = DialogResult.Cancel
+                                   End Try
                                Next
                            End Sub
         t.Start()
@@ -45,7 +58,13 @@ Public Module Harness
         Finally
             t.Stop()
         End Try
+        If fault IsNot Nothing Then Throw New Exception("in a dialog: " & fault.InnerException.Message, fault.InnerException)
         Return seen
+    End Function
+
+    ''' <summary>Answer, with OK for the boxes.</summary>
+    Public Function Answer(ByVal action As Action, ParamArray answers() As [Delegate]) As List(Of String)
+        Return Answer(DialogResult.OK, action, answers)
     End Function
 
     ''' <summary>The message of a box: Mono's MessageBox keeps it in a private field, a form of the program in its labels.</summary>

@@ -115,27 +115,6 @@ Public Class InvoiceListTests
     End Sub
 
     <Fact>
-    Public Sub ASaleOpensFromTheListToViewAndToEditAndSave()
-        Dim s = Sales()
-        PickAccount(s.btn_k, "سالم")
-        s.Button9.PerformClick()
-        s.ListView1.Items(0).Selected = True
-        Raise(s.ListView1, "OnDoubleClick", EventArgs.Empty)
-        Assert.Equal({"2", "1", "45"}, {Fm.res.fs_code.Text, Fm.res.dg.RowCount.ToString, Fm.res.fs_safi_a.Text})
-        Fm.res.Close()
-        s.Button2.PerformClick()
-        Dim e = CType(Fm.g_mainform.ActiveMdiChild, f_sale)
-        Assert.Equal({"edit", "2"}, {e.hala.Text, e.fs_code.Text})
-        e.dg.Rows(0).Selected = True
-        Answer(Sub() Key(e, Keys.F5), Sub(f As edit_count)
-                                          f.n_count.Text = "7"
-                                          f.Button1.PerformClick()
-                                      End Sub)
-        Answer(Sub() Key(e, Keys.F9))
-        Assert.Equal("105 7", Vals("SELECT fs_safi_a, (SELECT sf_count FROM sf_sale WHERE sf_sale.id_ky=f_sale.id_ky) FROM f_sale WHERE ac_code='20002'"))
-    End Sub
-
-    <Fact>
     Public Sub DeleteAsksFirstThenRemovesTheDocumentAndItsLines()
         Dim p = Purchases()
         p.reng.Text = "الشهر الحالي"

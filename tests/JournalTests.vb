@@ -30,7 +30,7 @@ Public Class JournalTests
     ''' <summary>Searches; returns the boxes shown, the listed entry numbers and the debit total.</summary>
     Private Function Search(Optional ByVal f As all_gornal = Nothing) As String
         f = If(f, l)
-        Dim seen = Answering(DialogResult.OK, Sub() f.Button9.PerformClick())
+        Dim seen = Answer(Sub() f.Button9.PerformClick())
         Return String.Concat(seen.Select(Function(m) m & " / ")) & String.Join(" ", f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(4).Text)) & " / " & f.g1.Text
     End Function
 
@@ -73,7 +73,7 @@ Public Class JournalTests
         Raise(l.ListView1, "OnDoubleClick", EventArgs.Empty)
         Dim g = Fm.gornal
         Assert.Equal({"view", "2", "فواتير المشتريات"}, {g.hala.Text, g.gor_id0.Text, g.s_kind.Text})
-        Assert.Empty(Answering(DialogResult.OK, Sub() g.Button5.PerformClick()))
+        Assert.Empty(Answer(Sub() g.Button5.PerformClick()))
         Assert.Equal({"7", "مورد أول"}, {Fm.f_purch.fs_code.Text, Fm.f_purch.ac_name0.Text})
     End Sub
 
@@ -81,7 +81,7 @@ Public Class JournalTests
     Public Sub DeletesAnEntryAndReleasesItsDocument()
         Search()
         SelectEntry("2")
-        Assert.Equal({"هل أنت متأكد من هذا الإجراء", "تم حذف القيد الذي اخترته"}, Answering(DialogResult.Yes, Sub() l.Button1.PerformClick()))
+        Assert.Equal({"هل أنت متأكد من هذا الإجراء", "تم حذف القيد الذي اخترته"}, Answer(DialogResult.Yes, Sub() l.Button1.PerformClick()))
         Assert.Equal("4 1 / 130", Search())
         Assert.Equal("0 0", Vals("SELECT (SELECT COUNT(*) FROM gornal WHERE id_ky='k2'), (SELECT COUNT(*) FROM sub_gornal WHERE id_ky='k2')"))
         Assert.Equal("0  False", Vals("SELECT gor_id, gor_id_ky, lok FROM f_purch"))
@@ -90,7 +90,7 @@ Public Class JournalTests
     <Fact>
     Public Sub PrintsTheList()
         Search()
-        Answering(DialogResult.OK, Sub() l.Button6.PerformClick())
+        Answer(Sub() l.Button6.PerformClick())
         Dim text = Preview("f_rep01")
         Assert.Contains("قيود اليومية", text)
         Assert.Contains($"31/12/{y} | 2 | قيد مرحل من السندات | قيد مبدئي | 500 | 500", text)

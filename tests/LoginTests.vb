@@ -9,7 +9,7 @@ Public Class LoginTests
         f.Show()
         f.U_username.Text = user
         f.U_pasward.Text = password
-        messages = Answering(DialogResult.OK, Sub() f.Button1.PerformClick())
+        messages = Answer(Sub() f.Button1.PerformClick())
         Dim result As DialogResult = f.DialogResult
         f.Dispose()
         Return result

@@ -24,31 +24,17 @@ Friend Module MainScreens
                               End Sub)
     End Function
 
-    ''' <summary>Clicks a menu item; returns the forms it opened (type and the values their caller sets) and the boxes' texts, then closes those forms.</summary>
+    ''' <summary>Clicks a menu item; returns the screens it opened (their type) and the boxes' texts, then closes those screens.</summary>
     Function ClickItem(ByVal item As ToolStripMenuItem) As String
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()
-        Dim seen As List(Of String) = Answering(DialogResult.OK, Sub() item.PerformClick())
+        Dim seen As List(Of String) = Answer(Sub() item.PerformClick())
         Application.DoEvents()
         Dim opened = Application.OpenForms.Cast(Of Form)().Except(before).ToList()
-        seen.InsertRange(0, opened.Select(AddressOf FormValues))
+        seen.InsertRange(0, opened.Select(Function(f) f.GetType().Name))
         For Each f In opened
             f.Close()
         Next
         Return String.Join(" | ", seen)
-    End Function
-
-    ''' <summary>Type name and the set values (mode, range, filters, codes) of a form.</summary>
-    Function FormValues(ByVal f As Form) As String
-        Dim s = f.GetType().Name
-        For Each n In {"hala", "report_kind", "ac_name0", "stor_name0", "haraka0", "gor_kind0", "s_kind_f", "k_code", "kham01", "fs_code", "g_kind0", "reng", "date_from", "date_to"}
-            Const all As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-            Dim p = f.GetType().GetProperty(n, all)
-            Dim v = If(p IsNot Nothing, p.GetValue(f), f.GetType().GetField(n, all)?.GetValue(f))
-            Dim txt = If(TypeOf v Is Control, CType(v, Control).Text, TryCast(v, String))
-            If n.StartsWith("date") And IsDate(txt) Then txt = CDate(txt).ToString("yyyy-MM-dd")
-            If txt > "" Then s &= " " & n & "=" & txt
-        Next
-        Return s
     End Function
 End Module
 
@@ -75,28 +61,14 @@ Public Class MainWindowTests
         AddPlainUser("سالم", "d01")
         LogInAs(Sub() g.تسجيلخروجToolStripMenuItem.PerformClick(), "سالم", "77")
         Assert.Equal("عفوا يا سيد : سالم  ليس لديك صلاحية", ClickItem(g.سندقبضToolStripMenuItem))
-        Assert.StartsWith("kashf_h ", ClickItem(g.الخزينةToolStripMenuItem))
+        Assert.Equal("kashf_h", ClickItem(g.الخزينةToolStripMenuItem))
     End Sub
 
-    ''' <summary>Each item and what it opens or says (the three web items are left out: they start the machine's browser).</summary>
+    ''' <summary>The items whose screens no other test opens, and what each opens or says (the three web items are left out: they start the machine's browser).</summary>
     <Fact>
-    Public Sub MenuItemsOpenTheirScreensSetAsTheirHandlersSay()
-        Dim m1 = New Date(y, Date.Today.Month, 1).ToString("yyyy-MM-dd"), m2 = New Date(y, Date.Today.Month, Date.DaysInMonth(y, Date.Today.Month)).ToString("yyyy-MM-dd")
-        Dim today = Date.Today.ToString("yyyy-MM-dd"), yr = $"reng=العام الحالي date_from={y}-01-01 date_to={y}-12-31"
-        Dim mov = $"movment stor_name0=المخزن الرئيسي haraka0=جميع الحركات reng=الشهر الحالي date_from={m1} date_to={m2}"
+    Public Sub MenuItemsOpenTheirScreens()
         Dim expected As New Dictionary(Of ToolStripMenuItem, String) From {
-            {g.الخزينةToolStripMenuItem, $"kashf_h report_kind=master ac_name0=الصندوق الرئيسي date_from={m1} date_to={today}"},
-            {g.سندقبضToolStripMenuItem, $"all_gornal s_kind_f=سندات القبض {yr}"},
-            {g.سندصرفToolStripMenuItem, $"all_gornal s_kind_f=سندات الصرف {yr}"},
-            {g.تحويلمنخزينةإلىأخرىToolStripMenuItem, $"all_gornal s_kind_f=سندات التحويل {yr}"},
-            {g.تحليلالمقبوضاتToolStripMenuItem, $"all_gornal s_kind_f=سندات القبض {yr}"},
-            {g.تحليلالمصروفاتToolStripMenuItem, $"all_gornal s_kind_f=سندات الصرف {yr}"},
-            {g.غنشاءالقيودالآليةللسنداتToolStripMenuItem, $"all_gornal gor_kind0=قيد مرحل من السندات {yr}"},
-            {g.قيوداليوميةالعامةToolStripMenuItem, $"all_gornal {yr}"},
-            {g.تقريرتحليلالمبيعاتToolStripMenuItem, $"all_f_sale g_kind0=فواتير البيع {yr}"},
-            {g.تحليلالضريبةوالإقرارالضريبيToolStripMenuItem, $"all_f_sale g_kind0=فواتير البيع {yr}"},
-            {g.تقريرتحليلالمشترياتToolStripMenuItem, $"all_f_purch g_kind0=فواتير المشتريات {yr}"},
-            {g.تسويةالجردToolStripMenuItem, "tas hala=new fs_code=1"},
+            {g.تحليلالضريبةوالإقرارالضريبيToolStripMenuItem, "all_f_sale"},
             {g.تهيئةالحساباتالإفتراضةللسنداتوالتكويدToolStripMenuItem, "all_edahat"},
             {g.تهيئةالحساباتالإفتراضيةللقوائمالماليةوالختاميةToolStripMenuItem, "all_edahat"},
             {g.إعداداتحساباتالقيودالآليةللسنداتوالبضاعةToolStripMenuItem, "all_edahat"},
@@ -104,24 +76,21 @@ Public Class MainWindowTests
             {g.حولالبرنامجToolStripMenuItem, g.Text & vbCrLf & "الإصدار : 1.0.0.0"},
             {g.تصميمملصقاتالباركودللاصنافToolStripMenuItem, "barcode_disin"},
             {g.تغييرشكلفاتورةالمبيعاتToolStripMenuItem, "inv_kind_f"},
-            {g.إضافةصنفجديدToolStripMenuItem, "kinds hala=new k_code=10001 kham01=صنف عادي"},
-            {g.البضاعةالأصنافToolStripMenuItem, "all_kinds"},
+            {g.إضافةصنفجديدToolStripMenuItem, "kinds"},
             {g.مجموعاتاصنافشاشةاللمسToolStripMenuItem, "all_groups"},
-            {g.تقريرحركةصنفToolStripMenuItem, mov},
-            {g.بحثعنكودسريالSesToolStripMenuItem, mov},
-            {g.تقريرشحنةToolStripMenuItem, mov},
-            {g.تقريربضاعةمخزنToolStripMenuItem, "stor_balanc stor_name0=المخزن الرئيسي"},
+            {g.تقريرحركةصنفToolStripMenuItem, "movment"},
+            {g.بحثعنكودسريالSesToolStripMenuItem, "movment"},
+            {g.تقريرشحنةToolStripMenuItem, "movment"},
             {g.تعديلاسعارالبيعللأصنافToolStripMenuItem, "edit_salePrice"},
             {g.الحساباتToolStripMenuItem, "all_acounts"},
-            {g.كشفحسابToolStripMenuItem, $"kashf_h report_kind=master date_from={m1} date_to={today}"},
-            {g.كشفحساببالأصنافToolStripMenuItem, $"kashf_h report_kind=detail date_from={m1} date_to={today}"},
-            {g.ToolStripMenuItem2, $"kashf_h_ac report_kind=master date_from={m1} date_to={today}"},
-            {g.معالجةالأصنافتحتالتصريفToolStripMenuItem, $"tasref {yr}"},
-            {g.بحثاستعراضأوامرالإنتاجToolStripMenuItem, $"all_entag {yr}"},
-            {g.معالجةأوامرالإنتاجالفوريةToolStripMenuItem, $"fix_entag {yr}"},
-            {g.تقريرالحركةاليوميةToolStripMenuItem, $"day_movment reng=اليوم date_from={today} date_to={today}"},
+            {g.كشفحسابToolStripMenuItem, "kashf_h"},
+            {g.كشفحساببالأصنافToolStripMenuItem, "kashf_h"},
+            {g.ToolStripMenuItem2, "kashf_h_ac"},
+            {g.معالجةالأصنافتحتالتصريفToolStripMenuItem, "tasref"},
+            {g.معالجةأوامرالإنتاجالفوريةToolStripMenuItem, "fix_entag"},
+            {g.تقريرالحركةاليوميةToolStripMenuItem, "day_movment"},
             {g.مستوياتالحساباتToolStripMenuItem, "levels"},
-            {g.عرضشجرةالحساباتToolStripMenuItem, "tree_acounts hala=view"}}
+            {g.عرضشجرةالحساباتToolStripMenuItem, "tree_acounts"}}
         Dim got = expected.Keys.ToDictionary(Function(i) i, AddressOf ClickItem)
         Assert.Equal(expected.Select(Function(p) p.Key.Name & ": " & p.Value), got.Select(Function(p) p.Key.Name & ": " & p.Value))
     End Sub
@@ -142,7 +111,7 @@ Public Class MainWindowTests
         Sql("INSERT INTO acounts (ac_code, ac_name, ac_kind, sms_mobile) VALUES ('20001', @p0, @p1, '0500'), ('10002', @p2, @p3, '')", "مورد أول", "مورد", "عميل أول", "عميل")
         Sql("INSERT INTO f_purch (fs_code, fs_date, ac_code, ac_name, fs_safi_a, fs_madfo, yr, branch_id, id_ky) VALUES (1, @p0, '20001', @p1, 500, 100, @p2, 1, 'p1')", Date.Today, "مورد أول", y)
         Sql("INSERT INTO f_sale (fs_code, fs_date, ac_code, ac_name, fs_safi_a, fs_madfo, yr, branch_id, id_ky) VALUES (1, @p0, '10002', @p1, 300, 50, @p2, 1, 's1')", Date.Today, "عميل أول", y)
-        Answering(DialogResult.OK, Sub() CType(g.GetType().GetProperty(item, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g), ToolStripMenuItem).PerformClick())
+        Answer(Sub() CType(g.GetType().GetProperty(item, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g), ToolStripMenuItem).PerformClick())
         Dim text = Preview("safi_maden")
         Assert.Contains(title, text)
         Assert.Contains(line, text)

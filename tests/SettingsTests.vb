@@ -30,7 +30,7 @@ Public Class SettingsTests
     End Function
 
     Private Function Save(ByVal b As Button) As List(Of String)
-        Return Answering(DialogResult.OK, Sub() b.PerformClick())
+        Return Answer(Sub() b.PerformClick())
     End Function
 
     <Fact>

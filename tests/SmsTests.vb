@@ -17,14 +17,14 @@ Public Class SmsTests
     End Sub
 
     Private Function Open(ByRef messages As List(Of String)) As sendsms
-        messages = Answering(DialogResult.OK, Sub() Fm.g_mainform.رسائلالجوالToolStripMenuItem.PerformClick())
+        messages = Answer(Sub() Fm.g_mainform.رسائلالجوالToolStripMenuItem.PerformClick())
         Return Fm.sendsms
     End Function
 
     Private Function Send(ByVal s As sendsms, ByVal text As String, ByVal numbers As String) As List(Of String)
         s.txtMessage.Text = text
         s.txtNumbers.Text = numbers
-        Return Answering(DialogResult.OK, Sub() s.Button3.PerformClick())
+        Return Answer(Sub() s.Button3.PerformClick())
     End Function
 
     <Fact>

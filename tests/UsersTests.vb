@@ -45,7 +45,7 @@ Public Class UsersTests
         Assert.Empty(LogInAs(Sub() Fm.g_mainform.تسجيلخروجToolStripMenuItem.PerformClick(), "سالم", ""))
         Assert.Equal("مستخدم", u_level)
         Assert.True(u_b01)
-        Dim refused = Answering(DialogResult.OK, Sub() Fm.g_mainform.إعدادالبرنامجToolStripMenuItem.PerformClick())
+        Dim refused = Answer(Sub() Fm.g_mainform.إعدادالبرنامجToolStripMenuItem.PerformClick())
         Assert.Equal({"عفوا يا سيد : سالم  ليس لديك صلاحية"}, refused)
     End Sub
 
@@ -61,7 +61,7 @@ Public Class UsersTests
         Assert.True(u.b01.Checked AndAlso u.j01.Checked)
         u.a01.Checked = True
         u.default_box.Text = "صندوق الفرع"
-        Assert.Equal({"تم التعديل على المستخدم بنجاح  "}, Answering(DialogResult.OK, Sub() u.Button2.PerformClick()))
+        Assert.Equal({"تم التعديل على المستخدم بنجاح  "}, Answer(Sub() u.Button2.PerformClick()))
         Assert.Equal("True True True صندوق الفرع", Vals("SELECT a01, b01, j01, defult_box_name FROM users WHERE U_username=N'سالم'"))
         Assert.Equal("الصندوق الرئيسي", welnerex.My.MySettings.Default.default_box)
         u.Close()
