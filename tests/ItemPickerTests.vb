@@ -74,12 +74,17 @@ Public Class ItemPickerTests
         Assert.Equal({"1", "12", "100"}, {g.k_n_nom0.Text, g.sale_p.Text, Val(g.s_raseed.Text).ToString})
     End Sub
 
-    <Fact>
-    Public Sub UnitWithBarcodeAndPriceIsAddedToAnItem()
+    ''' <summary>The item card of item 1, opened by a double-click in the items list.</summary>
+    Private Sub OpenItemOne()
         Fm.g_mainform.البضاعةالأصنافToolStripMenuItem.PerformClick()
         Dim list = CType(Fm.g_mainform.ActiveMdiChild, all_kinds)
         list.dg.CurrentCell = list.dg.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "1").Cells(0)
         Raise(list.dg, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub UnitWithBarcodeAndPriceIsAddedToAnItem()
+        OpenItemOne()
         Answer(Sub() Fm.kinds.Button1.PerformClick(), Sub(n As n_units)
                                                           n.k_unit_name.Text = "علبة"
                                                           n.k_unit_shad.Text = "12"
@@ -96,10 +101,7 @@ Public Class ItemPickerTests
 
     <Fact>
     Public Sub EditedUnitPriceIsSavedWithTheItem()
-        Fm.g_mainform.البضاعةالأصنافToolStripMenuItem.PerformClick()
-        Dim list = CType(Fm.g_mainform.ActiveMdiChild, all_kinds)
-        list.dg.CurrentCell = list.dg.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = "1").Cells(0)
-        Raise(list.dg, "OnDoubleClick", EventArgs.Empty)
+        OpenItemOne()
         Fm.kinds.dg1.Rows(0).Selected = True
         Answer(Sub() Fm.kinds.Button2.PerformClick(), Sub(n As n_units)
                                                           n.k_unit_price1.Text = "2.75"
