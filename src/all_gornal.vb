@@ -7,8 +7,6 @@ Public Class all_gornal
     Dim cmd As SqlCommand
     Dim da As SqlDataAdapter
     Dim ds As DataSet
-    ''' <summary>Voucher kind (s_kind) the list is set to by the cash menu; empty shows every entry.</summary>
-    Public s_kind_f As String = ""
     Private Sub all_acounts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBoxData(user0, "users", "U_username", "U_username like'%%'", "U_username")
         gor_kind0.Text = ""
@@ -105,11 +103,6 @@ Public Class all_gornal
         da = New SqlDataAdapter(cmd)
         ds = New DataSet()
         da.Fill(ds, "Table")
-        If s_kind_f <> "" Then
-            For Each r As DataRow In ds.Tables(0).Select("s_kind <> '" & s_kind_f & "' OR s_kind IS NULL")
-                ds.Tables(0).Rows.Remove(r)
-            Next
-        End If
 
         Dim Counter As Integer = 0
         g1.Text = 0

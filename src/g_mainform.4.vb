@@ -38,13 +38,12 @@ Partial Public Class g_mainform
         open_defult_form()
     End Sub
 
-    ''' <summary>The journal list of the current year, set to the entries of one voucher kind or one entry kind.</summary>
-    Private Sub gornal_list(ByVal s_kind As String, ByVal gor_kind As String)
+    ''' <summary>The journal list of the current year, set to the entries of one entry kind.</summary>
+    Private Sub gornal_list(ByVal gor_kind As String)
         Dim f As New all_gornal
         f.MdiParent = Me
         f.Show()
-        f.s_kind_f = s_kind
-        f.Text = f.Text & " - " & s_kind & gor_kind
+        f.Text = f.Text & " - " & gor_kind
         f.reng.Text = "العام الحالي"
         f.date_from.Text = "01/01/" & curnt_year
         f.date_to.Text = "31/12/" & curnt_year
@@ -59,6 +58,15 @@ Partial Public Class g_mainform
         f.Controls.Find("reng", True)(0).Text = "العام الحالي"
         f.Controls.Find("date_from", True)(0).Text = "01/01/" & curnt_year
         f.Controls.Find("date_to", True)(0).Text = "31/12/" & curnt_year
+    End Sub
+
+    ''' <summary>The vouchers of one table (kabd, sarf, trans_to_box) for the current year, under a new voucher when entry is True.</summary>
+    Private Sub sanad_list(ByVal tb As String, ByVal item As ToolStripMenuItem, ByVal entry As Boolean)
+        Dim f As New sanad
+        f.tb = tb
+        f.Text = item.Text
+        f.PanelS.Visible = entry
+        year_list(f)
     End Sub
 
     Private Sub open_site()
@@ -86,27 +94,27 @@ Partial Public Class g_mainform
 
     Private Sub سندقبضToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles سندقبضToolStripMenuItem.Click
         If no_right(u_d11) Then Exit Sub
-        gornal_list("سندات القبض", "")
+        sanad_list("kabd", سندقبضToolStripMenuItem, True)
     End Sub
 
     Private Sub سندصرفToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles سندصرفToolStripMenuItem.Click
         If no_right(u_d21) Then Exit Sub
-        gornal_list("سندات الصرف", "")
+        sanad_list("sarf", سندصرفToolStripMenuItem, True)
     End Sub
 
     Private Sub تحويلمنخزينةإلىأخرىToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles تحويلمنخزينةإلىأخرىToolStripMenuItem.Click
         If no_right(u_d31) Then Exit Sub
-        gornal_list("سندات التحويل", "")
+        sanad_list("trans_to_box", تحويلمنخزينةإلىأخرىToolStripMenuItem, True)
     End Sub
 
     Private Sub تحليلالمقبوضاتToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles تحليلالمقبوضاتToolStripMenuItem.Click
         If no_right(u_d51) Then Exit Sub
-        gornal_list("سندات القبض", "")
+        sanad_list("kabd", تحليلالمقبوضاتToolStripMenuItem, False)
     End Sub
 
     Private Sub تحليلالمصروفاتToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles تحليلالمصروفاتToolStripMenuItem.Click
         If no_right(u_d41) Then Exit Sub
-        gornal_list("سندات الصرف", "")
+        sanad_list("sarf", تحليلالمصروفاتToolStripMenuItem, False)
     End Sub
 
     Private Sub تقريرتحليلالمبيعاتToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles تقريرتحليلالمبيعاتToolStripMenuItem.Click
@@ -157,7 +165,13 @@ Partial Public Class g_mainform
 
     Private Sub غنشاءالقيودالآليةللسنداتToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles غنشاءالقيودالآليةللسنداتToolStripMenuItem.Click
         If no_right(u_tar) Then Exit Sub
-        gornal_list("", "قيد مرحل من السندات")
+        Try
+            msgbox_f0("تم ترحيل " & sanad.post_all() & " سند")
+        Catch ex As Exception
+            Conn.Close()
+            msgbox_f0(ex.Message)
+        End Try
+        gornal_list("قيد مرحل من السندات")
     End Sub
 
     ''' <summary>Auditor's notes 1-5: boxes and expenses from the trial balance, sales and cost from the income statement, stock from the store report.</summary>

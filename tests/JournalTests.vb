@@ -28,10 +28,9 @@ Public Class JournalTests
     End Sub
 
     ''' <summary>Searches; returns the boxes shown, the listed entry numbers and the debit total.</summary>
-    Private Function Search(Optional ByVal f As all_gornal = Nothing) As String
-        f = If(f, l)
-        Dim seen = Answering(DialogResult.OK, Sub() f.Button9.PerformClick())
-        Return String.Concat(seen.Select(Function(m) m & " / ")) & String.Join(" ", f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(4).Text)) & " / " & f.g1.Text
+    Private Function Search() As String
+        Dim seen = Answering(DialogResult.OK, Sub() l.Button9.PerformClick())
+        Return String.Concat(seen.Select(Function(m) m & " / ")) & String.Join(" ", l.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(4).Text)) & " / " & l.g1.Text
     End Function
 
     Private Sub SelectEntry(ByVal gor_id As String)
@@ -44,7 +43,7 @@ Public Class JournalTests
     End Sub
 
     <Fact>
-    Public Sub NarrowsByKindDateUserAndVoucherKind()
+    Public Sub NarrowsByKindDateAndUser()
         l.gor_kind0.Text = "قيد عام"
         Assert.Equal("1 / 100", Search())
         l.Button4.PerformClick()
@@ -55,8 +54,6 @@ Public Class JournalTests
         Assert.Equal("2 / 500", Search())
         l.date_to.Text = ""
         Assert.Equal("تاريخ غير صالح / 2 / 500", Search())
-        Fm.g_mainform.سندقبضToolStripMenuItem.PerformClick()
-        Assert.Equal("4 / 30", Search(CType(Fm.g_mainform.ActiveMdiChild, all_gornal)))
     End Sub
 
     <Fact>

@@ -40,7 +40,7 @@ Friend Module MainScreens
     ''' <summary>Type name and the set values (mode, range, filters, codes) of a form.</summary>
     Function FormValues(ByVal f As Form) As String
         Dim s = f.GetType().Name
-        For Each n In {"hala", "report_kind", "ac_name0", "stor_name0", "haraka0", "gor_kind0", "s_kind_f", "k_code", "kham01", "fs_code", "g_kind0", "reng", "date_from", "date_to"}
+        For Each n In {"hala", "report_kind", "ac_name0", "stor_name0", "haraka0", "gor_kind0", "tb", "k_code", "kham01", "fs_code", "g_kind0", "reng", "date_from", "date_to"}
             Const all As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
             Dim p = f.GetType().GetProperty(n, all)
             Dim v = If(p IsNot Nothing, p.GetValue(f), f.GetType().GetField(n, all)?.GetValue(f))
@@ -86,12 +86,12 @@ Public Class MainWindowTests
         Dim mov = $"movment stor_name0=المخزن الرئيسي haraka0=جميع الحركات reng=الشهر الحالي date_from={m1} date_to={m2}"
         Dim expected As New Dictionary(Of ToolStripMenuItem, String) From {
             {g.الخزينةToolStripMenuItem, $"kashf_h report_kind=master ac_name0=الصندوق الرئيسي date_from={m1} date_to={today}"},
-            {g.سندقبضToolStripMenuItem, $"all_gornal s_kind_f=سندات القبض {yr}"},
-            {g.سندصرفToolStripMenuItem, $"all_gornal s_kind_f=سندات الصرف {yr}"},
-            {g.تحويلمنخزينةإلىأخرىToolStripMenuItem, $"all_gornal s_kind_f=سندات التحويل {yr}"},
-            {g.تحليلالمقبوضاتToolStripMenuItem, $"all_gornal s_kind_f=سندات القبض {yr}"},
-            {g.تحليلالمصروفاتToolStripMenuItem, $"all_gornal s_kind_f=سندات الصرف {yr}"},
-            {g.غنشاءالقيودالآليةللسنداتToolStripMenuItem, $"all_gornal gor_kind0=قيد مرحل من السندات {yr}"},
+            {g.سندقبضToolStripMenuItem, $"sanad tb=kabd fs_code=1 {yr}"},
+            {g.سندصرفToolStripMenuItem, $"sanad tb=sarf fs_code=1 {yr}"},
+            {g.تحويلمنخزينةإلىأخرىToolStripMenuItem, $"sanad tb=trans_to_box fs_code=1 {yr}"},
+            {g.تحليلالمقبوضاتToolStripMenuItem, $"sanad tb=kabd fs_code=1 {yr}"},
+            {g.تحليلالمصروفاتToolStripMenuItem, $"sanad tb=sarf fs_code=1 {yr}"},
+            {g.غنشاءالقيودالآليةللسنداتToolStripMenuItem, $"all_gornal gor_kind0=قيد مرحل من السندات {yr} | تم ترحيل 0 سند"},
             {g.قيوداليوميةالعامةToolStripMenuItem, $"all_gornal {yr}"},
             {g.تقريرتحليلالمبيعاتToolStripMenuItem, $"all_f_sale g_kind0=فواتير البيع {yr}"},
             {g.تحليلالضريبةوالإقرارالضريبيToolStripMenuItem, $"all_f_sale g_kind0=فواتير البيع {yr}"},
