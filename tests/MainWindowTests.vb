@@ -68,6 +68,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub MenuItemsOpenTheirScreens()
         Dim expected As New Dictionary(Of ToolStripMenuItem, String) From {
+            {g.تحليلالمصروفاتToolStripMenuItem, "sanad"},
             {g.تحليلالضريبةوالإقرارالضريبيToolStripMenuItem, "all_f_sale"},
             {g.تهيئةالحساباتالإفتراضةللسنداتوالتكويدToolStripMenuItem, "all_edahat"},
             {g.تهيئةالحساباتالإفتراضيةللقوائمالماليةوالختاميةToolStripMenuItem, "all_edahat"},
