@@ -199,10 +199,10 @@ Partial Public Class re_sale
             hala2.Text = "جديد"
             ' The next number is fetched after the save, so it counts the return just stored.
             maxid_sales()
+            cleartxt2()
             ac_code0.Text = nakd
             ac_name0.Text = nakd_t
             ac_tax.Checked = nakd_tax
-            cleartxt2()
             unit_count.Text = 0
             ' The data source is detached first because Rows.Clear throws on a data-bound
             ' DataGridView.

@@ -252,11 +252,11 @@ Partial Public Class re_sale
         hala.Text = "new"
         hala2.Text = "جديد"
         mandop.Text = ""
+        maxid_sales()
+        cleartxt2()
         ac_code0.Text = nakd
         ac_name0.Text = nakd_t
         ac_tax.Checked = nakd_tax
-        maxid_sales()
-        cleartxt2()
         unit_count.Text = 0
         ' The grid is unbound before Rows.Clear, because clearing the rows of a bound grid throws.
         dg.DataSource = Nothing

@@ -85,4 +85,9 @@ Public Class user21
         End If
         msgbox_f0("تم الحفظ بنجاح")
     End Sub
+
+    ''' <summary>Closes the window, which its callers show with Show(), where the button's DialogResult alone would not.</summary>
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
 End Class

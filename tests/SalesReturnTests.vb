@@ -90,14 +90,22 @@ Public Class SalesReturnTests
         Assert.Equal({"0", "new"}, {Vals("SELECT count(*) FROM re_sale"), r.hala.Text})
     End Sub
 
+    ''' <summary>Two returns without a customer, one saved with F12 and the next with F9, then F10: both on the cash account, and the third starts on it.</summary>
     <Fact>
-    Public Sub ReturnSavedWithoutACustomerIsOnTheCashAccountAndReopensFromTheList()
+    Public Sub ReturnsSavedInARowAreOnTheCashAccountAndReopenFromTheList()
         Fm.g_mainform.مرتجعمبيعاتToolStripMenuItem.PerformClick()
         Dim r = Fm.re_sale
         Sell(r, "62811111", "1")
+        Answer(Sub() Key(r, Keys.F12), Sub(f As f_sumery)
+                                           f.cprint.Checked = False
+                                           f.Button2.PerformClick()
+                                       End Sub)
+        Sell(r, "62811111", "1")
         Answer(Sub() Key(r, Keys.F9))
+        Answer(Sub() Key(r, Keys.F10))
+        Assert.Equal({"3", nakd}, {r.fs_code.Text, r.ac_code0.Text})
         r.Close()
-        Assert.Equal("40001 الصندوق الرئيسي 23", Vals("SELECT ac_code, ac_name, fs_safi_a FROM re_sale"))
+        Assert.Equal("2 40001 الصندوق الرئيسي 23", Vals("SELECT COUNT(*), MIN(ac_code), MIN(ac_name), MIN(fs_safi_a) FROM re_sale WHERE ac_code = '40001'"))
         Fm.g_mainform.تقريرتحليلالمبيعاتToolStripMenuItem.PerformClick()
         Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_sale)
         l.g_kind0.EditValue = "مرتجع البيع"
