@@ -161,11 +161,11 @@ Public Class gornal
 
     ''' <summary>Opens the document the entry was posted from (s_kind) through its screen's open routine.</summary>
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim k = Array.IndexOf({"فواتير المبيعات", "مردودات المبيعات", "فواتير المشتريات", "مردودات المشتريات"}, s_kind.Text)
-        Dim tb As String = If(k >= 0, {"f_sale", "re_sale", "f_purch", "f_re_purch"}(k), If(s_kind.Text.Contains("جرد") Or s_kind.Text = "تسوية بضاعة", "gard", ""))
+        Dim k = Array.IndexOf({"فواتير المبيعات", "مردودات المبيعات", "فواتير المشتريات", "مردودات المشتريات", "سندات القبض", "سندات الصرف", "سندات التحويل"}, s_kind.Text)
+        Dim tb As String = If(k >= 0, {"f_sale", "re_sale", "f_purch", "f_re_purch", "kabd", "sarf", "trans_to_box"}(k), If(s_kind.Text.Contains("جرد") Or s_kind.Text = "تسوية بضاعة", "gard", ""))
         Dim t As New DataTable
         If tb <> "" Then
-            Dim a As New SqlDataAdapter("SELECT id_ky FROM " & tb & " WHERE gor_id_ky=@id_ky", Conn)
+            Dim a As New SqlDataAdapter("SELECT id_ky, oto FROM " & tb & " WHERE gor_id_ky=@id_ky", Conn)
             a.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
             a.Fill(t)
         End If
@@ -197,6 +197,11 @@ Public Class gornal
                 SQLstr_gard = "SELECT * FROM gard" & w : SQLstr_sub_gard = "SELECT * FROM sub_gard" & w
                 gard.id_ky.Text = ky
                 gard.hala.Text = "view" : gard.MdiParent = g_mainform : gard.Show() : gard.t_Open_gard()
+            Case Else
+                ' A voucher opens in the voucher screen of its table, as its menu item opens it.
+                Dim items = {g_mainform.سندقبضToolStripMenuItem, g_mainform.سندصرفToolStripMenuItem, g_mainform.تحويلمنخزينةإلىأخرىToolStripMenuItem}
+                items(k - 4).PerformClick()
+                If TypeOf g_mainform.ActiveMdiChild Is sanad Then CType(g_mainform.ActiveMdiChild, sanad).open_voucher(t.Rows(0)("oto"))
         End Select
     End Sub
 

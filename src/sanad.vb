@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Receipt, payment and box-transfer vouchers (tables kabd, sarf, trans_to_box): a new voucher in the upper row,
-''' the vouchers of the date range in the grid. post_all posts them to the journal.
+''' or one a double-click on its row opens there to be corrected; the vouchers of the date range in the grid. post_all posts them to the journal.
 ''' </summary>
 Public Class sanad
     Inherits list_f
@@ -18,6 +18,8 @@ Public Class sanad
     Friend WithEvents fs_total As New TextBox With {.Width = 80}
     Friend WithEvents fs_memo As New TextBox With {.Width = 200}
     Friend WithEvents Button3 As New Button With {.Text = "حفظ السند"}
+    ''' <summary>The voucher opened from the grid (its oto), 0 for a new one.</summary>
+    Private oto As Integer = 0
 
     Public Sub New()
         MyBase.New()
@@ -42,8 +44,31 @@ Public Class sanad
     End Function
 
     Protected Overrides Sub rep_sql(ByVal cmd As SqlCommand)
-        cmd.CommandText = "SELECT fs_code AS [الرقم], fs_date AS [التاريخ], box_name AS [الصندوق], ac_code AS [رقم الحساب], ac_name AS [الحساب], fs_total AS [المبلغ], fs_memo AS [البيان], gor_id AS [رقم القيد], user_add AS [المستخدم] FROM " & tb &
+        cmd.CommandText = "SELECT fs_code AS [الرقم], fs_date AS [التاريخ], box_name AS [الصندوق], ac_code AS [رقم الحساب], ac_name AS [الحساب], fs_total AS [المبلغ], fs_memo AS [البيان], gor_id AS [رقم القيد], user_add AS [المستخدم], oto FROM " & tb &
             " WHERE fs_date BETWEEN @date_from AND @date_to AND (ac_name LIKE '%' + @s1 + '%' OR ISNULL(fs_memo, '') LIKE '%' + @s1 + '%') ORDER BY fs_date, fs_code"
+    End Sub
+
+    ''' <summary>oto is kept for open_row, not shown.</summary>
+    Protected Overrides Sub fill_rep()
+        MyBase.fill_rep()
+        dg.Columns("oto").Visible = False
+    End Sub
+
+    Protected Overrides Sub open_row(ByVal r As DataRow)
+        open_voucher(r("oto"))
+    End Sub
+
+    ''' <summary>Shows a voucher in the upper row (in the analysis lists too), where Button3 saves the corrections over it.</summary>
+    Public Sub open_voucher(ByVal oto_v As Integer)
+        Dim t As New DataTable
+        Dim a As New SqlDataAdapter("SELECT * FROM " & tb & " WHERE oto=@oto", Conn)
+        a.SelectCommand.Parameters.AddWithValue("@oto", oto_v)
+        a.Fill(t)
+        Dim r = t.Rows(0)
+        oto = oto_v
+        fs_code.Text = r("fs_code") : s_date.EditValue = r("fs_date") : box_name.Text = r("box_name") & ""
+        ac_code0.Text = r("ac_code") & "" : ac_name0.Text = r("ac_name") & "" : fs_total.Text = r("fs_total") & "" : fs_memo.Text = r("fs_memo") & ""
+        PanelS.Visible = True
     End Sub
 
     ''' <summary>The account (for a transfer the receiving box) from the account picker.</summary>
@@ -59,7 +84,7 @@ Public Class sanad
         End If
     End Sub
 
-    ''' <summary>Saves the voucher as a new row of tb, not yet posted, and makes ready the next one.</summary>
+    ''' <summary>Saves the voucher as a new row of tb, not yet posted, or over the opened one while it is not posted; then makes ready the next one.</summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If ac_code0.Text = "" Then
             msgbox_f0("يرجى إدخال رقم واسم الحساب")
@@ -69,10 +94,15 @@ Public Class sanad
             msgbox_f0("يرجى إدخال المبلغ")
             Exit Sub
         End If
-        fs_code.Text = next_code("fs_code", tb)
+        If oto <> 0 AndAlso CBool(DLookup("lok", tb, "oto=@p0", oto)) Then
+            msgbox_f0("لا يمكن التعديل على سند مرحل .. قم بإلغاء القيد أولا")
+            Exit Sub
+        End If
+        If oto = 0 Then fs_code.Text = next_code("fs_code", tb)
         Try
-            Dim cmd As New SqlCommand("INSERT INTO " & tb & " (fs_code, fs_date, fs_time, box_name, box_code, ac_code, ac_name, fs_memo, user_add, fs_total, date_add, yr, branch_id, id_ky)" &
-                " VALUES (@fs_code, @fs_date, @fs_time, @box_name, @box_code, @ac_code, @ac_name, @fs_memo, @user_add, @fs_total, @date_add, @yr, @branch_id, @id_ky)", Conn)
+            Dim cmd As New SqlCommand(If(oto = 0, "INSERT INTO " & tb & " (fs_code, fs_date, fs_time, box_name, box_code, ac_code, ac_name, fs_memo, user_add, fs_total, date_add, yr, branch_id, id_ky)" &
+                " VALUES (@fs_code, @fs_date, @fs_time, @box_name, @box_code, @ac_code, @ac_name, @fs_memo, @user_add, @fs_total, @date_add, @yr, @branch_id, @id_ky)",
+                "UPDATE " & tb & " SET fs_date=@fs_date, box_name=@box_name, box_code=@box_code, ac_code=@ac_code, ac_name=@ac_name, fs_memo=@fs_memo, fs_total=@fs_total WHERE oto=@oto"), Conn)
             With cmd.Parameters
                 .Add("@fs_code", SqlDbType.Int).Value = fs_code.Text
                 .Add("@fs_date", SqlDbType.Date).Value = s_date.EditValue
@@ -88,12 +118,13 @@ Public Class sanad
                 .Add("@yr", SqlDbType.Int).Value = Year(s_date.EditValue)
                 .Add("@branch_id", SqlDbType.Int).Value = c_Branch_Id
                 .AddWithValue("@id_ky", fs_code.Text & "-1-" & Year(s_date.EditValue))
+                .AddWithValue("@oto", oto)
             End With
             Conn.Open()
             cmd.ExecuteNonQuery()
             Conn.Close()
             msgbox_f0("تم حفظ السند بنجاح ")
-            ac_code0.Text = "" : ac_name0.Text = "" : fs_total.Text = "" : fs_memo.Text = ""
+            ac_code0.Text = "" : ac_name0.Text = "" : fs_total.Text = "" : fs_memo.Text = "" : oto = 0
             fs_code.Text = next_code("fs_code", tb)
             Button9.PerformClick()
         Catch ex As Exception

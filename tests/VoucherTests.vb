@@ -53,6 +53,34 @@ Public Class VoucherTests
         Assert.Equal("0  False 0", Vals("SELECT gor_id, gor_id_ky, lok, (SELECT COUNT(*) FROM gornal WHERE gor_id=1) FROM kabd"))
     End Sub
 
+    ''' <summary>The first commit's three steps: the posted receipt's entry cancelled, the receipt corrected from its screen, posted again; the entry opens its receipt, which stays unchanged while posted.</summary>
+    <Fact>
+    Public Sub ReceiptIsCorrectedAfterItsEntryIsCancelledAndOpensFromTheNewEntry()
+        Save(g.سندقبضToolStripMenuItem, "عميل أول", "100")
+        Answer(Sub() g.غنشاءالقيودالآليةللسنداتToolStripMenuItem.PerformClick())
+        Dim l = CType(g.ActiveMdiChild, all_gornal)
+        l.ListView1.Items(0).Selected = True
+        Answer(DialogResult.Yes, Sub() l.Button1.PerformClick())
+        g.سندقبضToolStripMenuItem.PerformClick()
+        Dim v = CType(g.ActiveMdiChild, sanad)
+        v.Button9.PerformClick()
+        v.dg.CurrentCell = v.dg.Rows(0).Cells(0)
+        Raise(v.dg, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal({"1", "10002", "100"}, {v.fs_code.Text, v.ac_code0.Text, v.fs_total.Text})
+        v.fs_total.Text = "120"
+        Assert.Equal({"تم حفظ السند بنجاح "}, Answer(Sub() v.Button3.PerformClick()))
+        Assert.Equal({"2", ""}, {v.fs_code.Text, v.ac_code0.Text})
+        Assert.Equal({"تم ترحيل 1 سند"}, Answer(Sub() g.غنشاءالقيودالآليةللسنداتToolStripMenuItem.PerformClick()))
+        Assert.Equal("1 1 120 True", Vals("SELECT (SELECT COUNT(*) FROM kabd), (SELECT COUNT(*) FROM gornal), total_ac_maden, (SELECT lok FROM kabd) FROM gornal"))
+        l = CType(g.ActiveMdiChild, all_gornal)
+        l.ListView1.Items(0).Selected = True
+        Raise(l.ListView1, "OnDoubleClick", EventArgs.Empty)
+        Assert.Empty(Answer(Sub() Fm.gornal.Button5.PerformClick()))
+        v = CType(g.ActiveMdiChild, sanad)
+        Assert.Equal({"سند قبض جديد", "1", "عميل أول", "120"}, {v.Text, v.fs_code.Text, v.ac_name0.Text, v.fs_total.Text})
+        Assert.Equal({"لا يمكن التعديل على سند مرحل .. قم بإلغاء القيد أولا"}, Answer(Sub() v.Button3.PerformClick()))
+    End Sub
+
     <Fact>
     Public Sub EmptyAmountIsRefused()
         Assert.Equal({"يرجى إدخال المبلغ"}, Save(g.سندصرفToolStripMenuItem, "عميل أول", ""))
