@@ -7,12 +7,15 @@ Public Class Form1
         Dim cm As New SqlCommand("select * from user_year", Conn)
         Dim d1 As New DataTable
         Dim d2 As New DataTable
-        Dim da As New SqlDataAdapter(cm)
-        da.Fill(d1)
-        cm = New SqlCommand("select * from UserDetail", Conn)
-        da.SelectCommand = cm
-        da.Fill(d2)
-        Conn.Close()
+        Try
+            Dim da As New SqlDataAdapter(cm)
+            da.Fill(d1)
+            cm = New SqlCommand("select * from UserDetail", Conn)
+            da.SelectCommand = cm
+            da.Fill(d2)
+        Finally
+            Conn.Close()
+        End Try
 
         Dim ds As New DataSet()
         ds.Tables.Add(d1)
