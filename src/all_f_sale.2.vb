@@ -82,6 +82,7 @@ Partial Public Class all_f_sale
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
 
     End Sub
@@ -107,6 +108,7 @@ Partial Public Class all_f_sale
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
 
     End Sub
@@ -131,6 +133,7 @@ Partial Public Class all_f_sale
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
 
     End Sub
@@ -181,6 +184,7 @@ Partial Public Class all_f_sale
                     Conn.Close()
                 Catch ex As Exception
                     Conn.Close()
+                    msgbox_f0(ex.Message)
                 End Try
                 child1.Focus()
             Case "مرتجع البيع"
