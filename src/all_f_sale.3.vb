@@ -21,21 +21,13 @@ Partial Public Class all_f_sale
 
             Dim qstring As String = String.Empty
 
-            Dim xfrom As String
-
             ' CDate reads the box with the current culture. Text that is not a date throws and
             ' ends in the generic message.
             Dim dfrom As DateTime = CDate(date_from.Text)
 
-            ' The bounds go to the server as MM/dd/yyyy strings, so how they are read depends on
-            ' the session date format. Both bounds are inclusive.
-            xfrom = Format(dfrom, "MM/dd/yyyy")
-
-            Dim xto As String
-
+            ' The bounds go to the server as date values, so the session date format does not
+            ' change how they are read. Both bounds are inclusive.
             Dim dto As DateTime = CDate(date_to.Text)
-
-            xto = Format(dto, "MM/dd/yyyy")
 
 
             qstring = "SELECT * from f_sale "
@@ -82,8 +74,8 @@ Partial Public Class all_f_sale
 
             cmd = New SqlCommand(qstring, Conn)
 
-            cmd.Parameters.AddWithValue("@xfrom", xfrom)
-            cmd.Parameters.AddWithValue("@xto", xto)
+            cmd.Parameters.AddWithValue("@xfrom", dfrom.Date)
+            cmd.Parameters.AddWithValue("@xto", dto.Date)
             cmd.Parameters.AddWithValue("@stor_name", stor_name0.Text)
             cmd.Parameters.AddWithValue("@ac_code", ac_code0.Text)
             cmd.Parameters.AddWithValue("@box_name", box_name0.Text)
@@ -675,8 +667,10 @@ Partial Public Class all_f_sale
 
         Catch ex As Exception
 
-            ' Errors are swallowed without a message. List2 stays empty or holds the lines read
+            ' Errors show the generic message. List2 stays empty or holds the lines read
             ' before the failure.
+            msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+
             Conn.Close()
 
         End Try
@@ -767,8 +761,10 @@ Partial Public Class all_f_sale
 
         Catch ex As Exception
 
-            ' Errors are swallowed without a message. List2 keeps whatever lines were added before
+            ' Errors show the generic message. List2 keeps whatever lines were added before
             ' the failure.
+            msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+
             Conn.Close()
 
         End Try
@@ -858,8 +854,10 @@ Partial Public Class all_f_sale
 
         Catch ex As Exception
 
-            ' Errors are swallowed without a message. List2 keeps whatever lines were added before
+            ' Errors show the generic message. List2 keeps whatever lines were added before
             ' the failure.
+            msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+
             Conn.Close()
 
         End Try
