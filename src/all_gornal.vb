@@ -69,6 +69,7 @@ Public Class all_gornal
             Exit Sub
         End If
         ListView1.Items.Clear()
+        Try
         Conn.Open()
         Dim SQL = String.Empty
         Dim DATE_from_S As String
@@ -135,7 +136,9 @@ Public Class all_gornal
             Dim LvItem As New ListViewItem(allAc)
             ListView1.Items.Add(LvItem)
         Next
+        Finally
         Conn.Close()
+        End Try
     End Sub
 
     Private Sub Button9_Click(sender As System.Object, e As System.EventArgs) Handles Button9.Click
@@ -392,13 +395,13 @@ Public Class all_gornal
 
         End Select
         ' When years are kept separate, a bound outside curnt_year raises a warning and is then
-        ' replaced by 1 January or 31 December of today's year.
+        ' replaced by 1 January or 31 December of curnt_year.
         If u_fasl = "True" Then
             If Year(date_from.Text) <> curnt_year Or Year(date_to.Text) <> curnt_year Then
                 msgbox_f0(" يجب اختيار تاريخ داخل السنة الحالية")
             End If
-            If Year(date_from.Text) <> curnt_year Then date_from.Text = CDate("01" & "/" & "01" & "/" & Year(Date.Today))
-            If Year(date_to.Text) <> curnt_year Then date_to.Text = CDate("31" & "/" & "12" & "/" & Year(Date.Today))
+            If Year(date_from.Text) <> curnt_year Then date_from.Text = CDate("01" & "/" & "01" & "/" & curnt_year)
+            If Year(date_to.Text) <> curnt_year Then date_to.Text = CDate("31" & "/" & "12" & "/" & curnt_year)
         End If
     End Sub
 
