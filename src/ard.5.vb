@@ -73,7 +73,7 @@ Partial Public Class ard
 
                 ' gerTotal sums grid columns by position, so reordering the grid columns changes
                 ' which values these totals pick up.
-                fs_total.Text = ((Convert.ToDouble(gerTotal(dg, 7))) - (Val(gerTotal(dg, 9))).ToString("#.00"))
+                fs_total.Text = ((Convert.ToDouble(gerTotal(dg, 7))) - (Val(gerTotal(dg, 9)))).ToString("#.00")
                 ' The quote-level discount fs_khasm_c is taken off after the line totals are
                 ' summed, and the result becomes the net fs_safi.
                 TotalAmount.Text = (Convert.ToDouble(gerTotal(dg, 12)) - NZ(fs_khasm_c.Text))
@@ -147,9 +147,9 @@ Partial Public Class ard
     End Sub
     Sub print_invoice()
         Dim invoiceReport As New ard_rol
-        ' The logo is loaded only when a path is set. Image.FromFile throws if the file cannot be
-        ' opened.
-        If Not String.IsNullOrEmpty(GlobalVariables.logopath) Then
+        ' The logo is loaded only when a path is set and the file exists. Image.FromFile throws if
+        ' the file cannot be opened.
+        If Not String.IsNullOrEmpty(GlobalVariables.logopath) AndAlso System.IO.File.Exists(GlobalVariables.logopath) Then
             invoiceReport.Pic.Image = Image.FromFile(GlobalVariables.logopath)
         End If
         invoiceReport.Lbl1.Text = GlobalVariables.copmpany_a_t
