@@ -97,6 +97,10 @@ Partial Public Class ard
             MsgBox(myerror2.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex2 As Exception
             MsgBox(ex2.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If Conn.State = ConnectionState.Open Then
+                Conn.Close()
+            End If
         End Try
 
         ' Val turns a non-numeric result into 0 instead of throwing.
