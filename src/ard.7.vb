@@ -119,7 +119,11 @@ Partial Public Class ard
 
          ' A picture is loaded only when the item has an image name. Image.FromFile throws if the
          ' file is missing and keeps the file locked while the image is in use.
-         If Not String.IsNullOrEmpty(r) Then memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & r)
+         If Not String.IsNullOrEmpty(r) Then
+            Dim oldImage As Image = memo.Pic1.Image
+            memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & r)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+         End If
 
 
          Call fill_rassed()
