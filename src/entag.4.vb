@@ -279,6 +279,8 @@ Partial Public Class entag
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         unit_count.Text = Val(gerTotal(dg, 5))
         Dim c1 As Integer
@@ -327,6 +329,8 @@ Partial Public Class entag
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         unit_count_ent.Text = Val(gerTotal(dg_ent, 5))
         Dim c2 As Integer
