@@ -79,7 +79,9 @@ Partial Public Class entag
             If Not String.IsNullOrEmpty(s0) Then
                 ' The full path is the img_path setting from prop, a backslash, and the item's
                 ' file name. This runs only when the item has a file name.
+                Dim old_img As Image = memo.Pic1.Image
                 memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & s0)
+                If old_img IsNot Nothing Then old_img.Dispose()
             End If
             ' Reads the same k_n_nom0/k_unit_name0 boxes, so the store list matches the prices
             ' above.
@@ -245,7 +247,9 @@ Partial Public Class entag
                 memo.a8.Text = p_avr
             End If
             If Not String.IsNullOrEmpty(s0) Then
+                Dim old_img As Image = memo.Pic1.Image
                 memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & s0)
+                If old_img IsNot Nothing Then old_img.Dispose()
             End If
             fill_rassed_ent()
             memo.Show()
