@@ -245,11 +245,11 @@ Partial Class entag
                         .Rows(.Rows.Count - 1).Cells("tot").Value = tot0.Text
                         .Rows(.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                         .Rows(.Rows.Count - 1).Cells("setu").Value = "new"
-                        ' The pattern matches any kind code that contains the entered code, not
-                        ' only an exact match. Quotes are doubled so the code stays inside the SQL
+                        ' The lookup matches only the kind code equal to the entered code. Quotes
+                        ' are doubled so the code stays inside the SQL
                         ' literal.
-                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
-                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
+                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                     End With
                 Else
                     Dim row As New DataGridViewRow
@@ -275,7 +275,7 @@ Partial Class entag
                     ' In edit mode the line goes into the sub_entag1 table of the saved order rather
                     ' than being added to dg directly.
                     New_sub_sale = DSet2.Tables("sub_entag1").NewRow()
-                    dg.Rows(dg.RowCount - 1).Cells("s").Value = dg.RowCount
+                    If dg.RowCount > 0 Then dg.Rows(dg.RowCount - 1).Cells("s").Value = dg.RowCount
                     New_sub_sale.Item("id_ky") = id_ky.Text
                     New_sub_sale.Item("sf_k_code") = k_n_nom0.Text
                     New_sub_sale.Item("sf_k_name") = k_name0.Text
