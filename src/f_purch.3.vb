@@ -270,9 +270,9 @@ Partial Public Class f_purch
                     .Rows(.Rows.Count - 1).Cells("sf_sale").Value = sale_p.Text
                     .Rows(.Rows.Count - 1).Cells("sf_b_total").Value = Val(countt.Text) * Val(sale_p.Text)
                     ' Discount percent is rebuilt from the per-unit discount amount: pu_k 5 on a
-                    ' sale price of 50 gives 5 * 100 / 50 = 10. With a sale price of 0 this is a
-                    ' Double division by zero, giving Infinity, or NaN when pu_k is also 0.
-                    .Rows(.Rows.Count - 1).Cells("sf_khasm_p").Value = CDbl(pu_k.Text) * 100 / Val(sale_p.Text)
+                    ' sale price of 50 gives 5 * 100 / 50 = 10. With a sale price of 0 the
+                    ' percent is stored as 0.
+                    .Rows(.Rows.Count - 1).Cells("sf_khasm_p").Value = IIf(Val(sale_p.Text) = 0, 0, CDbl(pu_k.Text) * 100 / Val(sale_p.Text))
                     .Rows(.Rows.Count - 1).Cells("sf_khasm_c").Value = pu_k.Text * Val(countt.Text)
                     ' The net line total is gross minus the per-unit discount times quantity: 3 *
                     ' 50 - 5 * 3 = 135.
@@ -290,11 +290,10 @@ Partial Public Class f_purch
                     .Rows(.Rows.Count - 1).Cells("tot").Value = tot0.Text
                     .Rows(.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                     .Rows(.Rows.Count - 1).Cells("setu").Value = "new"
-                    ' The lookup matches k_code as a substring with LIKE, so a code contained in a
-                    ' longer code can also match. Quotes are doubled before the text is joined
-                    ' into the criteria.
-                    .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
-                    .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                    ' The lookup matches k_code exactly. Quotes are doubled before the text is
+                    ' joined into the criteria.
+                    .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
+                    .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                     .Rows(.Rows.Count - 1).Cells("new_sale").Value = sale_p2.Text
 
                     ' The two prices are compared as text, so "10" and "10.00" count as a change
