@@ -101,7 +101,9 @@ Partial Public Class f_purch
             memo.a8.Text = Math.Round(NZ(DLookup("av", "purch_av", "sf_k_code= '" & code & "' and sf_k_unit_name= '" & unit & "'")), 2)
             If Not (String.IsNullOrEmpty(f)) Then
                 ' The image file name is joined to the folder stored in prop.img_path.
+                Dim oldImg As Image = memo.Pic1.Image
                 memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & f)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             End If
             fill_rassed()
 
@@ -320,6 +322,7 @@ Partial Public Class f_purch
                                 Conn.Close()
 
                             Catch ex As Exception
+                                MsgBox(ex.ToString)
                                 Conn.Close()
                             End Try
                         End If
