@@ -225,8 +225,8 @@ Partial Public Class f_re_purch
 
         Dim sql As String = ""
         Dim DS As New DataSet
-        ' safii is the sale price minus the row's discount amount sf_khasm_c.
-        sql = "SELECT * ,sf_sale - sf_khasm_c AS safii from  sub_re_purch "
+        ' safii is the sale price minus the row's discount amount sf_khasm_c spread over sf_count.
+        sql = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sub_re_purch "
         sql = sql & " WHERE id_ky = @id_ky"
         Dim DA = New SqlDataAdapter(sql, Conn)
         DA.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
@@ -266,7 +266,6 @@ Partial Public Class f_re_purch
         report.fs_baki.Text = fs_baki.Text
         report.user_name.Text = My.Settings.user_in
         report.fs_memo.Text = fs_memo.Text
-        report.ac_name.Text = ac_name0.Text
 
         Dim sql As String = ""
         Dim DS As New DataSet
