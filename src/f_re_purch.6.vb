@@ -56,6 +56,7 @@ Partial Public Class f_re_purch
                     Me.box_name.Text = cf.box_name.Text
                     Me.fs_reph.Text = (Val(gerTotal(Me.dg, 14)) - Val(NZ(Me.fs_khasm_c.Text))).ToString("#.00")
                 End If
+                cf.Dispose()
         End Select
 
     End Sub
@@ -99,7 +100,9 @@ Partial Public Class f_re_purch
             ' A picture is loaded only when a file name is stored. The path is img_path from prop,
             ' then "\", then that name.
             If Not String.IsNullOrEmpty(st3) Then
+                Dim oldImg As Image = memo.Pic1.Image
                 memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & st3)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             End If
             ' The stock list is filled before the card is shown.
             fill_rassed()
