@@ -60,6 +60,7 @@ Partial Public Class f_sale
         Button12.Enabled = True
         Button14.Enabled = True
         Button15.Enabled = True
+        ChkB1.Enabled = True
         k_n_nom.Enabled = True
         Button3.Enabled = True
         Button6.Enabled = False
