@@ -116,9 +116,9 @@ Partial Public Class f_sale
                     If Mid(k_n_nom.Text, 1, 2) = u_miz_begn Then
                         Dim cz As String = 0
                         cz = Mid(k_n_nom.Text, 3, u_miz_code)
-                        ky1 = DLookup("k_unit_barcode", "f_in", "k_code ='" & cz & "'")
+                        ky1 = DLookup("k_unit_barcode", "f_in", "k_code ='" & cz & "'") & ""
                         am1 = Mid(k_n_nom.Text, 3 + u_miz_code, u_miz_wzn)
-                        mizan_vr = True
+                        mizan_vr = Not String.IsNullOrEmpty(ky1)
                     End If
                 End If
             End If
@@ -195,7 +195,9 @@ Partial Public Class f_sale
                 k_n_nom.Text = k_name0.Text
 
                 If u_v_image = "True" Then
+                    Dim oldImg As Image = Picx2.Image
                     Picx2.Image = Nothing
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                     Dim p24 As String = DLookup("Txte_image", "kinds", "k_code ='" & Replace(k_n_nom0.Text, "'", "''") & "'")
                     If Not String.IsNullOrEmpty(p24) Then
                         Picx2.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & p24)
@@ -312,6 +314,7 @@ Partial Public Class f_sale
             End If
 
         End If
+        ff.Dispose()
 
     End Sub
     '*******************************************************************************
