@@ -152,7 +152,7 @@ Partial Public Class f_sale
         ' "#.00" format drops the leading zero, so 0.5 shows as ".50" and zero shows as ".00". Val
         ' still reads these back as numbers.
         fs_total.Text = (Val(gerTotal(dg, 7)) - Val(gerTotal(dg, 9))).ToString("#.00")
-        fs_safi.Text = Val(fs_total.Text) - Val(Nz(fs_khasm_c.Text)).ToString("#.00")
+        fs_safi.Text = (Val(fs_total.Text) - Val(Nz(fs_khasm_c.Text))).ToString("#.00")
 
 
         f_tax.Text = Val(gerTotal(dg, 11)).ToString("#.00")
