@@ -215,10 +215,9 @@ Partial Public Class f_sale
         '----dataset--------------------
         Dim str As String = ""
         Dim DsR As New DataSet
-        ' disk puts the item name and its description on separate lines. Under SQL Server's
-        ' default null handling, a NULL wasf makes the whole value NULL, and the item cell prints
-        ' empty.
-        str = " SELECT sf_sale.oto,sf_sale.wasf ,sf_sale.fs_code, sf_sale.sf_k_code, sf_sale.sf_k_name, sf_sale.sf_k_name +  CHAR(13) + sf_sale.wasf as disk,sf_sale.sf_k_unit_name  , sf_sale.sf_count, sf_sale.sf_sale, sf_sale.sf_b_total, sf_sale.sf_khasm_p "
+        ' disk puts the item name and its description on separate lines. A NULL wasf is taken
+        ' as empty text, so the item name still prints.
+        str = " SELECT sf_sale.oto,sf_sale.wasf ,sf_sale.fs_code, sf_sale.sf_k_code, sf_sale.sf_k_name, sf_sale.sf_k_name +  CHAR(13) + ISNULL(sf_sale.wasf, '') as disk,sf_sale.sf_k_unit_name  , sf_sale.sf_count, sf_sale.sf_sale, sf_sale.sf_b_total, sf_sale.sf_khasm_p "
         str += ",sf_sale.sf_khasm_c,sf_sale.sf_a_total, sf_sale.sf_tax, sf_sale.sf_total, sf_sale.sf_sale - sf_sale.sf_khasm_c / sf_sale.sf_count AS safii, kinds_units.k_unit_price3 "
         str += " From sf_sale INNER JOIN dbo.kinds_units ON dbo.sf_sale.sf_k_code = dbo.kinds_units.k_code AND dbo.sf_sale.sf_k_unit_name = dbo.kinds_units.k_unit_name "
 
@@ -270,7 +269,7 @@ Partial Public Class f_sale
             If u_separeat = "True" Then
                 ' CONVERT to INT makes the maximum numeric, so "10" ranks above "9", where a text
                 ' maximum would return "9". A non-numeric fs_code makes the query fail, and the
-                ' Catch leaves fs_code unchanged.
+                ' Catch clears fs_code and shows the error.
                 str = "SELECT max(CONVERT(INT, fs_code)) as id FROM f_sale  where yr = @yr"
             Else
                 str = "Select max(CONVERT(INT, fs_code)) As id FROM f_sale"
@@ -291,6 +290,8 @@ Partial Public Class f_sale
 
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
         End Try
 
     End Sub
@@ -401,6 +402,8 @@ Partial Public Class f_sale
             MsgBox(sqlex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
 
         ' Column 5 is sf_count, so this is the unit count of the loaded lines.
