@@ -124,8 +124,11 @@ Partial Public Class f_sale
                 commu.Parameters.AddWithValue("@k_unit_name", k_unit_name0.Text)
                 Dim Adam As New SqlDataAdapter(commu)
                 Dim DaTba As New DataSet()
-                Adam.Fill(DaTba, "Tablev")
-                Conn.Close()
+                Try
+                    Adam.Fill(DaTba, "Tablev")
+                Finally
+                    Conn.Close()
+                End Try
 
                 ' Weighted average cost over the newest purchase rows, stopping once they cover
                 ' the stock left to cost. Example: rows (cost 10, count 5) then (cost 12, count
@@ -145,7 +148,9 @@ Partial Public Class f_sale
             End If
             If Not String.IsNullOrEmpty(ff) Then
                 ' Images are stored as file names relative to the img_path folder from prop.
+                Dim oldImg As System.Drawing.Image = memo.Pic1.Image
                 memo.Pic1.Image = System.Drawing.Image.FromFile(DLookup2("img_path", "prop") & "\" & ff)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             End If
 
             fill_rassed()
