@@ -238,9 +238,10 @@ Partial Public Class g_mainform
             reader.Close()
             Conn.Close()
         Catch ex As Exception
-            ' Any failure is swallowed here. The form stays open with its code field as it was,
-            ' and only the connection is closed.
+            ' Any failure is reported here. The form stays open with its code field as it was,
+            ' and the connection is closed.
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
 
         ss.Focus()
