@@ -13,7 +13,9 @@ Partial Public Class g_mainform
             ' The logo loads only when the file exists; otherwise the picture stays empty and the
             ' report still prints.
             If System.IO.File.Exists(GlobalVariables.logopath) = True Then
-                XtraReport3.Pic.Image = Image.FromFile(GlobalVariables.logopath)
+                Using logoImg As Image = Image.FromFile(GlobalVariables.logopath)
+                    XtraReport3.Pic.Image = New Bitmap(logoImg)
+                End Using
             End If
             XtraReport3.copmpany_a.Text = GlobalVariables.copmpany_a_t
             XtraReport3.copmpany_e.Text = GlobalVariables.copmpany_e_t
@@ -74,7 +76,9 @@ Partial Public Class g_mainform
 
             Dim XtraReport3 As New safi_maden
             If System.IO.File.Exists(GlobalVariables.logopath) = True Then
-                XtraReport3.Pic.Image = Image.FromFile(GlobalVariables.logopath)
+                Using logoImg As Image = Image.FromFile(GlobalVariables.logopath)
+                    XtraReport3.Pic.Image = New Bitmap(logoImg)
+                End Using
             End If
             XtraReport3.copmpany_a.Text = GlobalVariables.copmpany_a_t
             XtraReport3.copmpany_e.Text = GlobalVariables.copmpany_e_t
@@ -236,12 +240,14 @@ Partial Public Class g_mainform
             Dim sdr3 As SqlClient.SqlDataReader = SelectCommand.ExecuteReader
             sdr3.Read()
             ' The next item code is the highest numeric code plus one, e.g. 10057 gives 10058. If
-            ' the query fails, the error is swallowed and k_code keeps its earlier text.
+            ' the query fails, the error is shown and k_code is left empty.
             kinds.k_code.Text = NZ(sdr3("id")) + 1
             sdr3.Close()
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            kinds.k_code.Text = ""
+            MsgBox(ex.ToString)
         End Try
         ' A result of 1 means no prior maximum was counted, so numbering starts at 10001 instead.
         If kinds.k_code.Text = "1" Then
