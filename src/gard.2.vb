@@ -13,9 +13,9 @@ Partial Public Class gard
         If dg.SelectedRows.Count > 0 Then
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             kind_prop.frm.Text = "edit"
             kind_prop.f.Text = "gard"
 
@@ -230,6 +230,7 @@ Partial Public Class gard
             ' Any failure, including a code that will not convert to INT, leaves fs_code as it was
             ' and closes the connection.
             Conn.Close()
+            MsgBox(ex.Message, vbCritical, "General Error")
         End Try
 
     End Sub
@@ -313,6 +314,8 @@ Partial Public Class gard
             MsgBox(sql2.Message, vbCritical, "SQL Error")
         Catch ex2
             MsgBox(ex2.Message, vbCritical, "General Error")
+        Finally
+            Conn.Close()
         End Try
 
 
@@ -440,7 +443,7 @@ Partial Public Class gard
         If dg.SelectedRows.Count > 0 Then
 
             ' A click on the row header gives no column, so nothing is done.
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            If e.ColumnIndex = -1 Then Exit Sub
 
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
 
@@ -451,7 +454,11 @@ Partial Public Class gard
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "gard"
 
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
 
             End If
         Else
