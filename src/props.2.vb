@@ -8,6 +8,7 @@ Partial Public Class props
         Me.units_list.Items.Clear()
         ' Conn must be closed on entry, because Open on an already open connection throws.
         Conn.Open()
+        Try
         Dim SQLstr As String = String.Empty
         SQLstr = "SELECT * from units"
         Dim cmd2 = New SqlClient.SqlCommand(SQLstr, Conn)
@@ -26,7 +27,9 @@ Partial Public Class props
             Me.units_list.Items.Add(x)
 
         Next i
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
     End Sub
 
@@ -321,7 +324,7 @@ Partial Public Class props
             msgbox_f0("عفوا يا سيد : " & My.Settings.user_in & "  ليس لديك صلاحية")
             Exit Sub
         End If
-        If String.IsNullOrEmpty(a1.Text) Then
+        If String.IsNullOrEmpty(a1.Text) OrElse Me.stors_list.SelectedItems.Count = 0 Then
             msgbox_f0("يرجى اختيار مخزن أو فرع للحذف ")
             Exit Sub
         End If
@@ -359,7 +362,7 @@ Partial Public Class props
                 cmd.ExecuteNonQuery()
                 Conn.Close()
                 ' dell_units uses stor_id0, which is set from the selected item, not from a1. It
-                ' swallows its own errors, so a failure there still reports the store as deleted.
+                ' passes its errors on, so a failure there is reported by the catch below.
                 dell_units()
                 msgbox_f0("تم حذف المخزن أو الفرع الذي اخترته")
 
@@ -385,7 +388,8 @@ Partial Public Class props
             Conn.Close()
 
         Catch ex As Exception
-
+            Conn.Close()
+            Throw
 
         End Try
     End Sub
