@@ -75,12 +75,16 @@ Partial Public Class props
         ofd.RestoreDirectory = True
         ofd.ShowDialog()
         Txte_image.Text = ofd.FileName
+        Dim oldImg As System.Drawing.Image = Pic1.Image
         Pic1.Image = System.Drawing.Image.FromFile(Txte_image.Text)
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 
     Private Sub Button15_Click(sender As System.Object, e As System.EventArgs) Handles Button15.Click
         Txte_image.Text = ""
+        Dim oldImg As System.Drawing.Image = Pic1.Image
         Pic1.Image = Nothing
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 
     ''' <summary>
