@@ -87,8 +87,9 @@ Partial Public Class props
         ' Clearing first lets the list be refilled without duplicating rows.
         stors_list.Items.Clear()
         ' Conn must be closed on entry, because SqlConnection.Open throws if the connection is
-        ' already open. It is closed again only after the loop finishes.
+        ' already open. It is closed again when the fill ends, even if it fails.
         Conn.Open()
+        Try
         Dim ds As DataSet
         Dim d_cmd As SqlCommand
         Dim DA As SqlDataAdapter
@@ -115,7 +116,9 @@ Partial Public Class props
             Dim itm As New ListViewItem(lst)
             stors_list.Items.Add(itm)
         Next
+        Finally
         Conn.Close()
+        End Try
 
     End Sub
     ''' <summary>
@@ -125,6 +128,7 @@ Partial Public Class props
         box_list.Items.Clear()
         ' Same precondition as in stors_list_fill: Conn must be closed before this call.
         Conn.Open()
+        Try
         Dim ds As DataSet
         Dim d_cmd As SqlCommand
         Dim DA As SqlDataAdapter
@@ -149,7 +153,9 @@ Partial Public Class props
             Dim itm As New ListViewItem(lst)
             box_list.Items.Add(itm)
         Next
+        Finally
         Conn.Close()
+        End Try
 
     End Sub
     ''' <summary>
@@ -160,6 +166,7 @@ Partial Public Class props
         users_list.Items.Clear()
         ' Conn must be closed before this call, because Open throws on an open connection.
         Conn.Open()
+        Try
         Dim ds As DataSet
         Dim d_cmd As SqlCommand
         Dim DA As SqlDataAdapter
@@ -182,7 +189,9 @@ Partial Public Class props
             Dim itm As New ListViewItem(lst)
             users_list.Items.Add(itm)
         Next
+        Finally
         Conn.Close()
+        End Try
 
     End Sub
 End Class
