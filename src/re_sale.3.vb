@@ -144,11 +144,9 @@ Partial Public Class re_sale
                     i_grid.Rows(i_grid.Rows.Count - 1).Cells("tot").Value = tot0.Text
                     i_grid.Rows(i_grid.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                     i_grid.Rows(i_grid.Rows.Count - 1).Cells("setu").Value = "new"
-                    ' LIKE '%code%' matches any item code that contains the chosen one, not only
-                    ' an exact match. QuoteSqlLiteral only doubles quotes, so a % or _ in the code
-                    ' still acts as a wildcard.
-                    i_grid.Rows(i_grid.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & QuoteSqlLiteral(k_n_nom0.Text) & "%'"))
-                    i_grid.Rows(i_grid.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & QuoteSqlLiteral(k_n_nom0.Text) & "%'"))
+                    ' Description and model are looked up by an exact match on the item code.
+                    i_grid.Rows(i_grid.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code='" & QuoteSqlLiteral(k_n_nom0.Text) & "'"))
+                    i_grid.Rows(i_grid.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code='" & QuoteSqlLiteral(k_n_nom0.Text) & "'"))
 
 
                 Else
@@ -343,10 +341,9 @@ Partial Public Class re_sale
                         End Select
 
 
-                        ' Profit here is a_total - (cost - tax), so the tax is added back.
-                        ' Example: 90 - (60 - 12.60) = 42.60, while the "new" branch gives 90 - 60
-                        ' = 30.00 for the same figures.
-                        row2("sf_reph") = CDbl(row2("sf_a_total")) - CDbl(CDbl(row2("sf_cost") - CDbl(row2("sf_tax"))).ToString("#.00"))
+                        ' Profit here is a_total - cost, with tax left out, as in the "new"
+                        ' branch. Example: 90 - 60 = 30.00.
+                        row2("sf_reph") = CDbl(row2("sf_a_total")) - CDbl(CDbl(row2("sf_cost")).ToString("#.00"))
 
                         ' This branch stores 0 in serials and shohna where the "new" branch stores
                         ' an empty string.
@@ -356,9 +353,9 @@ Partial Public Class re_sale
                         row2("fs_code") = fs_code.Text
 
 
-                        ' Same partial LIKE match as in the "new" branch. The model column is not
+                        ' Same exact code match as in the "new" branch. The model column is not
                         ' filled in this branch.
-                        row2("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & QuoteSqlLiteral(k_n_nom0.Text) & "%'"))
+                        row2("wasf") = NZ(DLookup("wasf", "kinds", "k_code='" & QuoteSqlLiteral(k_n_nom0.Text) & "'"))
                         .Rows.Add(row2)
                         ' Renumbers column 0 of every grid row from 1 to n after the row is added.
                         For i As Integer = 0 To dg.RowCount - 1
@@ -373,11 +370,11 @@ Partial Public Class re_sale
                     Dim khasm_p As Decimal = i_r.Cells("sf_khasm_c").Value
                     i_r.Cells("sf_b_total").Value = (Val(Val(countt.Text) * sale_p.Text) + CDbl(i_r.Cells("sf_b_total").Value)).ToString("#.00")
                     i_r.Cells("sf_khasm_c").Value = (Val(Val(countt.Text) * Val(sale_p.Text))) * Val(i_r.Cells("sf_khasm_p").Value) / 100 + Val(i_r.Cells("sf_khasm_c").Value).ToString("#.00")
-                    ' The new after-discount total is the added gross, plus the old sf_total, plus
-                    ' the old discount (khasm_p), minus the new discount. Example: an old line of
-                    ' 4 at 25 with 10% and 14% tax has a total of 102.60. Adding 2 gives 50 +
-                    ' 102.60 + 10 - 15 = 147.60.
-                    i_r.Cells("sf_a_total").Value = (Val(Val(countt.Text) * Val(sale_p.Text)) + Val(i_r.Cells("sf_total").Value) + Convert.ToDouble(khasm_p) - Val(i_r.Cells("sf_khasm_c").Value)).ToString("#.00")
+                    ' The new after-discount total is the added gross, plus the old sf_a_total,
+                    ' plus the old discount (khasm_p), minus the new discount. Example: an old
+                    ' line of 4 at 25 with 10% has an after-discount total of 90. Adding 2 gives
+                    ' 50 + 90 + 10 - 15 = 135.00.
+                    i_r.Cells("sf_a_total").Value = (Val(Val(countt.Text) * Val(sale_p.Text)) + Val(i_r.Cells("sf_a_total").Value) + Convert.ToDouble(khasm_p) - Val(i_r.Cells("sf_khasm_c").Value)).ToString("#.00")
                     i_r.Cells("sf_total").Value = i_r.Cells("sf_a_total").Value
                     If GlobalVariables.tax_ok0 Then
                         If ac_tax.Checked = False Then
