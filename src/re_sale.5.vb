@@ -24,10 +24,9 @@ Partial Public Class re_sale
                 dg.SelectedRows(0).Cells.Item("serials").Value = kind_prop.serials.Text
                 dg.SelectedRows(0).Cells.Item("shohna").Value = kind_prop.shohna.Text
                 dg.SelectedRows(0).Cells.Item("wasf").Value = kind_prop.wasf.Text
-                ' Cost is written back only when serials are in use and the edited cost is
-                ' non-empty and non-zero; otherwise the stored sf_cost and profit stay as they
-                ' were.
-                If u_use_serial AndAlso Not String.IsNullOrEmpty(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
+                ' Cost is written back only when serials are in use and the edited cost is a
+                ' non-zero number; otherwise the stored sf_cost and profit stay as they were.
+                If u_use_serial AndAlso IsNumeric(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
                     dg.SelectedRows(0).Cells.Item("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.SelectedRows(0).Cells.Item("sf_count").Value)
                     ' Profit is the after-discount total minus the cost, e.g. 90 - 30 = 60.
                     dg.SelectedRows(0).Cells.Item("sf_reph").Value = dg.SelectedRows(0).Cells.Item("sf_a_total").Value - dg.SelectedRows(0).Cells.Item("sf_cost").Value
@@ -211,6 +210,7 @@ Partial Public Class re_sale
             dg.Rows.Clear()
             unlok_b()
         End If
+        frm.Dispose()
     End Sub
     Sub print_invoice()
 
@@ -264,7 +264,7 @@ Partial Public Class re_sale
     End Sub
     Sub print_invoice2()
         Dim frm As New re_sale_a4
-        If Not String.IsNullOrEmpty(logopath) Then
+        If IO.File.Exists(logopath) Then
             frm.Pic.Image = Image.FromFile(logopath)
         End If
         frm.copmpany.Text = copmpany_a_t
@@ -329,6 +329,8 @@ Partial Public Class re_sale
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 End Class
