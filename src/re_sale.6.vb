@@ -80,8 +80,11 @@ Partial Public Class re_sale
 
             ' DSet2 is also the set the save handler writes back, so grid edits land in the table
             ' that gets saved.
-            Adapter2.Fill(DSet2, "sub_re_sale")
-            Conn.Close()
+            Try
+                Adapter2.Fill(DSet2, "sub_re_sale")
+            Finally
+                Conn.Close()
+            End Try
 
 
             ' Only the designer columns are shown. Their positions must line up with the indexes
