@@ -232,7 +232,11 @@ Partial Public Class re_sale
 
             ' Image.FromFile raises an error if the file is missing, and it keeps the file locked
             ' while the image is in use.
-            If Not String.IsNullOrEmpty(k_img) Then memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" + k_img)
+            If Not String.IsNullOrEmpty(k_img) Then
+                Dim old_img As Image = memo.Pic1.Image
+                memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" + k_img)
+                If old_img IsNot Nothing Then old_img.Dispose()
+            End If
             fill_rassed()
             memo.Show()
         End If
