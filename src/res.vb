@@ -306,6 +306,8 @@ Public Class res
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
+        Finally
+            Conn.Close()
         End Try
 
         ' This is the sum of sf_count over all lines, for example 2 and 3.5 give 5.5. Non-numeric
@@ -320,7 +322,7 @@ Public Class res
     Private Sub dg_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
 
                 ' The values come from the first selected row. Under On Error Resume Next, a
