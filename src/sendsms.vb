@@ -16,9 +16,8 @@ Public Class sendsms
         Return temp
     End Function
     Private Function ConvertToUnicode(ByVal ch As Char) As String
-        Dim str As New UnicodeEncoding()
-        Dim bytes() As Byte = str.GetBytes(Convert.ToString(ch))
-        ' UnicodeEncoding's default is little-endian, so bytes(1) is the high byte and goes first.
+        Dim bytes() As Byte = {CByte(AscW(ch) And &HFF), CByte((AscW(ch) >> 8) And &HFF)}
+        ' The UTF-16 unit is split low byte first, so bytes(1) is the high byte and goes first.
         ' For example, U+0627 gives bytes 27 06, which becomes "6" & "27" = "627" and is padded to
         ' "0627".
         Return fourDigits(bytes(1).ToString("X") & bytes(0).ToString("X2"))
@@ -100,15 +99,15 @@ Public Class sendsms
     ''' <summary>
     ''' Posts one send request and returns the gateway's reply text unchanged, for ShowResult to
     ''' interpret. There is no error handler here, so a failed request throws to the caller. msg
-    ''' must already be the hex string from ConvertToUnicode; numbers and sender go into the body as
-    ''' they are.
+    ''' must already be the hex string from ConvertToUnicode; every field is URL-encoded into the
+    ''' body.
     ''' </summary>
     Public Function SendMessage(ByVal username As String, ByVal password As String, ByVal msg As String, ByVal sender As String, ByVal numbers As String) As String
         Dim respStr As String
         Dim req As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.sms_gateway & "msgSend.php"), HttpWebRequest)
         req.Method = "POST"
         req.ContentType = "application/x-www-form-urlencoded"
-        Dim dataStr As String = "mobile=" + username + "&password=" + password + "&numbers=" + numbers + "&sender=" + sender + "&msg=" + msg + "&applicationType=24"
+        Dim dataStr As String = "mobile=" + Uri.EscapeDataString(username) + "&password=" + Uri.EscapeDataString(password) + "&numbers=" + Uri.EscapeDataString(numbers) + "&sender=" + Uri.EscapeDataString(sender) + "&msg=" + Uri.EscapeDataString(msg) + "&applicationType=24"
         ' The length equals the byte count only because the ASCII writer emits one byte per
         ' character.
         req.ContentLength = dataStr.Length
@@ -189,7 +188,13 @@ Public Class sendsms
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         ' The message is hex-encoded before sending. The sender comes from the disabled box that
         ' Form1_Load fills.
-        Dim result = SendMessage(UserName, Password, ConvertToUnicode(txtMessage.Text), TxtSender.Text, txtNumbers.Text)
+        Dim result As String
+        Try
+            result = SendMessage(UserName, Password, ConvertToUnicode(txtMessage.Text), TxtSender.Text, txtNumbers.Text)
+        Catch ex As WebException
+            MessageBox.Show(ex.Message)
+            Return
+        End Try
         ShowResult(result)
     End Sub
 
