@@ -277,7 +277,7 @@ Partial Class sim_kind
         'k_unit_price3
         '
         Me.k_unit_price3.Font = New System.Drawing.Font("Tahoma", 9.0!)
-        Me.k_unit_price3.Location = New System.Drawing.Point(363, 280)
+        Me.k_unit_price3.Location = New System.Drawing.Point(363, 308)
         Me.k_unit_price3.Name = "k_unit_price3"
         Me.k_unit_price3.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.k_unit_price3.Size = New System.Drawing.Size(93, 22)
@@ -288,7 +288,7 @@ Partial Class sim_kind
         'k_unit_price2
         '
         Me.k_unit_price2.Font = New System.Drawing.Font("Tahoma", 9.0!)
-        Me.k_unit_price2.Location = New System.Drawing.Point(363, 308)
+        Me.k_unit_price2.Location = New System.Drawing.Point(363, 280)
         Me.k_unit_price2.Name = "k_unit_price2"
         Me.k_unit_price2.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.k_unit_price2.Size = New System.Drawing.Size(93, 22)
