@@ -192,6 +192,8 @@ Public Class sim_kind
                 Conn.Close()
             End If
         Catch ex As Exception
+            Conn.Close()
+            MsgBox(ex.ToString)
 
         End Try
 
