@@ -71,7 +71,9 @@ Partial Public Class stor_trans
                     Conn.Close()
                 End If
             Next
-        Catch
+        Catch ex As Exception
+            Conn.Close()
+            Throw
         End Try
     End Sub
 
@@ -190,7 +192,9 @@ Partial Public Class stor_trans
         Dim xtraReport As stor_trans_a4 = New stor_trans_a4()
         ' The logo is loaded only if the file exists. Otherwise the report prints without it.
         If System.IO.File.Exists(logopath) Then
-            xtraReport.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            Using logoImage As System.Drawing.Image = System.Drawing.Image.FromFile(logopath)
+                xtraReport.Pic.Image = New System.Drawing.Bitmap(logoImage)
+            End Using
         End If
         xtraReport.copmpany.Text = copmpany_a_t
         xtraReport.et1.Text = eta_t
@@ -291,6 +295,8 @@ Partial Public Class stor_trans
 
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
         End Try
 
     End Sub
@@ -379,9 +385,11 @@ Partial Public Class stor_trans
             dg.DataSource = DSet2
             dg.DataMember = "sub_stor_trans"
         Catch ex As SqlClient.SqlException
+            Conn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
 
         Catch ex As Exception
+            Conn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
         End Try
