@@ -23,6 +23,7 @@ Partial Public Class tas
     Friend WithEvents btuch13 As System.Windows.Forms.Button
     Friend WithEvents btuch14 As System.Windows.Forms.Button
     Friend WithEvents btuch15 As System.Windows.Forms.Button
+    Private sav_ok As Boolean
 
     ''' <summary>
     ''' Shows or hides the quick-touch product panel. When shown, the panel gets the bottom 145
@@ -114,6 +115,7 @@ Partial Public Class tas
     ''' updates the header and pushes item changes. Any other hala value saves nothing.
     ''' </summary>
     Public Sub sav()
+        sav_ok = False
         ' An empty grid is rejected before the store name is checked.
         If dg.RowCount > 0 Then
             If String.IsNullOrEmpty(stor_name.Text) Then
@@ -163,6 +165,7 @@ Partial Public Class tas
                     ' open during that call.
                     Conn.Close()
                     in_sub_tas()
+                    sav_ok = True
                     msgbox_f0("تم حفظ الكشف بنجاح ")
                 End If
                 Conn.Close()
@@ -173,6 +176,7 @@ Partial Public Class tas
         ElseIf hala.Text = "edit" Then
             ' The header update and the item push are in separate Try blocks. A failed header
             ' update therefore does not stop the item push.
+            sav_ok = True
             Try
                 Dim com As New SqlCommand()
                 com.Connection = Conn
@@ -194,6 +198,7 @@ Partial Public Class tas
                 Conn.Close()
             Catch ex As Exception
                 msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+                sav_ok = False
                 Conn.Close()
             End Try
             Try
@@ -226,9 +231,10 @@ Partial Public Class tas
                 End If
             Catch ea As Exception
                 msgbox_f0("حدث خطأ 02 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+                sav_ok = False
                 Conn.Close()
             End Try
-            msgbox_f0("تم حفظ الكشف بنجاح ")
+            If sav_ok Then msgbox_f0("تم حفظ الكشف بنجاح ")
         End If
     End Sub
     ''' <summary>
@@ -241,6 +247,7 @@ Partial Public Class tas
             Return
         End If
         sav()
+        If hala.Text = "new" AndAlso Not sav_ok Then Return
         ' After saving, lok_b runs and the form switches to edit mode, so a second save updates
         ' this sheet instead of inserting it again.
         lok_b()
