@@ -68,7 +68,8 @@ Partial Public Class tas
             Next
 
         Catch ex As Exception
-
+            Conn.Close()
+            Throw
         End Try
 
 
@@ -340,6 +341,8 @@ Partial Public Class tas
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         ' Column 0 is a display-only serial starting at 1. Three lines show as 1, 2 and 3.
         unit_count.Text = Val(gerTotal(dg, 5))
