@@ -188,7 +188,7 @@ Partial Public Class touch
     ''' barcode before leave_code is called.
     ''' </summary>
     Private Sub tuch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tuch1.Click
-        If tuch1.Tag = "0" Then
+        If tuch1.Tag = "0" Or String.IsNullOrEmpty(tuch1.Tag) Then
             msgbox_f0("لم يتم تعريف رقم باركود لهذا الصنف")
         Else
             k_n_nom.Text = tuch1.Tag
