@@ -328,7 +328,7 @@ Partial Public Class touch
                             End If
                     End Select
                     '--------------
-                    xrow("sf_reph") = CDbl(xrow("sf_total")) - CDbl(CDbl(xrow("sf_cost") - CDbl(xrow("sf_tax"))).ToString("#.00"))
+                    xrow("sf_reph") = CDbl(xrow("sf_a_total")) - CDbl(CDbl(xrow("sf_cost")).ToString("#.00"))
                     '*********************************************************************************************
                     '********************************************************
                     xrow("serials") = 0
@@ -364,7 +364,7 @@ Partial Public Class touch
                     ' onto 1.00 to give 2.50.
                     myrow.Cells("sf_khasm_c").Value = ((Val(Val(Val(countt.Text) * Val(sale_p.Text)))) * Val(myrow.Cells("sf_khasm_p").Value)) / 100 + CDbl(Val(myrow.Cells("sf_khasm_c").Value).ToString("#.00"))
                     '--------
-                    myrow.Cells("sf_a_total").Value = (Val(Val(countt.Text) * Val(sale_p.Text)) + Val(myrow.Cells("sf_total").Value) + CDbl(tta) - Val(myrow.Cells("sf_khasm_c").Value)).ToString("#.00")
+                    myrow.Cells("sf_a_total").Value = (Val(Val(countt.Text) * Val(sale_p.Text)) + Val(myrow.Cells("sf_a_total").Value) + CDbl(tta) - Val(myrow.Cells("sf_khasm_c").Value)).ToString("#.00")
                     myrow.Cells("sf_total").Value = myrow.Cells("sf_a_total").Value
                     If tax_ok0 = True Then
                         If ac_tax.Checked = False Then
