@@ -20,7 +20,9 @@ Partial Public Class touch
             ' An item without a stored picture name leaves whatever image the window already
             ' holds.
             If Not String.IsNullOrEmpty(pic) Then
+                Dim oldImage As Image = memo.Pic1.Image
                 memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & pic)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
             memo.Show()
         End If
