@@ -332,7 +332,10 @@ Partial Public Class userscontrol
                     clean_yr()
                     add_yr()
                     msgbox_f0("تم التعديل على المستخدم بنجاح  ")
+                Else
+                    msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
                 End If
+                mod_main.Conn.Close()
             Catch ex As Exception
                 msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
                 mod_main.Conn.Close()
