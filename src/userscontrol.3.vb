@@ -7,6 +7,7 @@ Partial Public Class userscontrol
     Public Sub user_yr_list()
         yr_List.Items.Clear()
         Conn.Open()
+        Try
         Dim SQL As String = String.Empty
 
         SQL = "SELECT * from user_year WHERE U_username=@U_username"
@@ -18,7 +19,9 @@ Partial Public Class userscontrol
         For i = 0 To ds.Tables(0).Rows.Count - 1
             yr_List.Items.Add(ds.Tables(0).Rows(i).Item("yr").ToString)
         Next
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
     End Sub
 
@@ -41,6 +44,7 @@ Partial Public Class userscontrol
                 Conn.Close()
             Next
         Catch ex As Exception
+            Conn.Close()
             MessageBox.Show(ex.ToString())
         End Try
     End Sub
@@ -111,8 +115,9 @@ Partial Public Class userscontrol
 
     Private Sub Button11_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
 
-        ' Takes four-character numeric text only: "2024" passes, "24" fails.
-        If IsNumeric(yyr.Text) And yyr.TextLength = 4 Then
+        ' Takes four-digit text only: "2024" passes, "24" fails.
+        Dim yv As Integer
+        If Integer.TryParse(yyr.Text, Globalization.NumberStyles.None, Globalization.CultureInfo.InvariantCulture, yv) And yyr.TextLength = 4 Then
 
             ' Duplicates are found by exact text match.
             For mm = 0 To yr_List.Items.Count - 1
