@@ -93,10 +93,9 @@ Partial Public Class ard
                     grid.Rows(grid.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                     ' Marks the row as added in this session.
                     grid.Rows(grid.Rows.Count - 1).Cells("setu").Value = "new"
-                    ' Matches with LIKE '%code%', so any item whose code contains this one can
-                    ' match, not only the exact code.
-                    grid.Rows(grid.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" + Replace(k_n_nom0.Text, "'", "''") + "%'"))
-                    grid.Rows(grid.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" + Replace(k_n_nom0.Text, "'", "''") + "%'"))
+                    ' Description and model are looked up by an exact match on the item code.
+                    grid.Rows(grid.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" + Replace(k_n_nom0.Text, "'", "''") + "'"))
+                    grid.Rows(grid.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" + Replace(k_n_nom0.Text, "'", "''") + "'"))
                 Else
                     Dim row As New DataGridViewRow
 
@@ -245,7 +244,7 @@ Partial Public Class ard
                     row("shohna") = 0
                     row("tot") = tot0.Text
                     row("fs_code") = fs_code.Text
-                    row("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" + Replace(k_n_nom0.Text, "'", "''") + "%'"))
+                    row("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" + Replace(k_n_nom0.Text, "'", "''") + "'"))
                     ' The row is added only after every column is filled, so the grid never
                     ' shows a half-built line.
                     DSet2.Tables("sub_ard").Rows.Add(row)

@@ -97,8 +97,8 @@ Partial Public Class entag
                         .Rows(.Rows.Count - 1).Cells.Item("tot_ent").Value = tot0_ent.Text
                         .Rows(.Rows.Count - 1).Cells.Item("fs_code1_ent").Value = fs_code.Text
                         .Rows(.Rows.Count - 1).Cells.Item("setu_ent").Value = "new"
-                        .Rows(.Rows.Count - 1).Cells.Item("wasf_ent").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0_ent.Text.Replace("'", "''") & "%'"))
-                        .Rows(.Rows.Count - 1).Cells.Item("model_ent").Value = NZ(DLookup("model", "kinds", "k_code like '%" & k_n_nom0_ent.Text.Replace("'", "''") & "%'"))
+                        .Rows(.Rows.Count - 1).Cells.Item("wasf_ent").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0_ent.Text.Replace("'", "''") & "'"))
+                        .Rows(.Rows.Count - 1).Cells.Item("model_ent").Value = NZ(DLookup("model", "kinds", "k_code = '" & k_n_nom0_ent.Text.Replace("'", "''") & "'"))
                         ' ent_p_cost replaces the price taken from sale_p_ent. In every mode the
                         ' total is then recomputed as cost times the full counted quantity, not
                         ' the difference, so sf_total_ent and sf_total_rel_ent end up equal.
@@ -217,7 +217,7 @@ Partial Public Class entag
                     row("shohna_ent") = 0
                     row("tot_ent") = tot0_ent.Text
                     row("fs_code_ent") = fs_code.Text
-                    row("wasf_ent") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0_ent.Text.Replace("'", "''") & "%'"))
+                    row("wasf_ent") = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0_ent.Text.Replace("'", "''") & "'"))
 
                     DSet22.Tables("sub_entag2").Rows.Add(row)
                     ' Renumbers column 0 from 1 after the new row is added, so serials stay

@@ -291,7 +291,7 @@ Partial Class entag
                     New_sub_sale.Item("shohna") = 0
                     New_sub_sale.Item("tot") = tot0.Text
                     New_sub_sale.Item("fs_code") = fs_code.Text
-                    New_sub_sale.Item("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                    New_sub_sale.Item("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                     DSet2.Tables("sub_entag1").Rows.Add(New_sub_sale)
                     ' The serial column is renumbered from 1 so it stays continuous after the add.
                     For indx As Integer = 0 To dg.RowCount - 1

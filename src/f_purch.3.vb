@@ -353,7 +353,7 @@ Partial Public Class f_purch
                 myRow("tot") = tot0.Text
                 myRow("fs_code") = fs_code.Text
 
-                myRow("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                myRow("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                 myRow("new_sale") = sale_p2.Text
 
                 If sale_p2.Text <> d_sale_p2.Text Then

@@ -80,10 +80,9 @@ Partial Public Class stor_trans
                         .Rows(.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                         .Rows(.Rows.Count - 1).Cells("setu").Value = "new"
 
-                        ' The lookup matches k_code with LIKE on both sides, so a code that
-                        ' appears inside another code can return that other item's value.
-                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
-                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                        ' Description and model are looked up by an exact match on the item code.
+                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
+                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                     End With
                 Else
                     'زيادة عدد الأصناف
@@ -142,7 +141,7 @@ Partial Public Class stor_trans
                     t.Item("tot") = tot0.Text
                     t.Item("fs_code") = fs_code.Text
 
-                    t.Item("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                    t.Item("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                     DSet2.Tables("sub_stor_trans").Rows.Add(t)
                     Dim jk As Integer
                     ' Renumbers column 0 from 1 to n after the add, so the line numbers stay

@@ -52,9 +52,9 @@ Partial Public Class tas
                         .Rows(.Rows.Count - 1).Cells("tot").Value = tot0.Text
                         .Rows(.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                         .Rows(.Rows.Count - 1).Cells("setu").Value = "new"
-                        ' Any kind whose code contains the entered code matches this LIKE pattern.
-                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
-                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
+                        ' Description and model are looked up by an exact match on the item code.
+                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
+                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
                     End With
                 Else
                     Dim db1 As New DataGridViewRow
@@ -103,7 +103,7 @@ Partial Public Class tas
                     dr("shohna") = 0
                     dr("tot") = tot0.Text
                     dr("fs_code") = fs_code.Text
-                    dr("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
+                    dr("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
                     DSet2.Tables("sub_tas").Rows.Add(dr)
                     For dg_ As Integer = 0 To dg.RowCount - 1
                         dg.Rows(dg_).Cells(0).Value = dg_ + 1

@@ -133,13 +133,12 @@ Partial Public Class touch
                         .Rows(.Rows.Count - 1).Cells("tot").Value = tot0.Text
                         .Rows(.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                         .Rows(.Rows.Count - 1).Cells("setu").Value = "new"
-                        ' LIKE '%code%' matches any kind whose k_code contains this code, not only
-                        ' an exact match.
-                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
-                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
+                        ' Description and model are looked up by an exact match on the item code.
+                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
+                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
                         ' shamel is compared as the string "True". Anything else, including no
                         ' match, stores "False".
-                        If DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'") = "True" Then
+                        If DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'") = "True" Then
                             .Rows(.Rows.Count - 1).Cells("shamel").Value = "True"
                         Else
                             .Rows(.Rows.Count - 1).Cells("shamel").Value = "False"
@@ -227,7 +226,7 @@ Partial Public Class touch
                     '***************************************************************************************************
                     myrow.Cells("sf_reph").Value = (CDbl(myrow.Cells("sf_a_total").Value) - CDbl(myrow.Cells("sf_cost").Value)).ToString("#.00")
                     '***************************************************************************************************
-                    If DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'") = "True" Then
+                    If DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'") = "True" Then
                         myrow.Cells("shamel").Value = "True"
                     Else
                         myrow.Cells("shamel").Value = "False"
@@ -335,9 +334,9 @@ Partial Public Class touch
                     xrow("shohna") = 0
                     xrow("tot") = tot0.Text
                     xrow("fs_code") = fs_code.Text
-                    xrow("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
-                    xrow("shamel") = NZ(DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
-                    If DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'") = "True" Then
+                    xrow("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
+                    xrow("shamel") = NZ(DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
+                    If DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'") = "True" Then
                         xrow("shamel") = "True"
                     Else
                         xrow("shamel") = "False"
