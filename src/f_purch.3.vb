@@ -338,7 +338,7 @@ Partial Public Class f_purch
                 myRow("sf_count") = Val(countt.Text).ToString("#.00")
                 myRow("sf_sale") = Val(sale_p.Text).ToString("#.00")
                 myRow("sf_b_total") = Val(countt.Text) * Val(sale_p.Text)
-                myRow("sf_khasm_p") = Val(pu_k.Text) * 100 / Val(sale_p.Text)
+                myRow("sf_khasm_p") = IIf(Val(sale_p.Text) = 0, 0, Val(pu_k.Text) * 100 / Val(sale_p.Text))
                 ' Here the per-unit discount is rounded to two places before it is multiplied, so
                 ' pu_k 5.456 at quantity 3 gives 5.46 * 3 = 16.38. The grid branch above uses the
                 ' unrounded value.
