@@ -148,7 +148,7 @@ Partial Public Class ard
                 ' Quote subtotal is the sum of before-discount totals minus the sum of line
                 ' discounts.
                 fs_total.Text = (Val(gerTotal(dg, 7)) - Val(gerTotal(dg, 9))).ToString("#.00")
-                fs_safi.Text = Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text)).ToString("#.00")
+                fs_safi.Text = (Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
                 f_tax.Text = (Val(gerTotal(dg, 11))).ToString("#.00")
                 ' Amount due is the sum of line totals, tax included, minus the quote-level
@@ -305,7 +305,7 @@ Partial Public Class ard
                 unit_count.Text = Val(gerTotal(dg, 5))
 
                 fs_total.Text = (Val(gerTotal(dg, 7)) - Val(gerTotal(dg, 9))).ToString("#.00")
-                fs_safi.Text = Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text)).ToString("#.00")
+                fs_safi.Text = (Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
                 f_tax.Text = (Val(gerTotal(dg, 11))).ToString("#.00")
                 TotalAmount.Text = (Val(gerTotal(dg, 12)) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")

@@ -5,7 +5,7 @@ Partial Public Class f_purch
     Sub sum_all_invoice()
         unit_count.Text = Val(gerTotal(dg, 5)) 'الكمية
         fs_total.Text = (Val(gerTotal(dg, 7)) - Val(gerTotal(dg, 9))).ToString("#.00")
-        fs_safi.Text = Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text)).ToString("#.00")
+        fs_safi.Text = (Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
         ''''''''''''''''''خلاصة الفاتورة
         f_tax.Text = Val(gerTotal(dg, 11)).ToString("#.00") 'ضريبة القيمة المضافة

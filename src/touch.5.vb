@@ -210,7 +210,7 @@ Partial Public Class touch
         unit_count.Text = Val(gerTotal(dg, 5))
 
         fs_total.Text = (Val(gerTotal(dg, 7)) - Val(gerTotal(dg, 9))).ToString("#.00")
-        fs_safi.Text = Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text)).ToString("#.00")
+        fs_safi.Text = (Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
         f_tax.Text = (Val(gerTotal(dg, 11))).ToString("#.00")
 
 
