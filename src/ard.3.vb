@@ -262,7 +262,7 @@ Partial Public Class ard
                     Dim ghgf As Decimal = row.Cells("sf_khasm_c").Value
                     row.Cells("sf_b_total").Value = (Val(Val(countt.Text) * CDbl(sale_p.Text)) + CDbl(row.Cells("sf_b_total").Value)).ToString("#.00")
                     row.Cells("sf_khasm_c").Value = (Val(Val(Val(countt.Text) * Val(sale_p.Text))) * Val(row.Cells("sf_khasm_p").Value) / 100 + Val(row.Cells("sf_khasm_c").Value).ToString("#.00"))
-                    row.Cells("sf_a_total").Value = ((Val(Val(countt.Text) * Val(sale_p.Text))) + Val(row.Cells("sf_total").Value) + Convert.ToDouble(ghgf) - Val(row.Cells("sf_khasm_c").Value)).ToString("#.00")
+                    row.Cells("sf_a_total").Value = ((Val(Val(countt.Text) * Val(sale_p.Text))) + Val(row.Cells("sf_a_total").Value) + Convert.ToDouble(ghgf) - Val(row.Cells("sf_khasm_c").Value)).ToString("#.00")
                     row.Cells("sf_total").Value = row.Cells("sf_a_total").Value
                     If GlobalVariables.tax_ok0 = True Then
                         If ac_tax.Checked = False Then
