@@ -39,6 +39,8 @@ Public Class all_gornal
 
         Catch ex As Exception
             Conn.Close()
+            gornal.gor_id0.Text = ""
+            MsgBox(ex.ToString)
         End Try
     End Sub
 

@@ -296,7 +296,7 @@ Partial Public Class ard
             Dim sql As String
             If GlobalVariables.u_separeat = True Then
                 ' CONVERT(INT, ...) fails on any non-numeric fs_code. The catch then closes the
-                ' connection and leaves fs_code unchanged.
+                ' connection, clears fs_code and shows the error.
                 sql = "SELECT max(CONVERT(INT, fs_code)) as id FROM ard  where yr = @yr"
             Else
                 sql = "Select max(CONVERT(INT, fs_code)) As id FROM ard"
@@ -314,6 +314,8 @@ Partial Public Class ard
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            msgbox_f0(ex.Message)
             Exit Sub
         End Try
     End Sub

@@ -159,7 +159,8 @@ Partial Public Class entag
     End Sub
     ''' <summary>
     ''' The next document number is the largest numeric fs_code plus 1. For example, codes 7, 9 and
-    ''' 12 give 13. A non-numeric fs_code makes CONVERT fail, and fs_code keeps its old text.
+    ''' 12 give 13. A non-numeric fs_code makes CONVERT fail; fs_code is then cleared and the
+    ''' error shown.
     ''' </summary>
     Public Sub maxid_entag()
         Try
@@ -183,6 +184,8 @@ Partial Public Class entag
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
         End Try
     End Sub
 

@@ -228,6 +228,8 @@ Partial Public Class f_purch
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 

@@ -328,8 +328,10 @@ Partial Public Class f_re_purch
             Conn.Close()
 
         Catch ex As Exception
-            ' On any failure the connection is closed and fs_code keeps its previous value.
+            ' On any failure the connection is closed, fs_code is cleared and the error is shown.
             Conn.Close()
+            fs_code.Text = ""
+            msgbox_f0(ex.Message)
 
         End Try
 

@@ -214,7 +214,7 @@ Partial Public Class g_mainform
                 ' MAX runs over CONVERT(INT, fs_code) so the codes compare as numbers. With codes
                 ' "9" and "10" a text MAX would give "9"; the integer MAX gives 10, so the next
                 ' code is 11. A code that cannot convert to INT makes the query fail, and the
-                ' Catch leaves fs_code unset.
+                ' Catch shows the error and leaves fs_code unset.
                 sq = "SELECT max(CONVERT(INT, fs_code)) as id FROM f_sale  where yr = @yr"
 
             Else
@@ -274,6 +274,7 @@ Partial Public Class g_mainform
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 
@@ -332,6 +333,7 @@ Partial Public Class g_mainform
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 
@@ -391,6 +393,7 @@ Partial Public Class g_mainform
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 
@@ -449,6 +452,7 @@ Partial Public Class g_mainform
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 
@@ -502,6 +506,7 @@ Partial Public Class g_mainform
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 
@@ -560,6 +565,7 @@ Partial Public Class g_mainform
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 

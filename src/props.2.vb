@@ -262,6 +262,8 @@ Partial Public Class props
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            ad_stor.stor_id.Text = ""
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 

@@ -201,7 +201,7 @@ Public Class sim_kind
     ''' <summary>
     ''' Sets k_code to one more than the highest code in kinds read as an integer, e.g. 10045 gives
     ''' 10046. CONVERT(INT, k_code) needs every stored code to be numeric text; if the query throws,
-    ''' k_code keeps its earlier text.
+    ''' k_code is cleared and the error is shown.
     ''' </summary>
     Public Sub maxid_kinds()
         Try
@@ -219,6 +219,8 @@ Public Class sim_kind
 
         Catch ex As Exception
             Conn.Close()
+            k_code.Text = ""
+            MsgBox(ex.ToString)
         End Try
         ' A result of "1" means the highest code read was 0, so numbering starts at 10001 instead.
         If k_code.Text = "1" Then

@@ -272,6 +272,8 @@ Partial Public Class tas
             ' Closing here matters because SqlConnection.Open throws if the connection is already
             ' open, so a failed read would break later Open calls.
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
 
         End Try

@@ -133,6 +133,8 @@ Partial Public Class touch
 
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
             Exit Sub
 
         End Try

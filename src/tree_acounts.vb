@@ -32,6 +32,8 @@ Public Class tree_acounts
             ac_code.Text = If(IsDBNull(v), DLookup2("acount" & (ac_kind.SelectedIndex + 1), "prop").ToString, CStr(CInt(v) + 1))
         Catch ex As Exception
             Conn.Close()
+            ac_code.Text = ""
+            msgbox_f0(ex.Message)
         End Try
         ac_name.Focus()
     End Sub
