@@ -110,6 +110,8 @@ Partial Public Class f_purch
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         ' Column 5 is bound to sf_count, so this is the total quantity on the invoice.
         unit_count.Text = Val(gerTotal(dg, 5))

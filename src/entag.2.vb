@@ -86,8 +86,11 @@ Partial Public Class entag
                             sqlCom.Parameters.AddWithValue("@k_unit_name", k_unit_name0.Text)
                             Dim da As New SqlClient.SqlDataAdapter(sqlCom)
                             Dim ds As New DataSet
-                            da.Fill(ds, "Tablev")
-                            Conn.Close()
+                            Try
+                                da.Fill(ds, "Tablev")
+                            Finally
+                                Conn.Close()
+                            End Try
                             Dim i As Integer = 0
                             Dim t As Double = 0
                             Dim c As Double = 0
@@ -196,8 +199,11 @@ Partial Public Class entag
                             sqlCom.Parameters.AddWithValue("@k_unit_name", k_unit_name0_ent.Text)
                             Dim da As New SqlClient.SqlDataAdapter(sqlCom)
                             Dim ds As New DataSet
-                            da.Fill(ds, "Tablev")
-                            Conn.Close()
+                            Try
+                                da.Fill(ds, "Tablev")
+                            Finally
+                                Conn.Close()
+                            End Try
                             Dim i As Integer = 0
                             Dim t As Double = 0
                             Dim c As Double = 0

@@ -53,8 +53,11 @@ Partial Public Class entag
                 Dim da_ent As New SqlDataAdapter(cmd_ent)
                 Dim ds_ent As New DataSet()
 
-                da_ent.Fill(ds_ent, "Tablev")
-                Conn.Close()
+                Try
+                    da_ent.Fill(ds_ent, "Tablev")
+                Finally
+                    Conn.Close()
+                End Try
 
                 Dim j As Integer = 0
                 Dim sumrasd_ent As Double = 0
@@ -228,8 +231,11 @@ Partial Public Class entag
                 Dim da_ent As New SqlDataAdapter(cmd_ent)
                 Dim ds_ent As New DataSet()
 
-                da_ent.Fill(ds_ent, "Tablev")
-                Conn.Close()
+                Try
+                    da_ent.Fill(ds_ent, "Tablev")
+                Finally
+                    Conn.Close()
+                End Try
 
                 Dim j As Integer = 0
                 Dim sumrasd_ent As Double = 0

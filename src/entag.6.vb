@@ -142,8 +142,11 @@ Partial Public Class entag
                                         cmd.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0_ent.Text)
                                         da = New SqlClient.SqlDataAdapter(cmd)
                                         ds = New DataSet()
-                                        da.Fill(ds, "Tablev")
-                                        Conn.Close()
+                                        Try
+                                            da.Fill(ds, "Tablev")
+                                        Finally
+                                            Conn.Close()
+                                        End Try
                                         Dim NumberCount_ent As Double = 0
                                         Dim sum_count_ent As Double = 0
                                         ' Rows arrive newest first, and cost and count keep adding

@@ -103,6 +103,8 @@ Partial Public Class f_re_purch
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         ' Column 5 is bound to sf_count. This runs even if either load above failed.
         unit_count.Text = Val(gerTotal(dg, 5))

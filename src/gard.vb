@@ -93,8 +93,11 @@ Partial Public Class gard
                             cmd4.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                             Dim da4 As SqlDataAdapter = New SqlDataAdapter(cmd4)
                             Dim ds4 As DataSet = New DataSet()
-                            da4.Fill(ds4, "Tablev")
-                            Conn.Close()
+                            Try
+                                da4.Fill(ds4, "Tablev")
+                            Finally
+                                Conn.Close()
+                            End Try
 
                             Dim x = 0
                             Dim tot_sf_count As Double = 0

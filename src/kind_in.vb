@@ -453,8 +453,11 @@ Public Class kind_in
                                 hcmd.Parameters.AddWithValue("@k_unit_name", gard.k_unit_name0.Text)
                                 Dim hda As New SqlDataAdapter(hcmd)
                                 Dim hds As New DataSet
-                                hda.Fill(hds, "Tablev")
-                                Conn.Close()
+                                Try
+                                    hda.Fill(hds, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim i1 = 0
                                 Dim price As Double = 0
                                 Dim ssm As Double = 0
@@ -533,8 +536,11 @@ Public Class kind_in
                                 hcmd.Parameters.AddWithValue("@k_unit_name", entag.k_unit_name0.Text)
                                 Dim hda As New SqlDataAdapter(hcmd)
                                 Dim hds As New DataSet
-                                hda.Fill(hds, "Tablev")
-                                Conn.Close()
+                                Try
+                                    hda.Fill(hds, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim i1 = 0
                                 Dim price As Double = 0
                                 Dim ssm As Double = 0
@@ -601,8 +607,11 @@ Public Class kind_in
                                 hcmd.Parameters.AddWithValue("@k_unit_name", entag.k_unit_name0_ent.Text)
                                 Dim hda As New SqlDataAdapter(hcmd)
                                 Dim hds As New DataSet
-                                hda.Fill(hds, "Tablev")
-                                Conn.Close()
+                                Try
+                                    hda.Fill(hds, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim i1 = 0
                                 Dim price As Double = 0
                                 Dim ssm As Double = 0
@@ -667,8 +676,11 @@ Public Class kind_in
                                 hcmd.Parameters.AddWithValue("@k_unit_name", stor_trans.k_unit_name0.Text)
                                 Dim hda As New SqlDataAdapter(hcmd)
                                 Dim hds As New DataSet
-                                hda.Fill(hds, "Tablev")
-                                Conn.Close()
+                                Try
+                                    hda.Fill(hds, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim i1 = 0
                                 Dim price As Double = 0
                                 Dim ssm As Double = 0
@@ -731,8 +743,11 @@ Public Class kind_in
                                 hcmd.Parameters.AddWithValue("@k_unit_name", tas.k_unit_name0.Text)
                                 Dim hda As New SqlDataAdapter(hcmd)
                                 Dim hds As New DataSet
-                                hda.Fill(hds, "Tablev")
-                                Conn.Close()
+                                Try
+                                    hda.Fill(hds, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim i1 = 0
                                 Dim price As Double = 0
                                 Dim ssm As Double = 0

@@ -108,8 +108,11 @@ Partial Public Class re_sale
                                 cmd5v.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim da5v As New SqlDataAdapter(cmd5v)
                                 Dim DSet5v As New DataSet
-                                da5v.Fill(DSet5v, "Tablev")
-                                Conn.Close()
+                                Try
+                                    da5v.Fill(DSet5v, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim ii As Integer = 0
                                 Dim tot1 As Double = 0
                                 Dim tot11 As Double = 0
@@ -188,8 +191,11 @@ Partial Public Class re_sale
                                 cmd5v.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim da5v As New SqlDataAdapter(cmd5v)
                                 Dim DSet5v As New DataSet
-                                da5v.Fill(DSet5v, "Tablev")
-                                Conn.Close()
+                                Try
+                                    da5v.Fill(DSet5v, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim ii As Integer = 0
                                 Dim tot1 As Double = 0
                                 Dim tot11 As Double = 0
@@ -318,8 +324,11 @@ Partial Public Class re_sale
                                     cmd5v.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                     Dim da5v As New SqlDataAdapter(cmd5v)
                                     Dim DSet5v As New DataSet
-                                    da5v.Fill(DSet5v, "Tablev")
-                                    Conn.Close()
+                                    Try
+                                        da5v.Fill(DSet5v, "Tablev")
+                                    Finally
+                                        Conn.Close()
+                                    End Try
                                     Dim ii As Integer = 0
                                     Dim tot1 As Double = 0
                                     Dim tot11 As Double = 0
@@ -420,8 +429,11 @@ Partial Public Class re_sale
                                 cmd5v.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim da5v As New SqlDataAdapter(cmd5v)
                                 Dim DSet5v As New DataSet
-                                da5v.Fill(DSet5v, "Tablev")
-                                Conn.Close()
+                                Try
+                                    da5v.Fill(DSet5v, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim ii As Integer = 0
                                 Dim tot1 As Double = 0
                                 Dim tot11 As Double = 0

@@ -102,8 +102,11 @@ Partial Public Class touch
                                     cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                     Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                     Dim dsv122 As DataSet = New DataSet()
-                                    sqlAdp122.Fill(dsv122, "Tablev")
-                                    Conn.Close()
+                                    Try
+                                        sqlAdp122.Fill(dsv122, "Tablev")
+                                    Finally
+                                        Conn.Close()
+                                    End Try
                                     Dim u As Integer, co, cco As Double
                                     u = 0
                                     co = 0
@@ -183,8 +186,11 @@ Partial Public Class touch
                                 cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                 Dim dsv122 As DataSet = New DataSet()
-                                sqlAdp122.Fill(dsv122, "Tablev")
-                                Conn.Close()
+                                Try
+                                    sqlAdp122.Fill(dsv122, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim u As Integer, co, cco As Double
                                 u = 0
                                 co = 0
@@ -307,8 +313,11 @@ Partial Public Class touch
                                 cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                 Dim dsv122 As DataSet = New DataSet()
-                                sqlAdp122.Fill(dsv122, "Tablev")
-                                Conn.Close()
+                                Try
+                                    sqlAdp122.Fill(dsv122, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim u As Integer, co, cco As Double
                                 u = 0
                                 co = 0
@@ -410,8 +419,11 @@ Partial Public Class touch
                                 cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                 Dim dsv122 As DataSet = New DataSet()
-                                sqlAdp122.Fill(dsv122, "Tablev")
-                                Conn.Close()
+                                Try
+                                    sqlAdp122.Fill(dsv122, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim u As Integer, co, cco As Double
                                 u = 0
                                 co = 0

@@ -306,6 +306,8 @@ Partial Public Class touch
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
+        Finally
+            Conn.Close()
         End Try
         ' Column 5 is bound to sf_count, so this is the total quantity across all lines.
         unit_count.Text = Val(gerTotal(dg, 5))
