@@ -65,9 +65,8 @@ Partial Public Class entag
                 End If
                 Conn.Close()
             Catch ex As Exception
-                ' This only reports failures of the header insert, including text that will not
-                ' convert to the Int, Date or Decimal parameters. The line routines catch their
-                ' own errors.
+                ' This reports failures of the header insert, including text that will not convert
+                ' to the Int, Date or Decimal parameters, and of the line routines.
                 msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
             End Try
             ' This runs after the Try whether or not the insert succeeded, so the form is in edit
@@ -187,8 +186,8 @@ Partial Public Class entag
         sav()
     End Sub
     Public Sub in_sub_entag()
-        ' Any exception ends the loop and is swallowed by the empty Catch. Rows after the failing
-        ' one are not written, and the caller in sav never sees the error.
+        ' Any exception ends the loop and is passed on to the caller in sav, which reports it.
+        ' Rows after the failing one are not written.
         Try
             ' Column 14 holds the row marker. "new" rows are inserted, "edit" rows are updated by
             ' oto, and every other row is skipped. Each row opens and closes Conn on its own.
@@ -241,6 +240,8 @@ Partial Public Class entag
                 End If
             Next
         Catch
+            Conn.Close()
+            Throw
         End Try
     End Sub
     Public Sub in_sub_entag_ent()
@@ -292,6 +293,8 @@ Partial Public Class entag
                 End If
             Next
         Catch
+            Conn.Close()
+            Throw
         End Try
     End Sub
     Private Sub Button37_Click(sender As System.Object, e As System.EventArgs)

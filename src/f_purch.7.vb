@@ -207,6 +207,7 @@ Partial Public Class f_purch
             Next
         Catch ex As Exception
             Conn.Close()
+            Throw
         End Try
     End Sub
 

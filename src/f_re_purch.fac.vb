@@ -224,7 +224,7 @@ Partial Public Class f_re_purch
     ''' <summary>
     ''' Writes each grid row according to the state text in column 20. "new" rows are inserted with
     ''' the header's fs_code and id_ky. "edit" rows are updated by oto. Other rows are skipped. The
-    ''' first exception ends the loop silently, and rows already written stay saved.
+    ''' first exception ends the loop and goes to the caller; rows already written stay saved.
     ''' </summary>
     Public Sub in_sub_fatora()
 
@@ -291,6 +291,8 @@ Partial Public Class f_re_purch
 
             Next
         Catch ex As Exception
+            Conn.Close()
+            Throw
         End Try
 
     End Sub

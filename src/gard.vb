@@ -455,6 +455,8 @@ Partial Public Class gard
                 End If
             Next
         Catch ex As Exception
+            Conn.Close()
+            Throw
         End Try
     End Sub
 
