@@ -4,7 +4,9 @@ Imports DevExpress.XtraReports.UI
 Partial Public Class entag
     Inherits System.Windows.Forms.Form
 
+    Private sav_ok As Boolean
     Public Sub sav()
+        sav_ok = False
         ' Both grids must hold at least one row: dg holds the consumed lines and dg_ent the
         ' produced lines. If either is empty, the user gets a message and nothing is written.
         ' Because this uses And rather than AndAlso, both counts are always read.
@@ -61,6 +63,7 @@ Partial Public Class entag
                     ' the produced lines (dg_ent into sub_entag2). Both line routines copy
                     ' id_ky.Text, so they must run after it is set above.
                     in_sub_entag() : in_sub_entag_ent()
+                    sav_ok = True
                     msgbox_f0("تم حفظ امر انتاج بنجاح ")
                 End If
                 Conn.Close()
@@ -69,11 +72,11 @@ Partial Public Class entag
                 ' to the Int, Date or Decimal parameters, and of the line routines.
                 msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
             End Try
-            ' This runs after the Try whether or not the insert succeeded, so the form is in edit
-            ' mode from here on.
-            lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
+            ' The form goes into edit mode only when the order and its lines were saved.
+            If sav_ok Then lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
 
         ElseIf hala.Text = "edit" Then
+            sav_ok = True
             Try
                 Dim cmd As SqlCommand = New SqlCommand()
                 cmd.Connection = Conn
@@ -101,7 +104,7 @@ Partial Public Class entag
                 cmd.ExecuteNonQuery()
                 Conn.Close()
             Catch ex As Exception
-                msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
+                msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : sav_ok = False : Conn.Close()
             End Try
 
             ' SqlCommandBuilder generates the update, insert and delete commands from the
@@ -138,7 +141,7 @@ Partial Public Class entag
                     DSet2.AcceptChanges()
                 End If
             Catch ex As Exception
-                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
+                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : sav_ok = False : Conn.Close()
             End Try
 
 
@@ -168,12 +171,13 @@ Partial Public Class entag
                     DSet22.AcceptChanges()
                 End If
             Catch ex As Exception
-                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
+                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : sav_ok = False : Conn.Close()
             End Try
 
-            ' This message shows after both blocks no matter what; each failed block has already
+            ' The success message shows only when no block failed; each failed block has already
             ' shown its own error.
-            msgbox_f0("تم حفظ امر انتاج بنجاح ") : lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
+            If sav_ok Then msgbox_f0("تم حفظ امر انتاج بنجاح ")
+            lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
         End If
 
     End Sub

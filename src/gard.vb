@@ -240,7 +240,9 @@ Partial Public Class gard
         End If
     End Sub
 
+    Private sav_ok As Boolean
     Sub sav()
+        sav_ok = False
 
 
         ' A count sheet with no lines is never saved.
@@ -293,6 +295,7 @@ Partial Public Class gard
                 If sql_c1.ExecuteNonQuery Then
                     Conn.Close()
                     in_sub_gard()
+                    sav_ok = True
                     msgbox_f0("تم حفظ الجرد بنجاح ")
                 End If
                 Conn.Close()
@@ -305,6 +308,7 @@ Partial Public Class gard
 
         ElseIf hala.Text = "edit" Then
 
+            sav_ok = True
             Try
                 Dim cmdv As New SqlCommand
                 cmdv.Connection = Conn
@@ -328,6 +332,7 @@ Partial Public Class gard
 
             Catch ex As Exception
                 msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+                sav_ok = False
                 Conn.Close()
             End Try
 
@@ -365,10 +370,11 @@ Partial Public Class gard
 
             Catch ex As Exception
                 msgbox_f0("حدث خطأ 02 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+                sav_ok = False
                 Conn.Close()
             End Try
 
-            msgbox_f0("تم حفظ الجرد بنجاح ")
+            If sav_ok Then msgbox_f0("تم حفظ الجرد بنجاح ")
 
         End If
     End Sub
@@ -384,6 +390,7 @@ Partial Public Class gard
         Else
             sav()
             If dg.RowCount = 0 Then Exit Sub
+            If hala.Text = "new" AndAlso Not sav_ok Then Exit Sub
             lok_b()
             ' After the first save the form switches to edit mode, so the next save updates this
             ' sheet rather than inserting a new one.

@@ -181,7 +181,9 @@ Partial Public Class stor_trans
     ''' Requires at least one item line and both the source and target store. Otherwise it shows a
     ''' message and saves nothing.
     ''' </summary>
+    Private sav_ok As Boolean
     Public Sub sav()
+        sav_ok = False
         If dg.RowCount > 0 Then
             If String.IsNullOrEmpty(stor_name.Text) Or String.IsNullOrEmpty(to_stor.Text) Then
                 msgbox_f0("لا يمكن حفظ تحويل لا تحتوي على المخون المحول منه والمحول إليه")
@@ -237,6 +239,7 @@ My.Settings.user_in
                     ' shared connection closed.
                     Conn.Close()
                     in_sub_stor_trans()
+                    sav_ok = True
                     msgbox_f0("تم حفظ التحويل بنجاح ")
                 End If
                 Conn.Close()
@@ -245,6 +248,7 @@ My.Settings.user_in
                 Conn.Close()
             End Try
         ElseIf hala.Text = "edit" Then
+            sav_ok = True
             Try
                 Dim cmd As New SqlCommand
                 cmd.Connection = Conn
@@ -267,6 +271,7 @@ My.Settings.user_in
                 Conn.Close()
             Catch ex As Exception
                 msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+                sav_ok = False
                 Conn.Close()
             End Try
             ' Item lines are saved in their own Try block, so they are still attempted after a
@@ -314,9 +319,10 @@ My.Settings.user_in
                 End If
             Catch ex As Exception
                 msgbox_f0("حدث خطأ 02 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
+                sav_ok = False
                 Conn.Close()
             End Try
-            msgbox_f0("تم حفظ التحويل بنجاح ")
+            If sav_ok Then msgbox_f0("تم حفظ التحويل بنجاح ")
 
         End If
 
@@ -337,6 +343,7 @@ My.Settings.user_in
         sav()
         ' A transfer refused for a missing store stays new and open for entry.
         If String.IsNullOrEmpty(stor_name.Text) Or String.IsNullOrEmpty(to_stor.Text) Then Exit Sub
+        If hala.Text = "new" AndAlso Not sav_ok Then Exit Sub
 
 
         lok_b()
