@@ -58,8 +58,8 @@ Partial Public Class all_f_purch
             End If
             qstring += " and fs_memo like '%' + @fs_memo + '%' ORDER BY fs_code DESC "
             cmd = New SqlCommand(qstring, Conn)
-            cmd.Parameters.AddWithValue("@xfrom", Format(CDate(date_from.Text), "MM/dd/yyyy"))
-            cmd.Parameters.AddWithValue("@xto", Format(CDate(date_to.Text), "MM/dd/yyyy"))
+            cmd.Parameters.AddWithValue("@xfrom", CDate(date_from.Text))
+            cmd.Parameters.AddWithValue("@xto", CDate(date_to.Text))
             cmd.Parameters.AddWithValue("@stor_name", stor_name0.Text)
             cmd.Parameters.AddWithValue("@ac_code", ac_code0.Text)
             cmd.Parameters.AddWithValue("@box_name", box_name0.Text)

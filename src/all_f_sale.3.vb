@@ -217,17 +217,9 @@ Partial Public Class all_f_sale
 
             Dim qstring As String = String.Empty
 
-            Dim xfrom As String
-
             Dim dfrom As DateTime = CDate(date_from.Text)
 
-            xfrom = Format(dfrom, "MM/dd/yyyy")
-
-            Dim xto As String
-
             Dim dto As DateTime = CDate(date_to.Text)
-
-            xto = Format(dto, "MM/dd/yyyy")
 
 
             qstring = "SELECT * from re_sale "
@@ -265,8 +257,8 @@ Partial Public Class all_f_sale
 
             cmd = New SqlCommand(qstring, Conn)
 
-            cmd.Parameters.AddWithValue("@xfrom", xfrom)
-            cmd.Parameters.AddWithValue("@xto", xto)
+            cmd.Parameters.AddWithValue("@xfrom", dfrom.Date)
+            cmd.Parameters.AddWithValue("@xto", dto.Date)
             cmd.Parameters.AddWithValue("@stor_name", stor_name0.Text)
             cmd.Parameters.AddWithValue("@ac_code", ac_code0.Text)
             cmd.Parameters.AddWithValue("@box_name", box_name0.Text)
@@ -393,17 +385,9 @@ Partial Public Class all_f_sale
 
             Dim qstring As String = String.Empty
 
-            Dim xfrom As String
-
             Dim dfrom As DateTime = CDate(date_from.Text)
 
-            xfrom = Format(dfrom, "MM/dd/yyyy")
-
-            Dim xto As String
-
             Dim dto As DateTime = CDate(date_to.Text)
-
-            xto = Format(dto, "MM/dd/yyyy")
 
 
             qstring = "SELECT * from ard "
@@ -433,8 +417,8 @@ Partial Public Class all_f_sale
 
             cmd = New SqlCommand(qstring, Conn)
 
-            cmd.Parameters.AddWithValue("@xfrom", xfrom)
-            cmd.Parameters.AddWithValue("@xto", xto)
+            cmd.Parameters.AddWithValue("@xfrom", dfrom.Date)
+            cmd.Parameters.AddWithValue("@xto", dto.Date)
             cmd.Parameters.AddWithValue("@stor_name", stor_name0.Text)
             cmd.Parameters.AddWithValue("@ac_code", ac_code0.Text)
             cmd.Parameters.AddWithValue("@box_name", box_name0.Text)

@@ -74,15 +74,11 @@ Public Class all_gornal
         Try
         Conn.Open()
         Dim SQL = String.Empty
-        Dim DATE_from_S As String
         ' The text is converted with the current culture. A text that is not a date was refused
-        ' above, since the Leave handlers only warn.
+        ' above, since the Leave handlers only warn. The bounds go to the server as date values.
         Dim fromDate As Date = date_from.Text
-        DATE_from_S = Format(fromDate, "MM/dd/yyyy")
 
-        Dim DATE_to_S As String
         Dim toDate As Date = date_to.Text
-        DATE_to_S = Format(toDate, "MM/dd/yyyy")
         SQL = "SELECT * from gornal "
         SQL = SQL & "where gor_date >=@date_from and  gor_date <=@date_to"
         ' LIKE '%' + value + '%' matches substrings. An empty filter matches every non-null value,
@@ -95,8 +91,8 @@ Public Class all_gornal
         SQL = SQL & " and yr = @yr"
         SQL = SQL & " and gor_memo like '%' + @gor_memo + '%' ORDER BY gor_id DESC "
         cmd = New SqlCommand(SQL, Conn)
-        cmd.Parameters.AddWithValue("@date_from", DATE_from_S)
-        cmd.Parameters.AddWithValue("@date_to", DATE_to_S)
+        cmd.Parameters.AddWithValue("@date_from", fromDate)
+        cmd.Parameters.AddWithValue("@date_to", toDate)
         cmd.Parameters.AddWithValue("@gor_id", gor_id00.Text)
         cmd.Parameters.AddWithValue("@gor_kind", gor_kind0.Text)
         cmd.Parameters.AddWithValue("@aprove", aprove0.Text)

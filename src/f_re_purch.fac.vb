@@ -151,7 +151,7 @@ Partial Public Class f_re_purch
                 cmd.Parameters.AddWithValue("@tax_code", GlobalVariables.re_p_tax_code & "")
                 cmd.Parameters.AddWithValue("@erad_code", GlobalVariables.re_p_erad_code & "")
                 cmd.Parameters.AddWithValue("@khasm_code", GlobalVariables.re_p_khasm_code & "")
-                cmd.Parameters.AddWithValue("@fs_date", Format(CDate(s_date.Text), "MM/dd/yyyy"))
+                cmd.Parameters.AddWithValue("@fs_date", CDate(s_date.Text))
                 cmd.Parameters.AddWithValue("@oto", oto.Text)
                 Conn.Open()
                 cmd.ExecuteNonQuery()

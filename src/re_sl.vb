@@ -54,14 +54,10 @@ Public Class re_sl
             ListView1.Items.Clear()
             Conn.Open()
             Dim fs As String = String.Empty
-            Dim d1 As String
             Dim d11 As Date = date_from.Text
             ' Parsing date_from.Text throws on a non-date. The Catch below then shows its generic
-            ' message. The value goes to SQL as month-first text, not as a Date.
-            d1 = Format(d11, "MM/dd/yyyy")
-            Dim d2 As String
+            ' message. The value goes to SQL as a Date.
             Dim d22 As Date = date_to.Text
-            d2 = Format(d22, "MM/dd/yyyy")
 
             fs = "SELECT * from f_sale "
 
@@ -84,8 +80,8 @@ Public Class re_sl
                 fs = fs & " and fs_memo like '%' + @fs_memo + '%' ORDER BY fs_code DESC "
 
                 cmd = New SqlCommand(fs, Conn)
-                cmd.Parameters.AddWithValue("@d1", d1)
-                cmd.Parameters.AddWithValue("@d2", d2)
+                cmd.Parameters.AddWithValue("@d1", d11)
+                cmd.Parameters.AddWithValue("@d2", d22)
                 cmd.Parameters.AddWithValue("@stor_name", stor_name0.Text)
                 cmd.Parameters.AddWithValue("@ac_code", ac_code0.Text)
                 cmd.Parameters.AddWithValue("@box_name", box_name0.Text)
