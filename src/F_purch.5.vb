@@ -312,9 +312,9 @@ Partial Public Class f_purch
         ' the dialog opens with whatever was filled.
         On Error Resume Next
         kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-        kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-        kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-        kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+        kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+        kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+        kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
         kind_prop.cost.Text = dg.SelectedRows(0).Cells("sf_cost").Value
         ' The dialog may change frm to "new". In that case its values go to the last grid row
         ' instead of the selected one.

@@ -313,9 +313,9 @@ Partial Public Class entag
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             ' The dialog opens with frm set to "edit", so the selected row is updated. If the
             ' dialog sets frm to "entag", the values go to the last grid row instead.
             kind_prop.frm.Text = "edit"

@@ -393,9 +393,9 @@ Partial Public Class entag
             If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "entag_1"
                 kind_prop.ShowDialog()

@@ -272,9 +272,9 @@ Partial Public Class entag
             ElseIf dg_ent.Columns(e.ColumnIndex).Name = "edit_ent" Then
 
                 kind_prop.Lbl1.Text = dg_ent.SelectedRows.Item(0).Cells("sf_k_name_ent").Value
-                kind_prop.serials.Text = dg_ent.SelectedRows.Item(0).Cells("serials_ent").Value
-                kind_prop.shohna.Text = dg_ent.SelectedRows.Item(0).Cells("shohna_ent").Value
-                kind_prop.wasf.Text = dg_ent.SelectedRows.Item(0).Cells("wasf_ent").Value
+                kind_prop.serials.Text = Convert.ToString(dg_ent.SelectedRows.Item(0).Cells("serials_ent").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg_ent.SelectedRows.Item(0).Cells("shohna_ent").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg_ent.SelectedRows.Item(0).Cells("wasf_ent").Value)
 
                 ' kind_prop learns from frm and f that it was opened in edit mode from this
                 ' screen.

@@ -314,9 +314,9 @@ Partial Public Class f_re_purch
         If dg.SelectedRows.Count > 0 Then
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             kind_prop.frm.Text = "edit"
             kind_prop.f.Text = "f_re_purch"
             ' kind_prop opens in edit mode. If it returns with frm set to "new", the values go to

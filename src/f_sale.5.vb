@@ -18,9 +18,9 @@ Partial Public Class f_sale
         If dg.SelectedRows.Count > 0 Then
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             ' Unit cost is the line cost divided by the count, e.g. 30 / 3 = 10. Val yields
             ' Double, so a zero count gives Infinity or NaN instead of raising.
             kind_prop.cost.Text = Val(dg.SelectedRows(0).Cells("sf_cost").Value) / Val(dg.SelectedRows(0).Cells("sf_count").Value)

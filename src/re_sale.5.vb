@@ -12,9 +12,9 @@ Partial Public Class re_sale
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells.Item("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells.Item("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells.Item("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells.Item("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells.Item("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells.Item("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells.Item("wasf").Value)
             ' On Error Resume Next lets a failing step leave a cell unchanged while the rest still
             ' run. The cost is per unit, e.g. sf_cost 30 over sf_count 3 gives 10.
             kind_prop.cost.Text = Val(dg.SelectedRows(0).Cells.Item("sf_cost").Value) / Val(dg.SelectedRows(0).Cells.Item("sf_count").Value)

@@ -328,9 +328,9 @@ Public Class res
                 ' The values come from the first selected row. Under On Error Resume Next, a
                 ' failing assignment leaves that field as it was.
                 kind_prop.Lbl1.Text = dg.SelectedRows.Item(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows.Item(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows.Item(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows.Item(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows.Item(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows.Item(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows.Item(0).Cells("wasf").Value)
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "_000_welnerex11"
                 kind_prop.ShowDialog()
