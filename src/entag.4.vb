@@ -390,7 +390,7 @@ Partial Public Class entag
     Private Sub dg_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
                 kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)

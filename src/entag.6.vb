@@ -265,7 +265,7 @@ Partial Public Class entag
 
         If dg_ent.SelectedRows.Count > 0 Then
 
-            If dg_ent.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
 
                 Exit Sub
 

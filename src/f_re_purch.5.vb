@@ -324,7 +324,7 @@ Partial Public Class f_re_purch
     Private Sub dg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
                 Exit Sub
             End If
 

@@ -442,8 +442,8 @@ Partial Public Class gard
 
         If dg.SelectedRows.Count > 0 Then
 
-            ' A click on the row header gives no column, so nothing is done.
-            If e.ColumnIndex = -1 Then Exit Sub
+            ' A click on a row or column header is not a cell, so nothing is done.
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
 
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
 

@@ -341,7 +341,7 @@ Partial Public Class re_sale
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
 
-            If dg.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
                 Exit Sub
             End If
 

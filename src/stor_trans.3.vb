@@ -521,7 +521,7 @@ Partial Public Class stor_trans
         If dg.SelectedRows.Count > 0 Then
             ' Every error here is ignored. A row must be selected before the edit column opens
             ' kind_prop.
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
                 kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)

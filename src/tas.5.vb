@@ -454,8 +454,8 @@ Partial Public Class tas
 
 
         If dg.SelectedRows.Count > 0 Then
-            ' Returns early when the clicked column index resolves to -1.
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            ' Returns early when a row or column header is clicked.
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
 
             ' Only the "edit" column opens the detail dialog. A click on any other column shows
             ' the prompt instead.

@@ -471,7 +471,7 @@ Partial Public Class touch
         ' A whole row must be selected. A click alone does not select a row unless the grid's
         ' selection mode does so.
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
                 Exit Sub
             End If
 
