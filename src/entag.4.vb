@@ -398,7 +398,11 @@ Partial Public Class entag
                 kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "entag_1"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
             ElseIf dg.Columns(e.ColumnIndex).Name = "delll" Then
                 msgbox_30("هل أنت متأكد من هذا الإجراء")
                 ' The row is removed only on Yes. Both total routines then run, so row 0's cost is

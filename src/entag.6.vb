@@ -280,8 +280,11 @@ Partial Public Class entag
                 ' screen.
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "entag_2"
-
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg_ent.SelectedRows.Item(0).Cells("serials_ent").Value = kind_prop.serials.Text
+                    dg_ent.SelectedRows.Item(0).Cells("shohna_ent").Value = kind_prop.shohna.Text
+                    dg_ent.SelectedRows.Item(0).Cells("wasf_ent").Value = kind_prop.wasf.Text
+                End If
 
             ElseIf dg_ent.Columns(e.ColumnIndex).Name = "delll_ent" Then
                 ' Deletion needs a Yes on the confirmation. Both the document and entry totals are

@@ -338,7 +338,11 @@ Partial Public Class f_re_purch
                 ' frm and f tell kind_prop it is editing an existing line for this form.
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "f_re_purch"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
             End If
 
         Else

@@ -484,7 +484,11 @@ Partial Public Class touch
                 ' is serving.
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "f_sale"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
             End If
         Else
             msgbox_f0("اختر صنف للتعديل عليه")
