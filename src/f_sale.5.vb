@@ -30,9 +30,9 @@ Partial Public Class f_sale
                 dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
                 dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
                 dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
-                ' Cost is written back only when serial use is on and the entered cost is
-                ' non-empty and non-zero.
-                If u_use_serial = True And Not String.IsNullOrEmpty(kind_prop.cost.Text) And Not kind_prop.cost.Text = 0 Then
+                ' Cost is written back only when serial use is on and the entered cost is a
+                ' non-zero number.
+                If u_use_serial = True AndAlso IsNumeric(kind_prop.cost.Text) AndAlso Not kind_prop.cost.Text = 0 Then
                     ' Line cost is unit cost times count, e.g. 10 * 3 = 30.
                     dg.SelectedRows(0).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.SelectedRows(0).Cells("sf_count").Value)
                     ' Line profit is the after-discount total minus the cost.

@@ -141,7 +141,7 @@ Partial Public Class f_sale
                     ' Cost and profit change only when serial use is on and a nonzero cost was
                     ' entered. The per-unit cost is multiplied back by the count, so 10 times 3
                     ' gives 30. Profit is the line total minus that cost, so 45 minus 30 gives 15.
-                    If u_use_serial AndAlso Not String.IsNullOrEmpty(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
+                    If u_use_serial AndAlso IsNumeric(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
                         dg.Rows(dg.RowCount - 1).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.Rows(dg.RowCount - 1).Cells("sf_count").Value)
                         dg.Rows(dg.RowCount - 1).Cells("sf_reph").Value = CDbl(dg.Rows(dg.RowCount - 1).Cells("sf_a_total").Value) - CDbl(dg.Rows(dg.RowCount - 1).Cells("sf_cost").Value)
                     End If
@@ -150,7 +150,7 @@ Partial Public Class f_sale
                     dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
                     dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
 
-                    If u_use_serial AndAlso Not String.IsNullOrEmpty(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
+                    If u_use_serial AndAlso IsNumeric(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
                         dg.SelectedRows(0).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.SelectedRows(0).Cells("sf_count").Value)
                         dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_a_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
                     End If

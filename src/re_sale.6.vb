@@ -370,7 +370,7 @@ Partial Public Class re_sale
                     ' was entered. Cost is unit cost × quantity, and sf_reph is the after-discount
                     ' total minus cost. For example, a unit cost of 10 with a quantity of 3 gives
                     ' a cost of 30, and with sf_a_total 45, sf_reph becomes 15.
-                    If u_use_serial = True AndAlso kind_prop.cost.Text <> "" AndAlso kind_prop.cost.Text <> 0 Then
+                    If u_use_serial = True AndAlso IsNumeric(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
                         dg.Rows(dg.RowCount - 1).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.Rows(dg.RowCount - 1).Cells("sf_count").Value)
                         dg.Rows(dg.RowCount - 1).Cells("sf_reph").Value = CDbl(dg.Rows(dg.RowCount - 1).Cells("sf_a_total").Value) - CDbl(dg.Rows(dg.RowCount - 1).Cells("sf_cost").Value)
                     End If
@@ -379,7 +379,7 @@ Partial Public Class re_sale
                     dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
                     dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
 
-                    If u_use_serial = True AndAlso kind_prop.cost.Text <> "" AndAlso kind_prop.cost.Text <> 0 Then
+                    If u_use_serial = True AndAlso IsNumeric(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
                         dg.SelectedRows(0).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.SelectedRows(0).Cells("sf_count").Value)
                         dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_a_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
                     End If
