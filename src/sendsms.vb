@@ -48,7 +48,7 @@ Public Class sendsms
         Dim req As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.sms_gateway & "balance.php"), HttpWebRequest)
         req.Method = "POST"
         req.ContentType = "application/x-www-form-urlencoded"
-        Dim dataStr As String = "mobile=" & username & "&password=" & password
+        Dim dataStr As String = "mobile=" & Uri.EscapeDataString(username) & "&password=" & Uri.EscapeDataString(password)
         ' This matches the body size because the ASCII writer writes one byte per character.
         req.ContentLength = dataStr.Length
         Dim writer As New StreamWriter(req.GetRequestStream(), System.Text.Encoding.ASCII)
