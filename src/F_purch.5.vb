@@ -198,6 +198,7 @@ Partial Public Class f_purch
             pcash.Text = sumery.pcash.Text
             back.Text = sumery.back.Text
         End If
+        sumery.Dispose()
     End Sub
 
 

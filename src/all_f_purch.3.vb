@@ -305,6 +305,7 @@ Partial Public Class all_f_purch
             ac_code0.Text = D.ListView1.SelectedItems(0).SubItems(2).Text
             ac_name0.Text = D.ListView1.SelectedItems(0).SubItems(3).Text
         End If
+        D.Dispose()
     End Sub
 
     Private Sub DTP1_ValueChanged(sender As Object, e As EventArgs) Handles DTP1.ValueChanged

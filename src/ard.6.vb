@@ -198,6 +198,7 @@ Partial Public Class ard
             pcash.Text = in_kind.pcash.Text
             back.Text = in_kind.back.Text
         End If
+        in_kind.Dispose()
 
     End Sub
 

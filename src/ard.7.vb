@@ -72,6 +72,7 @@ Partial Public Class ard
          fs_reph.Text = (Val(gerTotal(dg, 14)) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
       End If
+      f.Dispose()
    End Sub
    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
       MsgBox(dg.Item(17, 0).Value)

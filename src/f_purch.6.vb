@@ -61,6 +61,7 @@ Partial Public Class f_purch
                     ' changes which value is summed. Example: 150 - 20 gives "130.00".
                     Me.fs_reph.Text = (Val(gerTotal(dg, 14)) - Val(NZ(Me.fs_khasm_c.Text))).ToString("#.00")
                 End If
+                ff.Dispose()
         End Select
     End Sub
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -328,6 +328,7 @@ Partial Public Class f_purch
                 unlok_b()
             End If
         End With
+        summary.Dispose()
     End Sub
 
     ''' <summary>Roll receipt straight to the invoice printer; lines read back from sub_purch.</summary>

@@ -199,6 +199,7 @@ Partial Public Class f_re_purch
                 unlok_b()
             End If
         End With
+        summary.Dispose()
     End Sub
 
 

@@ -200,6 +200,7 @@ Partial Public Class f_re_purch
             back.Text = frm.back.Text
 
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub fs_pmethod_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fs_pmethod.SelectedIndexChanged

@@ -250,6 +250,7 @@ Partial Public Class f_sale
 
 
         End If
+        f.Dispose()
     End Sub
 
 

@@ -524,6 +524,7 @@ Partial Public Class f_sale
             fs_reph.Text = (Val(gerTotal(dg, 14)) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
         End If
+        f_sumery.Dispose()
     End Sub
 
 End Class

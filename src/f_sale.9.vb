@@ -74,6 +74,7 @@ Partial Public Class f_sale
             ' Adding what is still unpaid on this invoice gives the new balance.
             am2.Text = CStr(safi_am_0 + CDbl(fs_baki.Text))
         End If
+        f_sumery.Dispose()
     End Sub
 
     Private Sub Button9_Click(sender As System.Object, e As System.EventArgs)

@@ -388,6 +388,7 @@ Partial Public Class gard
             back.Text = ff.back.Text
 
         End If
+        ff.Dispose()
     End Sub
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click

@@ -224,6 +224,7 @@ Partial Public Class re_sale
             back.Text = ff.back.Text
 
         End If
+        ff.Dispose()
 
 
     End Sub

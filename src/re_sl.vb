@@ -315,6 +315,7 @@ Public Class re_sl
             End If
 
         End With
+        D.Dispose()
 
 
     End Sub

@@ -82,6 +82,7 @@ Public Class sanad
             ac_code0.Text = D.ListView1.SelectedItems(0).SubItems(2).Text
             ac_name0.Text = D.ListView1.SelectedItems(0).SubItems(3).Text
         End If
+        D.Dispose()
     End Sub
 
     ''' <summary>Saves the voucher as a new row of tb, not yet posted, or over the opened one while it is not posted; then makes ready the next one.</summary>

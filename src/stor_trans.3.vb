@@ -437,6 +437,7 @@ Partial Public Class stor_trans
             pcash.Text = f_sumery.pcash.Text
             back.Text = f_sumery.back.Text
         End If
+        f_sumery.Dispose()
     End Sub
 
 

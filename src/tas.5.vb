@@ -377,6 +377,7 @@ Partial Public Class tas
             pcash.Text = f_sumery.pcash.Text
             back.Text = f_sumery.back.Text
         End If
+        f_sumery.Dispose()
 
     End Sub
     ''' <summary>

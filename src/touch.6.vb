@@ -237,6 +237,7 @@ Partial Public Class touch
             unlok_b()
             ac_tax.Checked = nakd_tax
         End If
+        frm.Dispose()
 
     End Sub
 

@@ -406,6 +406,7 @@ Partial Public Class touch
             pcash.Text = F.pcash.Text
             back.Text = F.back.Text
         End If
+        F.Dispose()
 
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -612,6 +613,7 @@ Partial Public Class touch
             dg.Rows.Clear()
             unlok_b()
         End If
+        F.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
