@@ -8,9 +8,8 @@ Partial Public Class all_f_purch
     Public Sub print_invoice()
         Dim my_report_p As New f_purch_rol
         ' The existence check keeps a missing logo from throwing; the picture is then left empty.
-        ' Image.FromFile keeps the file locked while the image is alive.
         If System.IO.File.Exists(logopath) Then
-            my_report_p.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            my_report_p.Pic.Image = LogoImage()
         End If
         my_report_p.Lbl1.Text = copmpany_a_t
         my_report_p.user.Text = My.Settings.user_in
@@ -86,7 +85,7 @@ Partial Public Class all_f_purch
         ' controls keep whatever the report layout holds.
         If v_hed_1_t = True Then
             If System.IO.File.Exists(logopath) Then
-                my_report_p_a.Pic.Image = System.Drawing.Image.FromFile(logopath)
+                my_report_p_a.Pic.Image = LogoImage()
             End If
             my_report_p_a.copmpany_a.Text = copmpany_a_t
             my_report_p_a.copmpany_e.Text = copmpany_e_t
@@ -157,7 +156,7 @@ Partial Public Class all_f_purch
     Public Sub print_invoice_re()
         Dim my_report_p As New f_re_purch_rol
         If System.IO.File.Exists(logopath) Then
-            my_report_p.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            my_report_p.Pic.Image = LogoImage()
         End If
         my_report_p.Lbl1.Text = copmpany_a_t
         my_report_p.user.Text = My.Settings.user_in
@@ -217,7 +216,7 @@ Partial Public Class all_f_purch
     Public Sub print_invoice2_re()
         Dim my_report_p_a As New f_re_purch_a4
         If System.IO.File.Exists(logopath) Then
-            my_report_p_a.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            my_report_p_a.Pic.Image = LogoImage()
         End If
         my_report_p_a.copmpany.Text = copmpany_a_t
         my_report_p_a.et1.Text = eta_t
@@ -286,7 +285,7 @@ Partial Public Class all_f_purch
     Public Sub print_report()
         Dim my_report_g As New report_pu
         If System.IO.File.Exists(logopath) Then
-            my_report_g.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            my_report_g.Pic.Image = LogoImage()
         End If
         my_report_g.copmpany.Text = copmpany_a_t
         my_report_g.et1.Text = eta_t

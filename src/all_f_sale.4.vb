@@ -156,7 +156,7 @@ Partial Public Class all_f_sale
     ''' <summary>Prints the listed documents (the form's ds table "Table1") with report_pu.</summary>
     Public Sub print_report()
         Dim r As New report_pu
-        If System.IO.File.Exists(logopath) Then r.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then r.Pic.Image = LogoImage()
         r.copmpany.Text = copmpany_a_t
         r.et1.Text = eta_t
         r.user.Text = My.Settings.user_in

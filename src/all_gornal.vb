@@ -435,7 +435,7 @@ Public Class all_gornal
             If DLookup("Branch_ShowHeadInInvoice", "Branches", "Branch_Id= '" & QuoteLiteral(CStr(My.Settings.stor_id)) & "'") = True Then
                 Try
                     If IO.File.Exists(logopath) Then
-                        new_rep.Pic.Image = Image.FromFile(logopath)
+                        new_rep.Pic.Image = LogoImage()
                     End If
                 Catch ex As Exception : End Try
                 new_rep.Branch_Head1_Ar.Text = copmpany_a_t

@@ -150,7 +150,7 @@ Partial Public Class ard
         ' The logo is loaded only when a path is set and the file exists. Image.FromFile throws if
         ' the file cannot be opened.
         If Not String.IsNullOrEmpty(GlobalVariables.logopath) AndAlso System.IO.File.Exists(GlobalVariables.logopath) Then
-            invoiceReport.Pic.Image = Image.FromFile(GlobalVariables.logopath)
+            invoiceReport.Pic.Image = LogoImage()
         End If
         invoiceReport.Lbl1.Text = GlobalVariables.copmpany_a_t
         invoiceReport.Lbl2.Text = fs_code.Text
@@ -204,7 +204,7 @@ Partial Public Class ard
         Dim invoiceReport As New ard_a4
         If GlobalVariables.v_hed_1_t = True Then
             If System.IO.File.Exists(GlobalVariables.logopath) Then
-                invoiceReport.Pic.Image = Image.FromFile(GlobalVariables.logopath)
+                invoiceReport.Pic.Image = LogoImage()
             End If
             invoiceReport.copmpany_a.Text = GlobalVariables.copmpany_a_t
             invoiceReport.copmpany_e.Text = GlobalVariables.copmpany_e_t

@@ -101,7 +101,7 @@ Partial Public Class entag
         Dim rpt_CRD = New gard_a4
         ' The logo is loaded only if the file exists. Otherwise the picture stays empty.
         If System.IO.File.Exists(logopath) = True Then
-            rpt_CRD.Pic.Image = Image.FromFile(logopath)
+            rpt_CRD.Pic.Image = LogoImage()
         End If
         rpt_CRD.copmpany.Text = copmpany_a_t
         rpt_CRD.et1.Text = eta_t

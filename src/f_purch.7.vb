@@ -334,7 +334,7 @@ Partial Public Class f_purch
     ''' <summary>Roll receipt straight to the invoice printer; lines read back from sub_purch.</summary>
     Public Sub print_invoice()
         Dim report As New f_purch_rol
-        If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
         report.Lbl1.Text = copmpany_a_t
         report.Lbl2.Text = fs_code.Text
         report.XrBar1.Text = fs_code.Text
@@ -372,7 +372,7 @@ Partial Public Class f_purch
     Public Sub print_invoice2()
         Dim report As New f_purch_a4
         If v_hed_1_t = True Then
-            If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
             report.copmpany_a.Text = copmpany_a_t
             report.copmpany_e.Text = copmpany_e_t
             report.eta.Text = eta_t

@@ -207,7 +207,7 @@ Partial Public Class f_re_purch
         Dim report As New f_re_purch_rol
         ' The logo is loaded only when the file exists, and otherwise the report prints without
         ' it.
-        If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
         report.Lbl1.Text = copmpany_a_t
         report.Lbl2.Text = fs_code.Text
         report.XrBar1.Text = fs_code.Text
@@ -255,7 +255,7 @@ Partial Public Class f_re_purch
 
     Public Sub print_invoice2()
         Dim report As New f_re_purch_a4
-        If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
         report.copmpany.Text = copmpany_a_t
         report.et1.Text = eta_t
         report.fs_code.Text = fs_code.Text

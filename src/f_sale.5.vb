@@ -292,7 +292,7 @@ Partial Public Class f_sale
         Dim rep As New inv_rol
         ' The logo is loaded only when the file exists.
         If (System.IO.File.Exists(logopath)) Then
-            rep.Pic.Image = Image.FromFile(logopath)
+            rep.Pic.Image = LogoImage()
         End If
 
         rep.Lbl1.Text = copmpany_a_t
@@ -366,7 +366,7 @@ Partial Public Class f_sale
 
         Dim rep As New inv_rol_2
         If (System.IO.File.Exists(logopath)) Then
-            rep.Pic.Image = Image.FromFile(logopath)
+            rep.Pic.Image = LogoImage()
         End If
         rep.Lbl1.Text = copmpany_a_t
         rep.taz.Text = taz_t

@@ -23,7 +23,7 @@ Partial Public Class f_sale
         On Error Resume Next
         Dim Report1 As New bakala_1()
         If System.IO.File.Exists(logopath) = True Then
-            Report1.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            Report1.Pic.Image = LogoImage()
         End If
         Report1.Lbl1.Text = copmpany_a_t
         Report1.taz.Text = taz_t
@@ -118,7 +118,7 @@ Partial Public Class f_sale
         ' controls keep their designed content.
         If v_hed_1_t = True Then
             If System.IO.File.Exists(logopath) = True Then
-                Report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+                Report.Pic.Image = LogoImage()
             End If
             Report.copmpany_a.Text = copmpany_a_t
             Report.copmpany_e.Text = copmpany_e_t

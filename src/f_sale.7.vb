@@ -15,7 +15,7 @@ Partial Public Class f_sale
         ' keep whatever the layout holds.
         If v_hed_1_t = True Then
             If (System.IO.File.Exists(logopath)) Then
-                Report.Pic.Image = Image.FromFile(logopath)
+                Report.Pic.Image = LogoImage()
             End If
 
             CType(Report.copmpany_a, XRTableCell).Text = copmpany_a_t
@@ -99,7 +99,7 @@ Partial Public Class f_sale
         Dim Report As New inv_a4_am_2
         If v_hed_1_t = True Then
             If (System.IO.File.Exists(logopath)) Then
-                Report.Pic.Image = Image.FromFile(logopath)
+                Report.Pic.Image = LogoImage()
             End If
 
             CType(Report.copmpany_a, XRTableCell).Text = copmpany_a_t
@@ -188,7 +188,7 @@ Partial Public Class f_sale
         Dim Report As New inv_netaq
         If v_hed_1_t = True Then
             If (System.IO.File.Exists(logopath)) Then
-                Report.Pic.Image = Image.FromFile(logopath)
+                Report.Pic.Image = LogoImage()
             End If
 
             CType(Report.copmpany_a, XRTableCell).Text = copmpany_a_t

@@ -13,9 +13,7 @@ Partial Public Class g_mainform
             ' The logo loads only when the file exists; otherwise the picture stays empty and the
             ' report still prints.
             If System.IO.File.Exists(GlobalVariables.logopath) = True Then
-                Using logoImg As Image = Image.FromFile(GlobalVariables.logopath)
-                    XtraReport3.Pic.Image = New Bitmap(logoImg)
-                End Using
+                XtraReport3.Pic.Image = LogoImage()
             End If
             XtraReport3.copmpany_a.Text = GlobalVariables.copmpany_a_t
             XtraReport3.copmpany_e.Text = GlobalVariables.copmpany_e_t
@@ -76,9 +74,7 @@ Partial Public Class g_mainform
 
             Dim XtraReport3 As New safi_maden
             If System.IO.File.Exists(GlobalVariables.logopath) = True Then
-                Using logoImg As Image = Image.FromFile(GlobalVariables.logopath)
-                    XtraReport3.Pic.Image = New Bitmap(logoImg)
-                End Using
+                XtraReport3.Pic.Image = LogoImage()
             End If
             XtraReport3.copmpany_a.Text = GlobalVariables.copmpany_a_t
             XtraReport3.copmpany_e.Text = GlobalVariables.copmpany_e_t

@@ -139,9 +139,8 @@ Partial Public Class gard
         Dim gd As New gard_a4
 
 
-        ' The logo is loaded only if the file exists. Image.FromFile keeps the file open while the
-        ' image is in use.
-        If System.IO.File.Exists(logopath) Then gd.Pic.Image = Image.FromFile(logopath)
+        ' The logo is loaded only if the file exists.
+        If System.IO.File.Exists(logopath) Then gd.Pic.Image = LogoImage()
         gd.copmpany.Text = copmpany_a_t
         gd.et1.Text = eta_t
 

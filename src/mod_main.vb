@@ -23,6 +23,13 @@ Public Module mod_main
         End Using
     End Function
 
+    ''' <summary>The logo at logopath as a copy, so the file is not held open while a report keeps the picture.</summary>
+    Public Function LogoImage() As Image
+        Using img As Image = Image.FromFile(logopath)
+            Return New Bitmap(img)
+        End Using
+    End Function
+
     Public Function DLookup2(ByVal field As String, ByVal table As String) As Object
         Return FirstValue("SELECT TOP 1 " & field & " FROM " & table)
     End Function

@@ -218,7 +218,7 @@ Partial Public Class re_sale
         ' The logo is loaded only when the file exists, so a missing file leaves the picture empty
         ' instead of throwing.
         If IO.File.Exists(logopath) Then
-            frm.Pic.Image = Image.FromFile(logopath)
+            frm.Pic.Image = LogoImage()
         End If
         frm.Lbl1.Text = copmpany_a_t
         frm.Lbl2.Text = fs_code.Text
@@ -265,7 +265,7 @@ Partial Public Class re_sale
     Sub print_invoice2()
         Dim frm As New re_sale_a4
         If IO.File.Exists(logopath) Then
-            frm.Pic.Image = Image.FromFile(logopath)
+            frm.Pic.Image = LogoImage()
         End If
         frm.copmpany.Text = copmpany_a_t
         frm.et1.Text = eta_t

@@ -25,7 +25,7 @@ Public Class stor_balanc
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         If t Is Nothing Then Exit Sub
         Dim r As New stor_balanc0
-        If IO.File.Exists(logopath) Then r.Pic.Image = Image.FromFile(logopath)
+        If IO.File.Exists(logopath) Then r.Pic.Image = LogoImage()
         r.stor_name0.Text = stor_name0.Text
         r.copmpany.Text = copmpany_a_t
         r.et1.Text = eta_t

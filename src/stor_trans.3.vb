@@ -192,9 +192,7 @@ Partial Public Class stor_trans
         Dim xtraReport As stor_trans_a4 = New stor_trans_a4()
         ' The logo is loaded only if the file exists. Otherwise the report prints without it.
         If System.IO.File.Exists(logopath) Then
-            Using logoImage As System.Drawing.Image = System.Drawing.Image.FromFile(logopath)
-                xtraReport.Pic.Image = New System.Drawing.Bitmap(logoImage)
-            End Using
+            xtraReport.Pic.Image = LogoImage()
         End If
         xtraReport.copmpany.Text = copmpany_a_t
         xtraReport.et1.Text = eta_t

@@ -194,7 +194,7 @@ Partial Public Class tas
         ' The logo is loaded only when the file exists, so a missing file leaves the picture empty
         ' instead of failing.
         If Exists(logopath) = True Then
-            rp.Pic.Image = Image.FromFile(logopath)
+            rp.Pic.Image = LogoImage()
         End If
         rp.copmpany.Text = copmpany_a_t
         rp.et1.Text = eta_t

@@ -254,8 +254,7 @@ Partial Public Class touch
         If File.Exists(logopath) Then
 
 
-            ' Image.FromFile keeps the logo file locked for as long as the image is alive.
-            report.Pic.Image = Image.FromFile(logopath)
+            report.Pic.Image = LogoImage()
 
         End If
         report.Lbl1.Text = copmpany_a_t
@@ -339,7 +338,7 @@ Partial Public Class touch
         Dim report As New inv_rol_2()
         If File.Exists(logopath) Then
 
-            report.Pic.Image = Image.FromFile(logopath)
+            report.Pic.Image = LogoImage()
 
         End If
         report.Lbl1.Text = copmpany_a_t

@@ -28,7 +28,7 @@ Partial Public Class touch
             If System.IO.File.Exists(logopath) Then
 
 
-                rep.Pic.Image = System.Drawing.Bitmap.FromFile(logopath)
+                rep.Pic.Image = LogoImage()
 
             End If
 
@@ -366,7 +366,7 @@ Partial Public Class touch
             If System.IO.File.Exists(logopath) Then
 
 
-                rep.Pic.Image = System.Drawing.Bitmap.FromFile(logopath)
+                rep.Pic.Image = LogoImage()
 
             End If
 

@@ -14,7 +14,7 @@ Partial Public Class touch
             ' Image.FromFile throws on a missing file, so a missing logo is skipped rather than
             ' stopping the print.
             If System.IO.File.Exists(logopath) Then
-                f.Pic.Image = Image.FromFile(logopath)
+                f.Pic.Image = LogoImage()
             End If
             f.copmpany_a.Text = copmpany_a_t
             f.copmpany_e.Text = copmpany_e_t
