@@ -15,8 +15,7 @@ Partial Public Class ard
 
     ''' <summary>
     ''' Puts the form in read-only mode: the entry controls and the grid are disabled, and only
-    ''' Button6 and Button5 stay usable. Button8 is disabled here, and unlok_b does not enable it
-    ''' again.
+    ''' Button6 and Button5 stay usable. unlok_b enables Button8 again.
     ''' </summary>
     Sub lok_b()
         Button2.Enabled = False
@@ -41,8 +40,7 @@ Partial Public Class ard
     End Sub
 
     ''' <summary>
-    ''' Reverses lok_b for the entry controls and disables Button6 and Button5. Button8 keeps
-    ''' whatever state it already has.
+    ''' Reverses lok_b for the entry controls and Button8, and disables Button6 and Button5.
     ''' </summary>
     Sub unlok_b()
         Button2.Enabled = True
@@ -58,6 +56,7 @@ Partial Public Class ard
         Button12.Enabled = True
         Button14.Enabled = True
         Button15.Enabled = True
+        Button8.Enabled = True
         Button3.Enabled = True
 
         Button6.Enabled = False

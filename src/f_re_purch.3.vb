@@ -19,8 +19,7 @@ Partial Public Class f_re_purch
     End Sub
     ''' <summary>
     ''' Locks the screen for viewing. Entry fields, the grid and the action buttons are disabled,
-    ''' and only Button6 and Button5 stay enabled. unlok_b reverses each of these except Button8,
-    ''' which it leaves as it is.
+    ''' and only Button6 and Button5 stay enabled. unlok_b reverses each of these.
     ''' </summary>
     Sub lok_b()
         Button2.Enabled = False
@@ -59,6 +58,7 @@ Partial Public Class f_re_purch
         Button12.Enabled = True
         Button14.Enabled = True
         Button15.Enabled = True
+        Button8.Enabled = True
         Button11.Enabled = True
         Button3.Enabled = True
         Button6.Enabled = False

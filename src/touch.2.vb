@@ -10,8 +10,7 @@ Partial Public Class touch
 
     ''' <summary>
     ''' Locks the sale entry controls and leaves only Button6 and Button5 active. unlok_b reverses
-    ''' each of these settings except ChkB1, which it does not touch, so ChkB1 stays disabled until
-    ''' something else enables it.
+    ''' each of these settings.
     ''' </summary>
     Public Sub lok_b()
         Button1.Enabled = False
@@ -30,6 +29,7 @@ Partial Public Class touch
         Button3.Enabled = True
         Button6.Enabled = False
         Button5.Enabled = False
+        ChkB1.Enabled = True
         k_n_nom.Enabled = True
     End Sub
     Public Sub cleartxt()
