@@ -472,7 +472,7 @@ Partial Public Class props
             Exit Sub
         End If
 
-        If String.IsNullOrEmpty(a2.Text) Then
+        If String.IsNullOrEmpty(a2.Text) OrElse Me.box_list.SelectedItems.Count = 0 Then
             msgbox_f0("يرجى اختيار صندوق للحذف ")
             Exit Sub
         End If
