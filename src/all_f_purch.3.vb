@@ -110,6 +110,7 @@ Partial Public Class all_f_purch
                 List2.Items.Add(New ListViewItem(arr))
             Next
         Catch ex As Exception
+            msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
         End Try
         Conn.Close()
     End Sub

@@ -180,6 +180,7 @@ Public Class all_gornal
             Conn.Close()
 
         Catch ex As Exception
+            msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
             Conn.Close()
         End Try
     End Sub
