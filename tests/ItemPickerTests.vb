@@ -123,8 +123,11 @@ Public Class ItemPickerTests
         Assert.Equal("62844444", q.k_unit_barcode.Text)
         q.k_name.Text = "مسطرة"
         q.k_unit_price1.Text = "7"
+        Dim beside = Function(l As Label) q.Controls.OfType(Of TextBox).OrderBy(Function(t) Math.Abs(t.Top - l.Top)).First
+        beside(q.lbl2).Text = "6" : beside(q.lbl3).Text = "5"
         q.k_uint_puy.Text = "4"
         Assert.Equal({"تم حفظ الصنف بنجاح "}, Answer(Sub() q.Button2.PerformClick()))
+        Assert.Equal("7 6 5", Vals("SELECT k_unit_price1, k_unit_price2, k_unit_price3 FROM kinds_units WHERE k_code='11'"))
         PickInPopup("11")
         Assert.Equal({"مسطرة", "7"}, {s.k_name0.Text, s.sale_p.Text})
     End Sub

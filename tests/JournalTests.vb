@@ -93,4 +93,13 @@ Public Class JournalTests
         Assert.Contains($"31/12/{y} | 2 | قيد مرحل من السندات | قيد مبدئي | 500 | 500", text)
         Assert.Contains($"01/01/{y} | 1 | قيد عام | قيد مبدئي | 100 | 100", text)
     End Sub
+
+    ''' <summary>Years kept apart and last year the working year: today is warned of and the range moved into last year.</summary>
+    <Fact>
+    Public Sub WithSeparateYearsARangeOutsideTheWorkingYearIsMovedIntoIt()
+        u_fasl = True : curnt_year = y - 1
+        Assert.Equal({" يجب اختيار تاريخ داخل السنة الحالية"}, Answer(Sub() l.reng.SelectedItem = "اليوم"))
+        Assert.Equal({"01/01/" & y - 1, "31/12/" & y - 1}, {l.date_from.Text, l.date_to.Text})
+        Assert.Equal("3 / 70", Search())
+    End Sub
 End Class

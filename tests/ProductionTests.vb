@@ -43,8 +43,8 @@ Public Class ProductionTests
         Assert.Contains("كعك | حبة | 0 | 4 | 4 | 7 | 28", Preview("gard_a4"))
     End Sub
 
-    <Fact>
-    Public Sub SavedOrderIsReopenedAComponentDeletedAndOneAdded()
+    ''' <summary>The order of FillOrder saved, closed and opened again in the screen to be changed.</summary>
+    Private Function ReopenedOrder() As entag
         Answer(Sub() Key(FillOrder(), Keys.F9))
         Fm.entag.Button10.PerformClick()
         SQLstr_entag = "SELECT * FROM entag WHERE id_ky='1-1-" & Now.Year & "'"
@@ -52,6 +52,12 @@ Public Class ProductionTests
         SQLstr_sub_entag2 = "SELECT * FROM sub_entag2 WHERE id_ky_ent='1-1-" & Now.Year & "'"
         Dim e = Fm.entag
         e.hala.Text = "edit" : e.MdiParent = Fm.g_mainform : e.Show() : e.t_Open_entag()
+        Return e
+    End Function
+
+    <Fact>
+    Public Sub SavedOrderIsReopenedAComponentDeletedAndOneAdded()
+        Dim e = ReopenedOrder()
         Assert.Equal({"1", "2", Second, "28"}, {e.dg.RowCount.ToString, e.dg_ent.RowCount.ToString, e.stor_name.Text, Val(e.fs_total_ent.Text).ToString})
         e.dg_ent.Rows(1).Selected = True
         Answer(Sub() Raise(e.dg_ent, "OnCellContentClick", New DataGridViewCellEventArgs(e.delll_ent.Index, 1)), Sub(m As msgbox_3) m.Button1.PerformClick())
@@ -89,5 +95,14 @@ Public Class ProductionTests
         Assert.Equal({"لا يمكن أن يحتوي أمر الإنتاج على أكثر من صنف"}, Answer(Sub() ScanLine(e.k_n_nom, e.countt, e.Button1, "628310022", 1)))
         Assert.Equal(1, e.dg.RowCount)
         Assert.Equal({"new", "0"}, {e.hala.Text, Vals("SELECT count(*) FROM entag")})
+    End Sub
+
+    <Fact>
+    Public Sub ProductOfAReopenedOrderIsReplaced()
+        Dim e = ReopenedOrder()
+        e.dg.Rows(0).Selected = True
+        Answer(Sub() Raise(e.dg, "OnCellContentClick", New DataGridViewCellEventArgs(e.delll.Index, 0)), Sub(m As msgbox_3) m.Button1.PerformClick())
+        ScanLine(e.k_n_nom, e.countt, e.Button1, "628310022", 5)
+        Assert.Equal("1 31 5", e.dg.RowCount & " " & e.dg.Rows(0).Cells("sf_k_code").Value & " " & Val(e.dg.Rows(0).Cells("sf_count").Value))
     End Sub
 End Class

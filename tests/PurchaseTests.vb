@@ -258,4 +258,20 @@ Public Class PurchaseTests
         Assert.Equal("2 8 60", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_purch"))
         Assert.Equal("56 52", Stock())
     End Sub
+
+    ''' <summary>Item 2 قلم (code inside 20 and 21) bought free: its own description, and a discount percent of 0.</summary>
+    <Fact>
+    Public Sub FreeLineOfAnItemWhoseCodeIsInsideAnotherTakesItsOwnDescriptionAndNoDiscountPercent()
+        Exec("INSERT INTO kinds (k_code, k_name, k_kind1, k_kind2, k_kind3, k_kind4, kham01, k_tax_valu, tax) VALUES ('2', @p0, '', '', '', '', '', 0, 0)", "قلم")
+        Exec("INSERT INTO kinds_units (k_code, k_unit_nom, k_unit_name, k_unit_shad, k_unit_barcode, k_unit_price1, k_unit_price2, k_unit_price3, k_uint_puy, k_khasm, k_mainsale, k_unit_pasic, touch) VALUES ('2', 1, @p0, 1, '62802003', 4, 4, 4, 2, 0, 0, @p1, '0')", "حبة", "نعم")
+        Exec("UPDATE kinds SET wasf=k_name")
+        Dim p = NewPurchase()
+        PickAccount(p.Button2)
+        Scan(p.k_n_nom, "62802003")
+        p.countt.Text = "3" : p.sale_p.Text = "0"
+        p.Button1.PerformClick()
+        Assert.Equal("قلم 0", p.dg.Rows(0).Cells("wasf").Value & " " & CDbl(p.dg.Rows(0).Cells("sf_khasm_p").Value))
+        Answer(Sub() Key(p, Keys.F9))
+        Assert.Equal("قلم 0", Vals("SELECT wasf, sf_khasm_p FROM sub_purch"))
+    End Sub
 End Class

@@ -168,4 +168,17 @@ Public Class SalesInvoiceTests
         Assert.Equal("3 6 209", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sf_sale"))
         Assert.Equal("97 97", MainStock())
     End Sub
+
+    ''' <summary>Scale labels "22", item code (2 digits), weight in grams (5 digits), check digit: one of دفتر (10), one of a code no item has.</summary>
+    <Fact>
+    Public Sub ScaleLabelSellsTheWeightOfItsItemAndALabelOfNoItemSellsNothing()
+        u_miz_ok = True : u_miz_tall = 10 : u_miz_begn = "22" : u_miz_code = 2 : u_miz_wzn = 5
+        Dim s = NewSale()
+        Scan(s.k_n_nom, "2210012503")
+        Assert.Equal({"10", "1.25"}, {s.k_n_nom0.Text, s.countt.Text})
+        s.Button1.PerformClick()
+        Answer(Sub() Scan(s.k_n_nom, "2277012503"))
+        Assert.Equal({"", "1"}, {s.k_n_nom0.Text, s.dg.RowCount.ToString})
+        u_miz_ok = False
+    End Sub
 End Class

@@ -137,4 +137,29 @@ Public Class SalesReturnTests
         s.Button9.PerformClick()
         Assert.Equal({"54", "50"}, {Val(Fm.reph_in.rep0.Text).ToString, Val(Fm.reph_in.rep1.Text).ToString})
     End Sub
+
+    ''' <summary>قلم (code 1, inside دفتر's code 10; 20 + 15 % tax, cost 12) returned, the return reopened from the list, قلم added as a new line and then merged.</summary>
+    <Fact>
+    Public Sub LinesAddedToAReopenedReturnTakeTheirItemsDescriptionAndLeaveTaxOutOfProfitAndTotal()
+        Sql("UPDATE kinds SET wasf=k_name")
+        Fm.g_mainform.مرتجعمبيعاتToolStripMenuItem.PerformClick()
+        Dim r = Fm.re_sale
+        Sell(r, "62811111", "1")
+        Assert.Equal("قلم", r.dg.Rows(0).Cells("wasf").Value)
+        Answer(Sub() Key(r, Keys.F9))
+        r.Close()
+        Fm.g_mainform.تقريرتحليلالمبيعاتToolStripMenuItem.PerformClick()
+        Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_sale)
+        l.g_kind0.EditValue = "مرتجع البيع"
+        l.Button9.PerformClick()
+        l.ListView1.Items(0).Selected = True
+        Answer(Sub() l.Button2.PerformClick())
+        r = Fm.re_sale
+        Assert.Equal("edit", r.hala.Text)
+        Sell(r, "62811111", "1")
+        Assert.Equal("قلم 20 3 8", r.dg.Rows(1).Cells("wasf").Value & " " & Cells(r.dg, 1, "sf_a_total", "sf_tax", "sf_reph"))
+        repet = True
+        Sell(r, "62811111", "1")
+        Assert.Equal("2 40 6 46", Cells(r.dg, 0, "sf_count", "sf_a_total", "sf_tax", "sf_total"))
+    End Sub
 End Class

@@ -56,4 +56,16 @@ Public Class SmsTests
         Assert.False(s.IsDisposed)
         Assert.Empty(SmsGateway.Program.Sent)
     End Sub
+
+    ''' <summary>The store account's password holds an ampersand; the message an emoji (a surrogate pair).</summary>
+    <Fact>
+    Public Sub PasswordWithAnAmpersandAndAnEmojiGoThroughWhole()
+        SmsGateway.Program.AddAccount("966500000000", "p&1", 100, "WELNEREX")
+        Exec("UPDATE stors SET g_pass=@p0", "p&1")
+        Dim messages As List(Of String) = Nothing
+        Dim s = Open(messages)
+        Assert.Equal({"", "100"}, {String.Join(" ", messages), s.Label3.Text})
+        Assert.Equal({"تم إرسال الرسالة بنجاح"}, Send(s, "شكرا " & ChrW(&HD83D) & ChrW(&HDE42), "966501111111"))
+        Assert.Equal({"WELNEREX" & vbTab & "966501111111" & vbTab & "شكرا " & ChrW(&HD83D) & ChrW(&HDE42)}, SmsGateway.Program.Sent)
+    End Sub
 End Class

@@ -161,5 +161,21 @@ Public Class StockCountTests
         Dim t = NewSettlement()
         Assert.Equal({"لا يمكن حفظ كشف لا تحتوي على أصناف"}, Answer(Sub() Key(t, Keys.F9)))
         Assert.Equal({"new", "new", "0", "0"}, {g.hala.Text, t.hala.Text, Vals("SELECT count(*) FROM gard"), Vals("SELECT count(*) FROM tas")})
+        ScanLine(t.k_n_nom, t.countt, t.Button1, "628300011", 2)
+        t.stor_name.SelectedIndex = -1
+        Assert.Equal({"لا يمكن حفظ كشف لا تحتوي على المخون المحول منه والمحول إليه"}, Answer(Sub() Key(t, Keys.F9)))
+        Assert.Equal({"new", "True", "0"}, {t.hala.Text, t.Button1.Enabled.ToString, Vals("SELECT count(*) FROM tas")})
+    End Sub
+
+    <Fact>
+    Public Sub LineOptionsConfirmedFromTheGridEditColumnAreKept()
+        Dim g = NewCount()
+        ScanLine(g.k_n_nom, g.countt, g.Button1, "628300011", 3)
+        g.dg.Rows(0).Selected = True
+        Answer(Sub() Raise(g.dg, "OnCellContentClick", New DataGridViewCellEventArgs(g.dg.Columns("edit").Index, 0)), Sub(f As kind_prop)
+                                                                                                                         f.serials.Text = "S-1"
+                                                                                                                         f.Button1.PerformClick()
+                                                                                                                     End Sub)
+        Assert.Equal("S-1", g.dg.Rows(0).Cells("serials").Value)
     End Sub
 End Class
