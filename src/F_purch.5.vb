@@ -110,6 +110,8 @@ Partial Public Class f_purch
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         ' Column 5 is bound to sf_count, so this is the total quantity on the invoice.
         unit_count.Text = Val(gerTotal(dg, 5))
@@ -196,6 +198,7 @@ Partial Public Class f_purch
             pcash.Text = sumery.pcash.Text
             back.Text = sumery.back.Text
         End If
+        sumery.Dispose()
     End Sub
 
 
@@ -310,9 +313,9 @@ Partial Public Class f_purch
         ' the dialog opens with whatever was filled.
         On Error Resume Next
         kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-        kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-        kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-        kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+        kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+        kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+        kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
         kind_prop.cost.Text = dg.SelectedRows(0).Cells("sf_cost").Value
         ' The dialog may change frm to "new". In that case its values go to the last grid row
         ' instead of the selected one.

@@ -58,8 +58,8 @@ Partial Public Class all_f_purch
             End If
             qstring += " and fs_memo like '%' + @fs_memo + '%' ORDER BY fs_code DESC "
             cmd = New SqlCommand(qstring, Conn)
-            cmd.Parameters.AddWithValue("@xfrom", Format(CDate(date_from.Text), "MM/dd/yyyy"))
-            cmd.Parameters.AddWithValue("@xto", Format(CDate(date_to.Text), "MM/dd/yyyy"))
+            cmd.Parameters.AddWithValue("@xfrom", CDate(date_from.Text))
+            cmd.Parameters.AddWithValue("@xto", CDate(date_to.Text))
             cmd.Parameters.AddWithValue("@stor_name", stor_name0.Text)
             cmd.Parameters.AddWithValue("@ac_code", ac_code0.Text)
             cmd.Parameters.AddWithValue("@box_name", box_name0.Text)
@@ -110,6 +110,7 @@ Partial Public Class all_f_purch
                 List2.Items.Add(New ListViewItem(arr))
             Next
         Catch ex As Exception
+            msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
         End Try
         Conn.Close()
     End Sub
@@ -305,6 +306,7 @@ Partial Public Class all_f_purch
             ac_code0.Text = D.ListView1.SelectedItems(0).SubItems(2).Text
             ac_name0.Text = D.ListView1.SelectedItems(0).SubItems(3).Text
         End If
+        D.Dispose()
     End Sub
 
     Private Sub DTP1_ValueChanged(sender As Object, e As EventArgs) Handles DTP1.ValueChanged

@@ -156,7 +156,7 @@ Partial Public Class all_f_sale
     ''' <summary>Prints the listed documents (the form's ds table "Table1") with report_pu.</summary>
     Public Sub print_report()
         Dim r As New report_pu
-        If System.IO.File.Exists(logopath) Then r.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then r.Pic.Image = LogoImage()
         r.copmpany.Text = copmpany_a_t
         r.et1.Text = eta_t
         r.user.Text = My.Settings.user_in
@@ -210,6 +210,7 @@ Partial Public Class all_f_sale
             ac_code0.Text = D.ListView1.SelectedItems(0).SubItems(2).Text
             ac_name0.Text = D.ListView1.SelectedItems(0).SubItems(3).Text
         End If
+        D.Dispose()
     End Sub
 
     Private Sub DTP1_ValueChanged(sender As Object, e As EventArgs) Handles DTP1.ValueChanged

@@ -39,6 +39,8 @@ Public Class all_gornal
 
         Catch ex As Exception
             Conn.Close()
+            gornal.gor_id0.Text = ""
+            MsgBox(ex.ToString)
         End Try
     End Sub
 
@@ -69,17 +71,14 @@ Public Class all_gornal
             Exit Sub
         End If
         ListView1.Items.Clear()
+        Try
         Conn.Open()
         Dim SQL = String.Empty
-        Dim DATE_from_S As String
         ' The text is converted with the current culture. A text that is not a date was refused
-        ' above, since the Leave handlers only warn.
+        ' above, since the Leave handlers only warn. The bounds go to the server as date values.
         Dim fromDate As Date = date_from.Text
-        DATE_from_S = Format(fromDate, "MM/dd/yyyy")
 
-        Dim DATE_to_S As String
         Dim toDate As Date = date_to.Text
-        DATE_to_S = Format(toDate, "MM/dd/yyyy")
         SQL = "SELECT * from gornal "
         SQL = SQL & "where gor_date >=@date_from and  gor_date <=@date_to"
         ' LIKE '%' + value + '%' matches substrings. An empty filter matches every non-null value,
@@ -92,8 +91,8 @@ Public Class all_gornal
         SQL = SQL & " and yr = @yr"
         SQL = SQL & " and gor_memo like '%' + @gor_memo + '%' ORDER BY gor_id DESC "
         cmd = New SqlCommand(SQL, Conn)
-        cmd.Parameters.AddWithValue("@date_from", DATE_from_S)
-        cmd.Parameters.AddWithValue("@date_to", DATE_to_S)
+        cmd.Parameters.AddWithValue("@date_from", fromDate)
+        cmd.Parameters.AddWithValue("@date_to", toDate)
         cmd.Parameters.AddWithValue("@gor_id", gor_id00.Text)
         cmd.Parameters.AddWithValue("@gor_kind", gor_kind0.Text)
         cmd.Parameters.AddWithValue("@aprove", aprove0.Text)
@@ -135,7 +134,9 @@ Public Class all_gornal
             Dim LvItem As New ListViewItem(allAc)
             ListView1.Items.Add(LvItem)
         Next
+        Finally
         Conn.Close()
+        End Try
     End Sub
 
     Private Sub Button9_Click(sender As System.Object, e As System.EventArgs) Handles Button9.Click
@@ -179,6 +180,7 @@ Public Class all_gornal
             Conn.Close()
 
         Catch ex As Exception
+            msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
             Conn.Close()
         End Try
     End Sub
@@ -392,13 +394,13 @@ Public Class all_gornal
 
         End Select
         ' When years are kept separate, a bound outside curnt_year raises a warning and is then
-        ' replaced by 1 January or 31 December of today's year.
+        ' replaced by 1 January or 31 December of curnt_year.
         If u_fasl = "True" Then
             If Year(date_from.Text) <> curnt_year Or Year(date_to.Text) <> curnt_year Then
                 msgbox_f0(" يجب اختيار تاريخ داخل السنة الحالية")
             End If
-            If Year(date_from.Text) <> curnt_year Then date_from.Text = CDate("01" & "/" & "01" & "/" & Year(Date.Today))
-            If Year(date_to.Text) <> curnt_year Then date_to.Text = CDate("31" & "/" & "12" & "/" & Year(Date.Today))
+            If Year(date_from.Text) <> curnt_year Then date_from.Text = CDate("01" & "/" & "01" & "/" & curnt_year)
+            If Year(date_to.Text) <> curnt_year Then date_to.Text = CDate("31" & "/" & "12" & "/" & curnt_year)
         End If
     End Sub
 
@@ -434,7 +436,7 @@ Public Class all_gornal
             If DLookup("Branch_ShowHeadInInvoice", "Branches", "Branch_Id= '" & QuoteLiteral(CStr(My.Settings.stor_id)) & "'") = True Then
                 Try
                     If IO.File.Exists(logopath) Then
-                        new_rep.Pic.Image = Image.FromFile(logopath)
+                        new_rep.Pic.Image = LogoImage()
                     End If
                 Catch ex As Exception : End Try
                 new_rep.Branch_Head1_Ar.Text = copmpany_a_t

@@ -93,10 +93,9 @@ Partial Public Class ard
                     grid.Rows(grid.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                     ' Marks the row as added in this session.
                     grid.Rows(grid.Rows.Count - 1).Cells("setu").Value = "new"
-                    ' Matches with LIKE '%code%', so any item whose code contains this one can
-                    ' match, not only the exact code.
-                    grid.Rows(grid.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" + Replace(k_n_nom0.Text, "'", "''") + "%'"))
-                    grid.Rows(grid.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" + Replace(k_n_nom0.Text, "'", "''") + "%'"))
+                    ' Description and model are looked up by an exact match on the item code.
+                    grid.Rows(grid.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" + Replace(k_n_nom0.Text, "'", "''") + "'"))
+                    grid.Rows(grid.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" + Replace(k_n_nom0.Text, "'", "''") + "'"))
                 Else
                     Dim row As New DataGridViewRow
 
@@ -149,7 +148,7 @@ Partial Public Class ard
                 ' Quote subtotal is the sum of before-discount totals minus the sum of line
                 ' discounts.
                 fs_total.Text = (Val(gerTotal(dg, 7)) - Val(gerTotal(dg, 9))).ToString("#.00")
-                fs_safi.Text = Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text)).ToString("#.00")
+                fs_safi.Text = (Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
                 f_tax.Text = (Val(gerTotal(dg, 11))).ToString("#.00")
                 ' Amount due is the sum of line totals, tax included, minus the quote-level
@@ -245,7 +244,7 @@ Partial Public Class ard
                     row("shohna") = 0
                     row("tot") = tot0.Text
                     row("fs_code") = fs_code.Text
-                    row("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" + Replace(k_n_nom0.Text, "'", "''") + "%'"))
+                    row("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" + Replace(k_n_nom0.Text, "'", "''") + "'"))
                     ' The row is added only after every column is filled, so the grid never
                     ' shows a half-built line.
                     DSet2.Tables("sub_ard").Rows.Add(row)
@@ -263,7 +262,7 @@ Partial Public Class ard
                     Dim ghgf As Decimal = row.Cells("sf_khasm_c").Value
                     row.Cells("sf_b_total").Value = (Val(Val(countt.Text) * CDbl(sale_p.Text)) + CDbl(row.Cells("sf_b_total").Value)).ToString("#.00")
                     row.Cells("sf_khasm_c").Value = (Val(Val(Val(countt.Text) * Val(sale_p.Text))) * Val(row.Cells("sf_khasm_p").Value) / 100 + Val(row.Cells("sf_khasm_c").Value).ToString("#.00"))
-                    row.Cells("sf_a_total").Value = ((Val(Val(countt.Text) * Val(sale_p.Text))) + Val(row.Cells("sf_total").Value) + Convert.ToDouble(ghgf) - Val(row.Cells("sf_khasm_c").Value)).ToString("#.00")
+                    row.Cells("sf_a_total").Value = ((Val(Val(countt.Text) * Val(sale_p.Text))) + Val(row.Cells("sf_a_total").Value) + Convert.ToDouble(ghgf) - Val(row.Cells("sf_khasm_c").Value)).ToString("#.00")
                     row.Cells("sf_total").Value = row.Cells("sf_a_total").Value
                     If GlobalVariables.tax_ok0 = True Then
                         If ac_tax.Checked = False Then
@@ -306,7 +305,7 @@ Partial Public Class ard
                 unit_count.Text = Val(gerTotal(dg, 5))
 
                 fs_total.Text = (Val(gerTotal(dg, 7)) - Val(gerTotal(dg, 9))).ToString("#.00")
-                fs_safi.Text = Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text)).ToString("#.00")
+                fs_safi.Text = (Val(fs_total.Text) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
                 f_tax.Text = (Val(gerTotal(dg, 11))).ToString("#.00")
                 TotalAmount.Text = (Val(gerTotal(dg, 12)) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")

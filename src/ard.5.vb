@@ -73,7 +73,7 @@ Partial Public Class ard
 
                 ' gerTotal sums grid columns by position, so reordering the grid columns changes
                 ' which values these totals pick up.
-                fs_total.Text = ((Convert.ToDouble(gerTotal(dg, 7))) - (Val(gerTotal(dg, 9))).ToString("#.00"))
+                fs_total.Text = ((Convert.ToDouble(gerTotal(dg, 7))) - (Val(gerTotal(dg, 9)))).ToString("#.00")
                 ' The quote-level discount fs_khasm_c is taken off after the line totals are
                 ' summed, and the result becomes the net fs_safi.
                 TotalAmount.Text = (Convert.ToDouble(gerTotal(dg, 12)) - NZ(fs_khasm_c.Text))
@@ -147,10 +147,10 @@ Partial Public Class ard
     End Sub
     Sub print_invoice()
         Dim invoiceReport As New ard_rol
-        ' The logo is loaded only when a path is set. Image.FromFile throws if the file cannot be
-        ' opened.
-        If Not String.IsNullOrEmpty(GlobalVariables.logopath) Then
-            invoiceReport.Pic.Image = Image.FromFile(GlobalVariables.logopath)
+        ' The logo is loaded only when a path is set and the file exists. Image.FromFile throws if
+        ' the file cannot be opened.
+        If Not String.IsNullOrEmpty(GlobalVariables.logopath) AndAlso System.IO.File.Exists(GlobalVariables.logopath) Then
+            invoiceReport.Pic.Image = LogoImage()
         End If
         invoiceReport.Lbl1.Text = GlobalVariables.copmpany_a_t
         invoiceReport.Lbl2.Text = fs_code.Text
@@ -204,7 +204,7 @@ Partial Public Class ard
         Dim invoiceReport As New ard_a4
         If GlobalVariables.v_hed_1_t = True Then
             If System.IO.File.Exists(GlobalVariables.logopath) Then
-                invoiceReport.Pic.Image = Image.FromFile(GlobalVariables.logopath)
+                invoiceReport.Pic.Image = LogoImage()
             End If
             invoiceReport.copmpany_a.Text = GlobalVariables.copmpany_a_t
             invoiceReport.copmpany_e.Text = GlobalVariables.copmpany_e_t
@@ -296,7 +296,7 @@ Partial Public Class ard
             Dim sql As String
             If GlobalVariables.u_separeat = True Then
                 ' CONVERT(INT, ...) fails on any non-numeric fs_code. The catch then closes the
-                ' connection and leaves fs_code unchanged.
+                ' connection, clears fs_code and shows the error.
                 sql = "SELECT max(CONVERT(INT, fs_code)) as id FROM ard  where yr = @yr"
             Else
                 sql = "Select max(CONVERT(INT, fs_code)) As id FROM ard"
@@ -314,6 +314,8 @@ Partial Public Class ard
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            msgbox_f0(ex.Message)
             Exit Sub
         End Try
     End Sub

@@ -97,6 +97,10 @@ Partial Public Class ard
             MsgBox(myerror2.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex2 As Exception
             MsgBox(ex2.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If Conn.State = ConnectionState.Open Then
+                Conn.Close()
+            End If
         End Try
 
         ' Val turns a non-numeric result into 0 instead of throwing.
@@ -194,6 +198,7 @@ Partial Public Class ard
             pcash.Text = in_kind.pcash.Text
             back.Text = in_kind.back.Text
         End If
+        in_kind.Dispose()
 
     End Sub
 
@@ -312,7 +317,7 @@ Partial Public Class ard
     Private Sub dg_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
                 Exit Sub
             End If
 
@@ -320,13 +325,17 @@ Partial Public Class ard
 
                 ' Reads from the first selected row, not from e.RowIndex.
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
 
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "ard"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
 
             End If
         Else

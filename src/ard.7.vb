@@ -72,6 +72,7 @@ Partial Public Class ard
          fs_reph.Text = (Val(gerTotal(dg, 14)) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
 
       End If
+      f.Dispose()
    End Sub
    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
       MsgBox(dg.Item(17, 0).Value)
@@ -119,7 +120,11 @@ Partial Public Class ard
 
          ' A picture is loaded only when the item has an image name. Image.FromFile throws if the
          ' file is missing and keeps the file locked while the image is in use.
-         If Not String.IsNullOrEmpty(r) Then memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & r)
+         If Not String.IsNullOrEmpty(r) Then
+            Dim oldImage As Image = memo.Pic1.Image
+            memo.Pic1.Image = Image.FromFile(DLookup2("img_path", "prop") & "\" & r)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+         End If
 
 
          Call fill_rassed()

@@ -4,7 +4,9 @@ Imports DevExpress.XtraReports.UI
 Partial Public Class entag
     Inherits System.Windows.Forms.Form
 
+    Private sav_ok As Boolean
     Public Sub sav()
+        sav_ok = False
         ' Both grids must hold at least one row: dg holds the consumed lines and dg_ent the
         ' produced lines. If either is empty, the user gets a message and nothing is written.
         ' Because this uses And rather than AndAlso, both counts are always read.
@@ -61,20 +63,20 @@ Partial Public Class entag
                     ' the produced lines (dg_ent into sub_entag2). Both line routines copy
                     ' id_ky.Text, so they must run after it is set above.
                     in_sub_entag() : in_sub_entag_ent()
+                    sav_ok = True
                     msgbox_f0("تم حفظ امر انتاج بنجاح ")
                 End If
                 Conn.Close()
             Catch ex As Exception
-                ' This only reports failures of the header insert, including text that will not
-                ' convert to the Int, Date or Decimal parameters. The line routines catch their
-                ' own errors.
+                ' This reports failures of the header insert, including text that will not convert
+                ' to the Int, Date or Decimal parameters, and of the line routines.
                 msgbox_f0("حدث خطأ غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
             End Try
-            ' This runs after the Try whether or not the insert succeeded, so the form is in edit
-            ' mode from here on.
-            lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
+            ' The form goes into edit mode only when the order and its lines were saved.
+            If sav_ok Then lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
 
         ElseIf hala.Text = "edit" Then
+            sav_ok = True
             Try
                 Dim cmd As SqlCommand = New SqlCommand()
                 cmd.Connection = Conn
@@ -102,7 +104,7 @@ Partial Public Class entag
                 cmd.ExecuteNonQuery()
                 Conn.Close()
             Catch ex As Exception
-                msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
+                msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : sav_ok = False : Conn.Close()
             End Try
 
             ' SqlCommandBuilder generates the update, insert and delete commands from the
@@ -139,7 +141,7 @@ Partial Public Class entag
                     DSet2.AcceptChanges()
                 End If
             Catch ex As Exception
-                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
+                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : sav_ok = False : Conn.Close()
             End Try
 
 
@@ -169,12 +171,13 @@ Partial Public Class entag
                     DSet22.AcceptChanges()
                 End If
             Catch ex As Exception
-                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : Conn.Close()
+                msgbox_f0("حدث خطأ 03 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ") : sav_ok = False : Conn.Close()
             End Try
 
-            ' This message shows after both blocks no matter what; each failed block has already
+            ' The success message shows only when no block failed; each failed block has already
             ' shown its own error.
-            msgbox_f0("تم حفظ امر انتاج بنجاح ") : lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
+            If sav_ok Then msgbox_f0("تم حفظ امر انتاج بنجاح ")
+            lok_b() : hala.Text = "edit" : hala2.Text = "تعديل"
         End If
 
     End Sub
@@ -187,8 +190,8 @@ Partial Public Class entag
         sav()
     End Sub
     Public Sub in_sub_entag()
-        ' Any exception ends the loop and is swallowed by the empty Catch. Rows after the failing
-        ' one are not written, and the caller in sav never sees the error.
+        ' Any exception ends the loop and is passed on to the caller in sav, which reports it.
+        ' Rows after the failing one are not written.
         Try
             ' Column 14 holds the row marker. "new" rows are inserted, "edit" rows are updated by
             ' oto, and every other row is skipped. Each row opens and closes Conn on its own.
@@ -241,6 +244,8 @@ Partial Public Class entag
                 End If
             Next
         Catch
+            Conn.Close()
+            Throw
         End Try
     End Sub
     Public Sub in_sub_entag_ent()
@@ -292,6 +297,8 @@ Partial Public Class entag
                 End If
             Next
         Catch
+            Conn.Close()
+            Throw
         End Try
     End Sub
     Private Sub Button37_Click(sender As System.Object, e As System.EventArgs)
@@ -306,9 +313,9 @@ Partial Public Class entag
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             ' The dialog opens with frm set to "edit", so the selected row is updated. If the
             ' dialog sets frm to "entag", the values go to the last grid row instead.
             kind_prop.frm.Text = "edit"

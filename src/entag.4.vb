@@ -101,7 +101,7 @@ Partial Public Class entag
         Dim rpt_CRD = New gard_a4
         ' The logo is loaded only if the file exists. Otherwise the picture stays empty.
         If System.IO.File.Exists(logopath) = True Then
-            rpt_CRD.Pic.Image = Image.FromFile(logopath)
+            rpt_CRD.Pic.Image = LogoImage()
         End If
         rpt_CRD.copmpany.Text = copmpany_a_t
         rpt_CRD.et1.Text = eta_t
@@ -159,7 +159,8 @@ Partial Public Class entag
     End Sub
     ''' <summary>
     ''' The next document number is the largest numeric fs_code plus 1. For example, codes 7, 9 and
-    ''' 12 give 13. A non-numeric fs_code makes CONVERT fail, and fs_code keeps its old text.
+    ''' 12 give 13. A non-numeric fs_code makes CONVERT fail; fs_code is then cleared and the
+    ''' error shown.
     ''' </summary>
     Public Sub maxid_entag()
         Try
@@ -183,6 +184,8 @@ Partial Public Class entag
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
         End Try
     End Sub
 
@@ -279,6 +282,8 @@ Partial Public Class entag
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         unit_count.Text = Val(gerTotal(dg, 5))
         Dim c1 As Integer
@@ -327,6 +332,8 @@ Partial Public Class entag
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         unit_count_ent.Text = Val(gerTotal(dg_ent, 5))
         Dim c2 As Integer
@@ -383,15 +390,19 @@ Partial Public Class entag
     Private Sub dg_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "entag_1"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
             ElseIf dg.Columns(e.ColumnIndex).Name = "delll" Then
                 msgbox_30("هل أنت متأكد من هذا الإجراء")
                 ' The row is removed only on Yes. Both total routines then run, so row 0's cost is

@@ -97,8 +97,8 @@ Partial Public Class entag
                         .Rows(.Rows.Count - 1).Cells.Item("tot_ent").Value = tot0_ent.Text
                         .Rows(.Rows.Count - 1).Cells.Item("fs_code1_ent").Value = fs_code.Text
                         .Rows(.Rows.Count - 1).Cells.Item("setu_ent").Value = "new"
-                        .Rows(.Rows.Count - 1).Cells.Item("wasf_ent").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0_ent.Text.Replace("'", "''") & "%'"))
-                        .Rows(.Rows.Count - 1).Cells.Item("model_ent").Value = NZ(DLookup("model", "kinds", "k_code like '%" & k_n_nom0_ent.Text.Replace("'", "''") & "%'"))
+                        .Rows(.Rows.Count - 1).Cells.Item("wasf_ent").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0_ent.Text.Replace("'", "''") & "'"))
+                        .Rows(.Rows.Count - 1).Cells.Item("model_ent").Value = NZ(DLookup("model", "kinds", "k_code = '" & k_n_nom0_ent.Text.Replace("'", "''") & "'"))
                         ' ent_p_cost replaces the price taken from sale_p_ent. In every mode the
                         ' total is then recomputed as cost times the full counted quantity, not
                         ' the difference, so sf_total_ent and sf_total_rel_ent end up equal.
@@ -142,8 +142,11 @@ Partial Public Class entag
                                         cmd.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0_ent.Text)
                                         da = New SqlClient.SqlDataAdapter(cmd)
                                         ds = New DataSet()
-                                        da.Fill(ds, "Tablev")
-                                        Conn.Close()
+                                        Try
+                                            da.Fill(ds, "Tablev")
+                                        Finally
+                                            Conn.Close()
+                                        End Try
                                         Dim NumberCount_ent As Double = 0
                                         Dim sum_count_ent As Double = 0
                                         ' Rows arrive newest first, and cost and count keep adding
@@ -217,7 +220,7 @@ Partial Public Class entag
                     row("shohna_ent") = 0
                     row("tot_ent") = tot0_ent.Text
                     row("fs_code_ent") = fs_code.Text
-                    row("wasf_ent") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0_ent.Text.Replace("'", "''") & "%'"))
+                    row("wasf_ent") = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0_ent.Text.Replace("'", "''") & "'"))
 
                     DSet22.Tables("sub_entag2").Rows.Add(row)
                     ' Renumbers column 0 from 1 after the new row is added, so serials stay
@@ -262,23 +265,26 @@ Partial Public Class entag
 
         If dg_ent.SelectedRows.Count > 0 Then
 
-            If dg_ent.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
 
                 Exit Sub
 
             ElseIf dg_ent.Columns(e.ColumnIndex).Name = "edit_ent" Then
 
                 kind_prop.Lbl1.Text = dg_ent.SelectedRows.Item(0).Cells("sf_k_name_ent").Value
-                kind_prop.serials.Text = dg_ent.SelectedRows.Item(0).Cells("serials_ent").Value
-                kind_prop.shohna.Text = dg_ent.SelectedRows.Item(0).Cells("shohna_ent").Value
-                kind_prop.wasf.Text = dg_ent.SelectedRows.Item(0).Cells("wasf_ent").Value
+                kind_prop.serials.Text = Convert.ToString(dg_ent.SelectedRows.Item(0).Cells("serials_ent").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg_ent.SelectedRows.Item(0).Cells("shohna_ent").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg_ent.SelectedRows.Item(0).Cells("wasf_ent").Value)
 
                 ' kind_prop learns from frm and f that it was opened in edit mode from this
                 ' screen.
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "entag_2"
-
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg_ent.SelectedRows.Item(0).Cells("serials_ent").Value = kind_prop.serials.Text
+                    dg_ent.SelectedRows.Item(0).Cells("shohna_ent").Value = kind_prop.shohna.Text
+                    dg_ent.SelectedRows.Item(0).Cells("wasf_ent").Value = kind_prop.wasf.Text
+                End If
 
             ElseIf dg_ent.Columns(e.ColumnIndex).Name = "delll_ent" Then
                 ' Deletion needs a Yes on the confirmation. Both the document and entry totals are

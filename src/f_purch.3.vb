@@ -270,9 +270,9 @@ Partial Public Class f_purch
                     .Rows(.Rows.Count - 1).Cells("sf_sale").Value = sale_p.Text
                     .Rows(.Rows.Count - 1).Cells("sf_b_total").Value = Val(countt.Text) * Val(sale_p.Text)
                     ' Discount percent is rebuilt from the per-unit discount amount: pu_k 5 on a
-                    ' sale price of 50 gives 5 * 100 / 50 = 10. With a sale price of 0 this is a
-                    ' Double division by zero, giving Infinity, or NaN when pu_k is also 0.
-                    .Rows(.Rows.Count - 1).Cells("sf_khasm_p").Value = CDbl(pu_k.Text) * 100 / Val(sale_p.Text)
+                    ' sale price of 50 gives 5 * 100 / 50 = 10. With a sale price of 0 the
+                    ' percent is stored as 0.
+                    .Rows(.Rows.Count - 1).Cells("sf_khasm_p").Value = IIf(Val(sale_p.Text) = 0, 0, CDbl(pu_k.Text) * 100 / Val(sale_p.Text))
                     .Rows(.Rows.Count - 1).Cells("sf_khasm_c").Value = pu_k.Text * Val(countt.Text)
                     ' The net line total is gross minus the per-unit discount times quantity: 3 *
                     ' 50 - 5 * 3 = 135.
@@ -290,11 +290,10 @@ Partial Public Class f_purch
                     .Rows(.Rows.Count - 1).Cells("tot").Value = tot0.Text
                     .Rows(.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                     .Rows(.Rows.Count - 1).Cells("setu").Value = "new"
-                    ' The lookup matches k_code as a substring with LIKE, so a code contained in a
-                    ' longer code can also match. Quotes are doubled before the text is joined
-                    ' into the criteria.
-                    .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
-                    .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                    ' The lookup matches k_code exactly. Quotes are doubled before the text is
+                    ' joined into the criteria.
+                    .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
+                    .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                     .Rows(.Rows.Count - 1).Cells("new_sale").Value = sale_p2.Text
 
                     ' The two prices are compared as text, so "10" and "10.00" count as a change
@@ -339,7 +338,7 @@ Partial Public Class f_purch
                 myRow("sf_count") = Val(countt.Text).ToString("#.00")
                 myRow("sf_sale") = Val(sale_p.Text).ToString("#.00")
                 myRow("sf_b_total") = Val(countt.Text) * Val(sale_p.Text)
-                myRow("sf_khasm_p") = Val(pu_k.Text) * 100 / Val(sale_p.Text)
+                myRow("sf_khasm_p") = IIf(Val(sale_p.Text) = 0, 0, Val(pu_k.Text) * 100 / Val(sale_p.Text))
                 ' Here the per-unit discount is rounded to two places before it is multiplied, so
                 ' pu_k 5.456 at quantity 3 gives 5.46 * 3 = 16.38. The grid branch above uses the
                 ' unrounded value.
@@ -354,7 +353,7 @@ Partial Public Class f_purch
                 myRow("tot") = tot0.Text
                 myRow("fs_code") = fs_code.Text
 
-                myRow("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & k_n_nom0.Text.Replace("'", "''") & "%'"))
+                myRow("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" & k_n_nom0.Text.Replace("'", "''") & "'"))
                 myRow("new_sale") = sale_p2.Text
 
                 If sale_p2.Text <> d_sale_p2.Text Then

@@ -207,6 +207,7 @@ Partial Public Class f_purch
             Next
         Catch ex As Exception
             Conn.Close()
+            Throw
         End Try
     End Sub
 
@@ -228,6 +229,8 @@ Partial Public Class f_purch
             Conn.Close()
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            msgbox_f0(ex.Message)
         End Try
     End Sub
 
@@ -325,12 +328,13 @@ Partial Public Class f_purch
                 unlok_b()
             End If
         End With
+        summary.Dispose()
     End Sub
 
     ''' <summary>Roll receipt straight to the invoice printer; lines read back from sub_purch.</summary>
     Public Sub print_invoice()
         Dim report As New f_purch_rol
-        If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
         report.Lbl1.Text = copmpany_a_t
         report.Lbl2.Text = fs_code.Text
         report.XrBar1.Text = fs_code.Text
@@ -368,7 +372,7 @@ Partial Public Class f_purch
     Public Sub print_invoice2()
         Dim report As New f_purch_a4
         If v_hed_1_t = True Then
-            If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
             report.copmpany_a.Text = copmpany_a_t
             report.copmpany_e.Text = copmpany_e_t
             report.eta.Text = eta_t

@@ -199,6 +199,7 @@ Partial Public Class f_re_purch
                 unlok_b()
             End If
         End With
+        summary.Dispose()
     End Sub
 
 
@@ -206,7 +207,7 @@ Partial Public Class f_re_purch
         Dim report As New f_re_purch_rol
         ' The logo is loaded only when the file exists, and otherwise the report prints without
         ' it.
-        If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
         report.Lbl1.Text = copmpany_a_t
         report.Lbl2.Text = fs_code.Text
         report.XrBar1.Text = fs_code.Text
@@ -225,8 +226,8 @@ Partial Public Class f_re_purch
 
         Dim sql As String = ""
         Dim DS As New DataSet
-        ' safii is the sale price minus the row's discount amount sf_khasm_c.
-        sql = "SELECT * ,sf_sale - sf_khasm_c AS safii from  sub_re_purch "
+        ' safii is the sale price minus the row's discount amount sf_khasm_c spread over sf_count.
+        sql = "SELECT * ,sf_sale - sf_khasm_c / sf_count AS safii from  sub_re_purch "
         sql = sql & " WHERE id_ky = @id_ky"
         Dim DA = New SqlDataAdapter(sql, Conn)
         DA.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
@@ -254,7 +255,7 @@ Partial Public Class f_re_purch
 
     Public Sub print_invoice2()
         Dim report As New f_re_purch_a4
-        If System.IO.File.Exists(logopath) Then report.Pic.Image = System.Drawing.Image.FromFile(logopath)
+        If System.IO.File.Exists(logopath) Then report.Pic.Image = LogoImage()
         report.copmpany.Text = copmpany_a_t
         report.et1.Text = eta_t
         report.fs_code.Text = fs_code.Text
@@ -266,7 +267,6 @@ Partial Public Class f_re_purch
         report.fs_baki.Text = fs_baki.Text
         report.user_name.Text = My.Settings.user_in
         report.fs_memo.Text = fs_memo.Text
-        report.ac_name.Text = ac_name0.Text
 
         Dim sql As String = ""
         Dim DS As New DataSet
@@ -329,8 +329,10 @@ Partial Public Class f_re_purch
             Conn.Close()
 
         Catch ex As Exception
-            ' On any failure the connection is closed and fs_code keeps its previous value.
+            ' On any failure the connection is closed, fs_code is cleared and the error is shown.
             Conn.Close()
+            fs_code.Text = ""
+            msgbox_f0(ex.Message)
 
         End Try
 

@@ -103,6 +103,8 @@ Partial Public Class f_re_purch
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         ' Column 5 is bound to sf_count. This runs even if either load above failed.
         unit_count.Text = Val(gerTotal(dg, 5))
@@ -198,6 +200,7 @@ Partial Public Class f_re_purch
             back.Text = frm.back.Text
 
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub fs_pmethod_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fs_pmethod.SelectedIndexChanged
@@ -322,7 +325,7 @@ Partial Public Class f_re_purch
     Private Sub dg_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
                 Exit Sub
             End If
 
@@ -330,13 +333,17 @@ Partial Public Class f_re_purch
             ' was clicked.
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
                 ' frm and f tell kind_prop it is editing an existing line for this form.
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "f_re_purch"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
             End If
 
         Else

@@ -151,7 +151,7 @@ Partial Public Class f_re_purch
                 cmd.Parameters.AddWithValue("@tax_code", GlobalVariables.re_p_tax_code & "")
                 cmd.Parameters.AddWithValue("@erad_code", GlobalVariables.re_p_erad_code & "")
                 cmd.Parameters.AddWithValue("@khasm_code", GlobalVariables.re_p_khasm_code & "")
-                cmd.Parameters.AddWithValue("@fs_date", Format(CDate(s_date.Text), "MM/dd/yyyy"))
+                cmd.Parameters.AddWithValue("@fs_date", CDate(s_date.Text))
                 cmd.Parameters.AddWithValue("@oto", oto.Text)
                 Conn.Open()
                 cmd.ExecuteNonQuery()
@@ -224,7 +224,7 @@ Partial Public Class f_re_purch
     ''' <summary>
     ''' Writes each grid row according to the state text in column 20. "new" rows are inserted with
     ''' the header's fs_code and id_ky. "edit" rows are updated by oto. Other rows are skipped. The
-    ''' first exception ends the loop silently, and rows already written stay saved.
+    ''' first exception ends the loop and goes to the caller; rows already written stay saved.
     ''' </summary>
     Public Sub in_sub_fatora()
 
@@ -291,6 +291,8 @@ Partial Public Class f_re_purch
 
             Next
         Catch ex As Exception
+            Conn.Close()
+            Throw
         End Try
 
     End Sub
@@ -312,9 +314,9 @@ Partial Public Class f_re_purch
         If dg.SelectedRows.Count > 0 Then
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             kind_prop.frm.Text = "edit"
             kind_prop.f.Text = "f_re_purch"
             ' kind_prop opens in edit mode. If it returns with frm set to "new", the values go to

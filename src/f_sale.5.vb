@@ -18,9 +18,9 @@ Partial Public Class f_sale
         If dg.SelectedRows.Count > 0 Then
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             ' Unit cost is the line cost divided by the count, e.g. 30 / 3 = 10. Val yields
             ' Double, so a zero count gives Infinity or NaN instead of raising.
             kind_prop.cost.Text = Val(dg.SelectedRows(0).Cells("sf_cost").Value) / Val(dg.SelectedRows(0).Cells("sf_count").Value)
@@ -30,9 +30,9 @@ Partial Public Class f_sale
                 dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
                 dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
                 dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
-                ' Cost is written back only when serial use is on and the entered cost is
-                ' non-empty and non-zero.
-                If u_use_serial = True And Not String.IsNullOrEmpty(kind_prop.cost.Text) And Not kind_prop.cost.Text = 0 Then
+                ' Cost is written back only when serial use is on and the entered cost is a
+                ' non-zero number.
+                If u_use_serial = True AndAlso IsNumeric(kind_prop.cost.Text) AndAlso Not kind_prop.cost.Text = 0 Then
                     ' Line cost is unit cost times count, e.g. 10 * 3 = 30.
                     dg.SelectedRows(0).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.SelectedRows(0).Cells("sf_count").Value)
                     ' Line profit is the after-discount total minus the cost.
@@ -250,6 +250,7 @@ Partial Public Class f_sale
 
 
         End If
+        f.Dispose()
     End Sub
 
 
@@ -291,7 +292,7 @@ Partial Public Class f_sale
         Dim rep As New inv_rol
         ' The logo is loaded only when the file exists.
         If (System.IO.File.Exists(logopath)) Then
-            rep.Pic.Image = Image.FromFile(logopath)
+            rep.Pic.Image = LogoImage()
         End If
 
         rep.Lbl1.Text = copmpany_a_t
@@ -365,7 +366,7 @@ Partial Public Class f_sale
 
         Dim rep As New inv_rol_2
         If (System.IO.File.Exists(logopath)) Then
-            rep.Pic.Image = Image.FromFile(logopath)
+            rep.Pic.Image = LogoImage()
         End If
         rep.Lbl1.Text = copmpany_a_t
         rep.taz.Text = taz_t

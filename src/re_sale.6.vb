@@ -80,8 +80,11 @@ Partial Public Class re_sale
 
             ' DSet2 is also the set the save handler writes back, so grid edits land in the table
             ' that gets saved.
-            Adapter2.Fill(DSet2, "sub_re_sale")
-            Conn.Close()
+            Try
+                Adapter2.Fill(DSet2, "sub_re_sale")
+            Finally
+                Conn.Close()
+            End Try
 
 
             ' Only the designer columns are shown. Their positions must line up with the indexes
@@ -221,6 +224,7 @@ Partial Public Class re_sale
             back.Text = ff.back.Text
 
         End If
+        ff.Dispose()
 
 
     End Sub
@@ -338,14 +342,14 @@ Partial Public Class re_sale
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
 
-            If dg.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
                 Exit Sub
             End If
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             ' Unit cost is the line cost divided by the quantity: 30 / 3 gives 10. With a quantity
             ' of 0, the Double division gives Infinity or NaN rather than an error.
             kind_prop.cost.Text = Val(dg.SelectedRows(0).Cells("sf_cost").Value) / Val(dg.SelectedRows(0).Cells("sf_count").Value)
@@ -367,7 +371,7 @@ Partial Public Class re_sale
                     ' was entered. Cost is unit cost × quantity, and sf_reph is the after-discount
                     ' total minus cost. For example, a unit cost of 10 with a quantity of 3 gives
                     ' a cost of 30, and with sf_a_total 45, sf_reph becomes 15.
-                    If u_use_serial = True AndAlso kind_prop.cost.Text <> "" AndAlso kind_prop.cost.Text <> 0 Then
+                    If u_use_serial = True AndAlso IsNumeric(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
                         dg.Rows(dg.RowCount - 1).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.Rows(dg.RowCount - 1).Cells("sf_count").Value)
                         dg.Rows(dg.RowCount - 1).Cells("sf_reph").Value = CDbl(dg.Rows(dg.RowCount - 1).Cells("sf_a_total").Value) - CDbl(dg.Rows(dg.RowCount - 1).Cells("sf_cost").Value)
                     End If
@@ -376,7 +380,7 @@ Partial Public Class re_sale
                     dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
                     dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
 
-                    If u_use_serial = True AndAlso kind_prop.cost.Text <> "" AndAlso kind_prop.cost.Text <> 0 Then
+                    If u_use_serial = True AndAlso IsNumeric(kind_prop.cost.Text) AndAlso kind_prop.cost.Text <> 0 Then
                         dg.SelectedRows(0).Cells("sf_cost").Value = Val(kind_prop.cost.Text) * Val(dg.SelectedRows(0).Cells("sf_count").Value)
                         dg.SelectedRows(0).Cells("sf_reph").Value = CDbl(dg.SelectedRows(0).Cells("sf_a_total").Value) - CDbl(dg.SelectedRows(0).Cells("sf_cost").Value)
                     End If

@@ -306,6 +306,8 @@ Public Class res
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
+        Finally
+            Conn.Close()
         End Try
 
         ' This is the sum of sf_count over all lines, for example 2 and 3.5 give 5.5. Non-numeric
@@ -320,15 +322,15 @@ Public Class res
     Private Sub dg_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dg.CellContentClick
         On Error Resume Next
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
 
                 ' The values come from the first selected row. Under On Error Resume Next, a
                 ' failing assignment leaves that field as it was.
                 kind_prop.Lbl1.Text = dg.SelectedRows.Item(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows.Item(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows.Item(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows.Item(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows.Item(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows.Item(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows.Item(0).Cells("wasf").Value)
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "_000_welnerex11"
                 kind_prop.ShowDialog()

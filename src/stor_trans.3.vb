@@ -71,7 +71,9 @@ Partial Public Class stor_trans
                     Conn.Close()
                 End If
             Next
-        Catch
+        Catch ex As Exception
+            Conn.Close()
+            Throw
         End Try
     End Sub
 
@@ -93,9 +95,9 @@ Partial Public Class stor_trans
         If dg.SelectedRows.Count > 0 Then
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
             kind_prop.frm.Text = "edit"
             kind_prop.f.Text = "stor_trans"
 
@@ -190,7 +192,7 @@ Partial Public Class stor_trans
         Dim xtraReport As stor_trans_a4 = New stor_trans_a4()
         ' The logo is loaded only if the file exists. Otherwise the report prints without it.
         If System.IO.File.Exists(logopath) Then
-            xtraReport.Pic.Image = System.Drawing.Image.FromFile(logopath)
+            xtraReport.Pic.Image = LogoImage()
         End If
         xtraReport.copmpany.Text = copmpany_a_t
         xtraReport.et1.Text = eta_t
@@ -291,6 +293,8 @@ Partial Public Class stor_trans
 
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
         End Try
 
     End Sub
@@ -379,9 +383,11 @@ Partial Public Class stor_trans
             dg.DataSource = DSet2
             dg.DataMember = "sub_stor_trans"
         Catch ex As SqlClient.SqlException
+            Conn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
 
         Catch ex As Exception
+            Conn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
         End Try
@@ -429,6 +435,7 @@ Partial Public Class stor_trans
             pcash.Text = f_sumery.pcash.Text
             back.Text = f_sumery.back.Text
         End If
+        f_sumery.Dispose()
     End Sub
 
 
@@ -513,15 +520,19 @@ Partial Public Class stor_trans
         If dg.SelectedRows.Count > 0 Then
             ' Every error here is ignored. A row must be selected before the edit column opens
             ' kind_prop.
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "stor_trans"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
             End If
         Else
             msgbox_f0("اختر صنف للتعديل عليه")

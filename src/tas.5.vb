@@ -68,7 +68,8 @@ Partial Public Class tas
             Next
 
         Catch ex As Exception
-
+            Conn.Close()
+            Throw
         End Try
 
 
@@ -88,9 +89,9 @@ Partial Public Class tas
         If dg.SelectedRows.Count > 0 Then
 
             kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-            kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+            kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+            kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+            kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
 
 
             kind_prop.frm.Text = "edit"
@@ -193,7 +194,7 @@ Partial Public Class tas
         ' The logo is loaded only when the file exists, so a missing file leaves the picture empty
         ' instead of failing.
         If Exists(logopath) = True Then
-            rp.Pic.Image = Image.FromFile(logopath)
+            rp.Pic.Image = LogoImage()
         End If
         rp.copmpany.Text = copmpany_a_t
         rp.et1.Text = eta_t
@@ -271,6 +272,8 @@ Partial Public Class tas
             ' Closing here matters because SqlConnection.Open throws if the connection is already
             ' open, so a failed read would break later Open calls.
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
 
         End Try
@@ -340,6 +343,8 @@ Partial Public Class tas
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            Conn.Close()
         End Try
         ' Column 0 is a display-only serial starting at 1. Three lines show as 1, 2 and 3.
         unit_count.Text = Val(gerTotal(dg, 5))
@@ -372,6 +377,7 @@ Partial Public Class tas
             pcash.Text = f_sumery.pcash.Text
             back.Text = f_sumery.back.Text
         End If
+        f_sumery.Dispose()
 
     End Sub
     ''' <summary>
@@ -449,22 +455,26 @@ Partial Public Class tas
 
 
         If dg.SelectedRows.Count > 0 Then
-            ' Returns early when the clicked column index resolves to -1.
-            If dg.Columns(e.ColumnIndex).Index = -1 Then Exit Sub
+            ' Returns early when a row or column header is clicked.
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then Exit Sub
 
             ' Only the "edit" column opens the detail dialog. A click on any other column shows
             ' the prompt instead.
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
 
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
 
 
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "tas"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
 
 
             Else

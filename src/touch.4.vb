@@ -102,8 +102,11 @@ Partial Public Class touch
                                     cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                     Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                     Dim dsv122 As DataSet = New DataSet()
-                                    sqlAdp122.Fill(dsv122, "Tablev")
-                                    Conn.Close()
+                                    Try
+                                        sqlAdp122.Fill(dsv122, "Tablev")
+                                    Finally
+                                        Conn.Close()
+                                    End Try
                                     Dim u As Integer, co, cco As Double
                                     u = 0
                                     co = 0
@@ -133,13 +136,12 @@ Partial Public Class touch
                         .Rows(.Rows.Count - 1).Cells("tot").Value = tot0.Text
                         .Rows(.Rows.Count - 1).Cells("fs_code1").Value = fs_code.Text
                         .Rows(.Rows.Count - 1).Cells("setu").Value = "new"
-                        ' LIKE '%code%' matches any kind whose k_code contains this code, not only
-                        ' an exact match.
-                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
-                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
+                        ' Description and model are looked up by an exact match on the item code.
+                        .Rows(.Rows.Count - 1).Cells("wasf").Value = NZ(DLookup("wasf", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
+                        .Rows(.Rows.Count - 1).Cells("model").Value = NZ(DLookup("model", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
                         ' shamel is compared as the string "True". Anything else, including no
                         ' match, stores "False".
-                        If DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'") = "True" Then
+                        If DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'") = "True" Then
                             .Rows(.Rows.Count - 1).Cells("shamel").Value = "True"
                         Else
                             .Rows(.Rows.Count - 1).Cells("shamel").Value = "False"
@@ -184,8 +186,11 @@ Partial Public Class touch
                                 cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                 Dim dsv122 As DataSet = New DataSet()
-                                sqlAdp122.Fill(dsv122, "Tablev")
-                                Conn.Close()
+                                Try
+                                    sqlAdp122.Fill(dsv122, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim u As Integer, co, cco As Double
                                 u = 0
                                 co = 0
@@ -227,7 +232,7 @@ Partial Public Class touch
                     '***************************************************************************************************
                     myrow.Cells("sf_reph").Value = (CDbl(myrow.Cells("sf_a_total").Value) - CDbl(myrow.Cells("sf_cost").Value)).ToString("#.00")
                     '***************************************************************************************************
-                    If DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'") = "True" Then
+                    If DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'") = "True" Then
                         myrow.Cells("shamel").Value = "True"
                     Else
                         myrow.Cells("shamel").Value = "False"
@@ -308,8 +313,11 @@ Partial Public Class touch
                                 cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                 Dim dsv122 As DataSet = New DataSet()
-                                sqlAdp122.Fill(dsv122, "Tablev")
-                                Conn.Close()
+                                Try
+                                    sqlAdp122.Fill(dsv122, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim u As Integer, co, cco As Double
                                 u = 0
                                 co = 0
@@ -328,16 +336,16 @@ Partial Public Class touch
                             End If
                     End Select
                     '--------------
-                    xrow("sf_reph") = CDbl(xrow("sf_total")) - CDbl(CDbl(xrow("sf_cost") - CDbl(xrow("sf_tax"))).ToString("#.00"))
+                    xrow("sf_reph") = CDbl(xrow("sf_a_total")) - CDbl(CDbl(xrow("sf_cost")).ToString("#.00"))
                     '*********************************************************************************************
                     '********************************************************
                     xrow("serials") = 0
                     xrow("shohna") = 0
                     xrow("tot") = tot0.Text
                     xrow("fs_code") = fs_code.Text
-                    xrow("wasf") = NZ(DLookup("wasf", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
-                    xrow("shamel") = NZ(DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'"))
-                    If DLookup("shamel", "kinds", "k_code like '%" & SqlText(k_n_nom0.Text) & "%'") = "True" Then
+                    xrow("wasf") = NZ(DLookup("wasf", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
+                    xrow("shamel") = NZ(DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'"))
+                    If DLookup("shamel", "kinds", "k_code = '" & SqlText(k_n_nom0.Text) & "'") = "True" Then
                         xrow("shamel") = "True"
                     Else
                         xrow("shamel") = "False"
@@ -364,7 +372,7 @@ Partial Public Class touch
                     ' onto 1.00 to give 2.50.
                     myrow.Cells("sf_khasm_c").Value = ((Val(Val(Val(countt.Text) * Val(sale_p.Text)))) * Val(myrow.Cells("sf_khasm_p").Value)) / 100 + CDbl(Val(myrow.Cells("sf_khasm_c").Value).ToString("#.00"))
                     '--------
-                    myrow.Cells("sf_a_total").Value = (Val(Val(countt.Text) * Val(sale_p.Text)) + Val(myrow.Cells("sf_total").Value) + CDbl(tta) - Val(myrow.Cells("sf_khasm_c").Value)).ToString("#.00")
+                    myrow.Cells("sf_a_total").Value = (Val(Val(countt.Text) * Val(sale_p.Text)) + Val(myrow.Cells("sf_a_total").Value) + CDbl(tta) - Val(myrow.Cells("sf_khasm_c").Value)).ToString("#.00")
                     myrow.Cells("sf_total").Value = myrow.Cells("sf_a_total").Value
                     If tax_ok0 = True Then
                         If ac_tax.Checked = False Then
@@ -411,8 +419,11 @@ Partial Public Class touch
                                 cmad1v2.Parameters.AddWithValue("@sf_k_unit_name", k_unit_name0.Text)
                                 Dim sqlAdp122 As SqlDataAdapter = New SqlDataAdapter(cmad1v2)
                                 Dim dsv122 As DataSet = New DataSet()
-                                sqlAdp122.Fill(dsv122, "Tablev")
-                                Conn.Close()
+                                Try
+                                    sqlAdp122.Fill(dsv122, "Tablev")
+                                Finally
+                                    Conn.Close()
+                                End Try
                                 Dim u As Integer, co, cco As Double
                                 u = 0
                                 co = 0

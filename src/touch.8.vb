@@ -14,7 +14,7 @@ Partial Public Class touch
             ' Image.FromFile throws on a missing file, so a missing logo is skipped rather than
             ' stopping the print.
             If System.IO.File.Exists(logopath) Then
-                f.Pic.Image = Image.FromFile(logopath)
+                f.Pic.Image = LogoImage()
             End If
             f.copmpany_a.Text = copmpany_a_t
             f.copmpany_e.Text = copmpany_e_t
@@ -133,6 +133,8 @@ Partial Public Class touch
 
         Catch ex As Exception
             Conn.Close()
+            fs_code.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
             Exit Sub
 
         End Try
@@ -304,6 +306,8 @@ Partial Public Class touch
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
 
+        Finally
+            Conn.Close()
         End Try
         ' Column 5 is bound to sf_count, so this is the total quantity across all lines.
         unit_count.Text = Val(gerTotal(dg, 5))
@@ -402,6 +406,7 @@ Partial Public Class touch
             pcash.Text = F.pcash.Text
             back.Text = F.back.Text
         End If
+        F.Dispose()
 
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -467,20 +472,24 @@ Partial Public Class touch
         ' A whole row must be selected. A click alone does not select a row unless the grid's
         ' selection mode does so.
         If dg.SelectedRows.Count > 0 Then
-            If dg.Columns(e.ColumnIndex).Index = -1 Then
+            If e.ColumnIndex = -1 Or e.RowIndex = -1 Then
                 Exit Sub
             End If
 
             If dg.Columns(e.ColumnIndex).Name = "edit" Then
                 kind_prop.Lbl1.Text = dg.SelectedRows(0).Cells("sf_k_name").Value
-                kind_prop.serials.Text = dg.SelectedRows(0).Cells("serials").Value
-                kind_prop.shohna.Text = dg.SelectedRows(0).Cells("shohna").Value
-                kind_prop.wasf.Text = dg.SelectedRows(0).Cells("wasf").Value
+                kind_prop.serials.Text = Convert.ToString(dg.SelectedRows(0).Cells("serials").Value)
+                kind_prop.shohna.Text = Convert.ToString(dg.SelectedRows(0).Cells("shohna").Value)
+                kind_prop.wasf.Text = Convert.ToString(dg.SelectedRows(0).Cells("wasf").Value)
                 ' frm "edit" and f "f_sale" tell kind_prop which mode it is in and which form it
                 ' is serving.
                 kind_prop.frm.Text = "edit"
                 kind_prop.f.Text = "f_sale"
-                kind_prop.ShowDialog()
+                If kind_prop.ShowDialog() = DialogResult.OK Then
+                    dg.SelectedRows(0).Cells("serials").Value = kind_prop.serials.Text
+                    dg.SelectedRows(0).Cells("shohna").Value = kind_prop.shohna.Text
+                    dg.SelectedRows(0).Cells("wasf").Value = kind_prop.wasf.Text
+                End If
             End If
         Else
             msgbox_f0("اختر صنف للتعديل عليه")
@@ -604,6 +613,7 @@ Partial Public Class touch
             dg.Rows.Clear()
             unlok_b()
         End If
+        F.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
