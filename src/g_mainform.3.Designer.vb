@@ -1,4 +1,0 @@
-Partial Class g_mainform
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class userscontrol
-    Inherits System.Windows.Forms.Form
-
-End Class
