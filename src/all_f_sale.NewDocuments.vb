@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 Partial Public Class all_f_sale
     Inherits System.Windows.Forms.Form
 
-    Private Sub all_acounts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub all_f_sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only users at the "مستخدم" level are checked here, and they are refused only when all
         ' three of u_s01, u_s05 and u_s17 are off. Any other level always passes.
         If u_level = "مستخدم" And u_s01 = False And u_s05 = False And u_s17 = False Then

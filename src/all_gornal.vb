@@ -7,7 +7,7 @@ Public Class all_gornal
     Dim cmd As SqlCommand
     Dim da As SqlDataAdapter
     Dim ds As DataSet
-    Private Sub all_acounts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub all_gornal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBoxData(user0, "users", "U_username", "U_username like'%%'", "U_username")
         gor_kind0.Text = ""
         user0.Text = ""

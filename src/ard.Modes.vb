@@ -131,7 +131,7 @@ Partial Public Class ard
 
     End Sub
 
-    Private Sub f_sale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' The second panel starts hidden.

@@ -238,7 +238,7 @@ Partial Public Class ard
         unlok_b()
     End Sub
 
-    Private Sub f_sale_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub ard_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
 
         ' F5, F3, F8, F7, F12, F9, F11 and F10 press the matching buttons; Esc closes the search

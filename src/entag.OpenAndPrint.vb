@@ -365,7 +365,7 @@ Partial Public Class entag
         dg_ent.Rows.Clear()
         unlok_b()
     End Sub
-    Private Sub f_sale_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub entag_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F12 Then Button3.PerformClick()
         If e.KeyCode = Keys.F9 Then Button4.PerformClick()
         If e.KeyCode = Keys.F11 Then Button5.PerformClick()

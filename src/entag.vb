@@ -96,7 +96,7 @@ Partial Class entag
 
     End Sub
 
-    Private Sub f_sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub entag_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Split1.Panel2Collapsed = True
         ComboBoxData(stor_name, "stors", "stor_name", "stor_name like'%%'", "stor_name")
         ComboBoxData(stor_name_ent, "stors", "stor_name", "stor_name like'%%'", "stor_name")

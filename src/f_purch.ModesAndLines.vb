@@ -136,7 +136,7 @@ Partial Public Class f_purch
     End Sub
 
 
-    Private Sub f_sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub f_purch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Split1.Panel2Collapsed = True
 

@@ -244,7 +244,7 @@ Partial Public Class f_purch
     ''' <summary>
     ''' The form receives keys typed in child controls only when KeyPreview is on.
     ''' </summary>
-    Private Sub f_sale_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub f_purch_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
         If e.KeyCode = Keys.F5 Then
             Button12.PerformClick()

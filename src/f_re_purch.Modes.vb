@@ -134,7 +134,7 @@ Partial Public Class f_re_purch
         kind_in.Close()
     End Sub
 
-    Private Sub f_sale_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub f_re_purch_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Split1.Panel2Collapsed = True
 
         ' LIKE '%%' matches every non-null store name, so all stores are listed.

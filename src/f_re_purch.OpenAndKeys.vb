@@ -248,7 +248,7 @@ Partial Public Class f_re_purch
     ''' A form-level KeyDown receives keys typed in child controls only when the form's KeyPreview
     ''' is True.
     ''' </summary>
-    Private Sub f_sale_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub f_re_purch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F5 Then
             Button12.PerformClick()
         End If

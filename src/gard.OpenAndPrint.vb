@@ -405,7 +405,7 @@ Partial Public Class gard
         unlok_b()
     End Sub
 
-    Private Sub f_sale_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub gard_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         If e.KeyCode = Keys.F5 Then Button12.PerformClick()
         If e.KeyCode = Keys.F8 Then Button14.PerformClick()

@@ -11,7 +11,7 @@ Public Class kind_in
     ''' Headers 5 to 7 take their captions from the price-tier labels lbl_sale1 to lbl_sale3 in
     ''' prop.
     ''' </summary>
-    Private Sub all_acounts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub kind_in_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ListView1.Columns(5).Text = DLookup2("lbl_sale1", "prop")
         ListView1.Columns(6).Text = DLookup2("lbl_sale2", "prop")
         ListView1.Columns(7).Text = DLookup2("lbl_sale3", "prop")

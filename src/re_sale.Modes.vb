@@ -116,7 +116,7 @@ Partial Public Class re_sale
         kind_in.Close()
     End Sub
 
-    Private Sub f_sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub re_sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The second panel starts collapsed.
         Me.Split1.Panel2Collapsed = True
         ' The LIKE '%%' filter matches every store whose name is not null.

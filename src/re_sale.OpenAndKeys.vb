@@ -273,7 +273,7 @@ Partial Public Class re_sale
     ''' Function-key shortcuts. F10 saves and starts a new invoice, and Escape closes kind_in. While
     ''' a child control has focus, the form sees these keys only if KeyPreview is on.
     ''' </summary>
-    Private Sub f_sale_KeyDown(ByVal sender As [Object], ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub re_sale_KeyDown(ByVal sender As [Object], ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F5 Then
             Button12.PerformClick()
         End If

@@ -13,7 +13,7 @@ Public Class re_sl
     Dim CON As New ClassConvertNO
 #End Region
 
-    Private Sub all_acounts_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub re_sl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Only a plain user with all three flags off is stopped here. Other levels skip the check.
         If u_level = "مستخدم" And u_s01 = False And u_s05 = False And u_s17 = False Then

@@ -75,7 +75,7 @@ Public Class res
     Dim da1 As New SqlDataAdapter(SQLstr_f_sale, Conn)
     Dim CON As New ClassConvertNO
     Dim safi_am_0 As Double = 0
-    Private Sub f_sale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub res_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Split1.Panel2Collapsed = True
 

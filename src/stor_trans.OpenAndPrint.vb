@@ -463,7 +463,7 @@ Partial Public Class stor_trans
     ''' The form receives keys pressed inside child controls only when KeyPreview is set. Each
     ''' function key triggers its button through PerformClick.
     ''' </summary>
-    Private Sub f_sale_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub stor_trans_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
 
         If e.KeyCode = Keys.F5 Then
             Button12.PerformClick()

@@ -108,7 +108,7 @@ Partial Public Class tas
         kind_in.Close()
     End Sub
 
-    Private Sub f_sale_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub tas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Split1.Panel2Collapsed = True
         ComboBoxData(stor_name, "stors", "stor_name", "stor_name like'%%'", "stor_name")
         stor_name.Text = My.Settings.default_stor

@@ -397,7 +397,7 @@ Partial Public Class tas
         dg.Rows.Clear()
         unlok_b()
     End Sub
-    Private Sub f_sale_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub tas_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Function-key map: F5 edits the count, F7 edits the item details, F12 and F10 save and
         ' start a new voucher, and F2 runs the item lookup.
         If e.KeyCode = Keys.F5 Then

@@ -106,7 +106,7 @@ Partial Public Class touch
         On Error Resume Next
         kind_in.Close()
     End Sub
-    Private Sub f_sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub touch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Split1.Panel2Collapsed = True
         ' The log-in opens this screen without a date; a sale takes its year from it.
         If s_date.EditValue Is Nothing Then s_date.EditValue = Date.Today : s_time.EditValue = Date.Now

@@ -437,7 +437,7 @@ Partial Public Class touch
     ''' The form sees these keys only when KeyPreview is on. F8 to F12 fire the same handlers as
     ''' clicking the buttons.
     ''' </summary>
-    Private Sub f_sale_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub touch_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         If e.KeyCode = Keys.F8 Then
             Button14.PerformClick()
