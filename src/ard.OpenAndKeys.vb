@@ -98,9 +98,7 @@ Partial Public Class ard
         Catch ex2 As Exception
             MsgBox(ex2.Message, MsgBoxStyle.Critical, "General Error")
         Finally
-            If Conn.State = ConnectionState.Open Then
-                Conn.Close()
-            End If
+            Conn.Close()
         End Try
 
         ' Val turns a non-numeric result into 0 instead of throwing.
