@@ -65,11 +65,7 @@ Public Class PriceOfferTests
         Printed(Sub() Answer(Sub() Key(a, Keys.F12)))
         Assert.Equal({"new", "2", "0"}, {a.hala.Text, a.fs_code.Text, a.dg.RowCount.ToString})
         a.Close()
-        Fm.g_mainform.تقريرتحليلالمبيعاتToolStripMenuItem.PerformClick()
-        Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_sale)
-        l.g_kind0.EditValue = "عروض أسعار"
-        l.Button9.PerformClick()
-        l.ListView1.Items(0).Selected = True
+        Dim l = FirstListed("عروض أسعار")
         Assert.Empty(Answer(Sub() l.Button2.PerformClick()))
         a = Fm.ard
         Assert.Equal({"edit", "1", "2"}, {a.hala.Text, a.fs_code.Text, a.dg.RowCount.ToString})

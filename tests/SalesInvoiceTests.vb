@@ -39,6 +39,16 @@ Friend Module Selling
         Answer(Sub() Key(f, Keys.F8))
     End Sub
 
+    ''' <summary>The sales list (all_f_sale) of one kind of document searched, its first document selected.</summary>
+    Function FirstListed(ByVal kind As String) As all_f_sale
+        Fm.g_mainform.تقريرتحليلالمبيعاتToolStripMenuItem.PerformClick()
+        Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_sale)
+        l.g_kind0.EditValue = kind
+        l.Button9.PerformClick()
+        l.ListView1.Items(0).Selected = True
+        Return l
+    End Function
+
     ''' <summary>Stock of دفتر (10) and قلم (1) in the main store, as the stock view f_in shows it.</summary>
     Function MainStock() As String
         Return Vals("SELECT (SELECT raseed FROM f_in WHERE k_code='10' AND stor_name=N'المخزن الرئيسي'), (SELECT raseed FROM f_in WHERE k_code='1' AND stor_name=N'المخزن الرئيسي')")

@@ -106,11 +106,7 @@ Public Class SalesReturnTests
         Assert.Equal({"3", nakd}, {r.fs_code.Text, r.ac_code0.Text})
         r.Close()
         Assert.Equal("2 40001 الصندوق الرئيسي 23", Vals("SELECT COUNT(*), MIN(ac_code), MIN(ac_name), MIN(fs_safi_a) FROM re_sale WHERE ac_code = '40001'"))
-        Fm.g_mainform.تقريرتحليلالمبيعاتToolStripMenuItem.PerformClick()
-        Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_sale)
-        l.g_kind0.EditValue = "مرتجع البيع"
-        l.Button9.PerformClick()
-        l.ListView1.Items(0).Selected = True
+        Dim l = FirstListed("مرتجع البيع")
         Assert.Empty(Answer(Sub() Raise(l.ListView1, "OnDoubleClick", EventArgs.Empty)))
         Assert.Equal({"1", "23"}, {Fm.re_sale.dg.RowCount.ToString, Fm.re_sale.fs_safi_a.Text})
     End Sub
@@ -148,11 +144,7 @@ Public Class SalesReturnTests
         Assert.Equal("قلم", r.dg.Rows(0).Cells("wasf").Value)
         Answer(Sub() Key(r, Keys.F9))
         r.Close()
-        Fm.g_mainform.تقريرتحليلالمبيعاتToolStripMenuItem.PerformClick()
-        Dim l = CType(Fm.g_mainform.ActiveMdiChild, all_f_sale)
-        l.g_kind0.EditValue = "مرتجع البيع"
-        l.Button9.PerformClick()
-        l.ListView1.Items(0).Selected = True
+        Dim l = FirstListed("مرتجع البيع")
         Answer(Sub() l.Button2.PerformClick())
         r = Fm.re_sale
         Assert.Equal("edit", r.hala.Text)
