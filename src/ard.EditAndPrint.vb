@@ -147,9 +147,8 @@ Partial Public Class ard
     End Sub
     Sub print_invoice()
         Dim invoiceReport As New ard_rol
-        ' The logo is loaded only when a path is set and the file exists. Image.FromFile throws if
-        ' the file cannot be opened.
-        If Not String.IsNullOrEmpty(GlobalVariables.logopath) AndAlso System.IO.File.Exists(GlobalVariables.logopath) Then
+        ' The logo is loaded only when the file exists.
+        If System.IO.File.Exists(GlobalVariables.logopath) Then
             invoiceReport.Pic.Image = LogoImage()
         End If
         invoiceReport.Lbl1.Text = GlobalVariables.copmpany_a_t
