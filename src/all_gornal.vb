@@ -72,70 +72,70 @@ Public Class all_gornal
         End If
         ListView1.Items.Clear()
         Try
-        Conn.Open()
-        Dim SQL = String.Empty
-        ' The text is converted with the current culture. A text that is not a date was refused
-        ' above, since the Leave handlers only warn. The bounds go to the server as date values.
-        Dim fromDate As Date = date_from.Text
+            Conn.Open()
+            Dim SQL = String.Empty
+            ' The text is converted with the current culture. A text that is not a date was refused
+            ' above, since the Leave handlers only warn. The bounds go to the server as date values.
+            Dim fromDate As Date = date_from.Text
 
-        Dim toDate As Date = date_to.Text
-        SQL = "SELECT * from gornal "
-        SQL = SQL & "where gor_date >=@date_from and  gor_date <=@date_to"
-        ' LIKE '%' + value + '%' matches substrings. An empty filter matches every non-null value,
-        ' and a filter of 12 also matches entries 112 and 120. Rows with NULL in a filtered column
-        ' never match.
-        SQL = SQL & " and gor_id like '%' + @gor_id + '%'"
-        SQL = SQL & " and gor_kind like '%' + @gor_kind + '%'"
-        SQL = SQL & " and aprove like '%' + @aprove + '%'"
-        SQL = SQL & " and user_add like '%' + @user_add + '%'"
-        SQL = SQL & " and yr = @yr"
-        SQL = SQL & " and gor_memo like '%' + @gor_memo + '%' ORDER BY gor_id DESC "
-        cmd = New SqlCommand(SQL, Conn)
-        cmd.Parameters.AddWithValue("@date_from", fromDate)
-        cmd.Parameters.AddWithValue("@date_to", toDate)
-        cmd.Parameters.AddWithValue("@gor_id", gor_id00.Text)
-        cmd.Parameters.AddWithValue("@gor_kind", gor_kind0.Text)
-        cmd.Parameters.AddWithValue("@aprove", aprove0.Text)
-        cmd.Parameters.AddWithValue("@user_add", user0.Text)
-        cmd.Parameters.AddWithValue("@yr", CStr(curnt_year))
-        cmd.Parameters.AddWithValue("@gor_memo", gor_memo0.Text)
-        da = New SqlDataAdapter(cmd)
-        ds = New DataSet()
-        da.Fill(ds, "Table")
+            Dim toDate As Date = date_to.Text
+            SQL = "SELECT * from gornal "
+            SQL = SQL & "where gor_date >=@date_from and  gor_date <=@date_to"
+            ' LIKE '%' + value + '%' matches substrings. An empty filter matches every non-null value,
+            ' and a filter of 12 also matches entries 112 and 120. Rows with NULL in a filtered column
+            ' never match.
+            SQL = SQL & " and gor_id like '%' + @gor_id + '%'"
+            SQL = SQL & " and gor_kind like '%' + @gor_kind + '%'"
+            SQL = SQL & " and aprove like '%' + @aprove + '%'"
+            SQL = SQL & " and user_add like '%' + @user_add + '%'"
+            SQL = SQL & " and yr = @yr"
+            SQL = SQL & " and gor_memo like '%' + @gor_memo + '%' ORDER BY gor_id DESC "
+            cmd = New SqlCommand(SQL, Conn)
+            cmd.Parameters.AddWithValue("@date_from", fromDate)
+            cmd.Parameters.AddWithValue("@date_to", toDate)
+            cmd.Parameters.AddWithValue("@gor_id", gor_id00.Text)
+            cmd.Parameters.AddWithValue("@gor_kind", gor_kind0.Text)
+            cmd.Parameters.AddWithValue("@aprove", aprove0.Text)
+            cmd.Parameters.AddWithValue("@user_add", user0.Text)
+            cmd.Parameters.AddWithValue("@yr", CStr(curnt_year))
+            cmd.Parameters.AddWithValue("@gor_memo", gor_memo0.Text)
+            da = New SqlDataAdapter(cmd)
+            ds = New DataSet()
+            da.Fill(ds, "Table")
 
-        Dim Counter As Integer = 0
-        g1.Text = 0
-        g2.Text = 0
-        For Counter = 0 To ds.Tables(0).Rows.Count - 1
+            Dim Counter As Integer = 0
+            g1.Text = 0
+            g2.Text = 0
+            For Counter = 0 To ds.Tables(0).Rows.Count - 1
 
-            Dim allAc(12) As String
-            allAc(0) = ds.Tables(0).Rows(Counter)("oto").ToString
-            allAc(1) = Counter + 1
-            allAc(2) = CDate(ds.Tables(0).Rows(Counter)("gor_date").ToString)
-            allAc(3) = ds.Tables(0).Rows(Counter)("gor_time").ToString
-            allAc(4) = ds.Tables(0).Rows(Counter)("gor_id").ToString
-            allAc(5) = ds.Tables(0).Rows(Counter)("gor_kind").ToString
-            allAc(6) = ds.Tables(0).Rows(Counter)("aprove").ToString
-            allAc(7) = ds.Tables(0).Rows(Counter)("total_ac_maden").ToString
-            allAc(8) = ds.Tables(0).Rows(Counter)("total_ac_dayen").ToString
-            allAc(9) = ds.Tables(0).Rows(Counter)("gor_memo").ToString
-            allAc(10) = ds.Tables(0).Rows(Counter)("user_add").ToString
-            allAc(11) = ds.Tables(0).Rows(Counter)("id_ky").ToString
-            allAc(12) = ds.Tables(0).Rows(Counter)("s_kind").ToString
+                Dim allAc(12) As String
+                allAc(0) = ds.Tables(0).Rows(Counter)("oto").ToString
+                allAc(1) = Counter + 1
+                allAc(2) = CDate(ds.Tables(0).Rows(Counter)("gor_date").ToString)
+                allAc(3) = ds.Tables(0).Rows(Counter)("gor_time").ToString
+                allAc(4) = ds.Tables(0).Rows(Counter)("gor_id").ToString
+                allAc(5) = ds.Tables(0).Rows(Counter)("gor_kind").ToString
+                allAc(6) = ds.Tables(0).Rows(Counter)("aprove").ToString
+                allAc(7) = ds.Tables(0).Rows(Counter)("total_ac_maden").ToString
+                allAc(8) = ds.Tables(0).Rows(Counter)("total_ac_dayen").ToString
+                allAc(9) = ds.Tables(0).Rows(Counter)("gor_memo").ToString
+                allAc(10) = ds.Tables(0).Rows(Counter)("user_add").ToString
+                allAc(11) = ds.Tables(0).Rows(Counter)("id_ky").ToString
+                allAc(12) = ds.Tables(0).Rows(Counter)("s_kind").ToString
 
-            ' Val reads the leading number of each text and gives 0 for an empty one. Totals of
-            ' 150.5 and 49.5 give 200.
-            g1.Text = Val(g1.Text) + Val(allAc(7))
-            g2.Text = Val(g2.Text) + Val(allAc(8))
+                ' Val reads the leading number of each text and gives 0 for an empty one. Totals of
+                ' 150.5 and 49.5 give 200.
+                g1.Text = Val(g1.Text) + Val(allAc(7))
+                g2.Text = Val(g2.Text) + Val(allAc(8))
 
-            ' Subitem order must match ListView1's column order: index 4 is gor_id, 5 gor_kind, 11
-            ' id_ky and 12 s_kind. The selection handler reads these same indexes, so changing one
-            ' side without the other loads the wrong entry.
-            Dim LvItem As New ListViewItem(allAc)
-            ListView1.Items.Add(LvItem)
-        Next
+                ' Subitem order must match ListView1's column order: index 4 is gor_id, 5 gor_kind, 11
+                ' id_ky and 12 s_kind. The selection handler reads these same indexes, so changing one
+                ' side without the other loads the wrong entry.
+                Dim LvItem As New ListViewItem(allAc)
+                ListView1.Items.Add(LvItem)
+            Next
         Finally
-        Conn.Close()
+            Conn.Close()
         End Try
     End Sub
 

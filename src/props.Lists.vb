@@ -9,24 +9,24 @@ Partial Public Class props
         ' Conn must be closed on entry, because Open on an already open connection throws.
         Conn.Open()
         Try
-        Dim SQLstr As String = String.Empty
-        SQLstr = "SELECT * from units"
-        Dim cmd2 = New SqlClient.SqlCommand(SQLstr, Conn)
-        Dim da2 As New SqlClient.SqlDataAdapter(cmd2)
-        Dim ds As New DataSet
-        da2.Fill(ds, "Table")
-        Dim i As Integer = 0
-        Dim n As Integer = 0
-        For i = 0 To ds.Tables(0).Rows.Count - 1
-            Dim rowArray(1) As String
-            ' Column 0 becomes the item text. units_list_SelectedIndexChanged copies it into a4,
-            ' and Button5 looks it up as oto, so the first column of units must hold that key.
-            rowArray(0) = CStr(ds.Tables(0).Rows(i)(0).ToString)
-            rowArray(1) = CStr(ds.Tables(0).Rows(i)(1).ToString)
-            Dim x As New ListViewItem(rowArray)
-            Me.units_list.Items.Add(x)
+            Dim SQLstr As String = String.Empty
+            SQLstr = "SELECT * from units"
+            Dim cmd2 = New SqlClient.SqlCommand(SQLstr, Conn)
+            Dim da2 As New SqlClient.SqlDataAdapter(cmd2)
+            Dim ds As New DataSet
+            da2.Fill(ds, "Table")
+            Dim i As Integer = 0
+            Dim n As Integer = 0
+            For i = 0 To ds.Tables(0).Rows.Count - 1
+                Dim rowArray(1) As String
+                ' Column 0 becomes the item text. units_list_SelectedIndexChanged copies it into a4,
+                ' and Button5 looks it up as oto, so the first column of units must hold that key.
+                rowArray(0) = CStr(ds.Tables(0).Rows(i)(0).ToString)
+                rowArray(1) = CStr(ds.Tables(0).Rows(i)(1).ToString)
+                Dim x As New ListViewItem(rowArray)
+                Me.units_list.Items.Add(x)
 
-        Next i
+            Next i
         Finally
             Conn.Close()
         End Try

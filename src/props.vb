@@ -90,34 +90,34 @@ Partial Public Class props
         ' already open. It is closed again when the fill ends, even if it fails.
         Conn.Open()
         Try
-        Dim ds As DataSet
-        Dim d_cmd As SqlCommand
-        Dim DA As SqlDataAdapter
-        Dim Qry As String = String.Empty
-        Qry = "SELECT * from stors"
-        d_cmd = New SqlCommand(Qry, Conn)
-        DA = New SqlDataAdapter(d_cmd)
-        ds = New DataSet
-        DA.Fill(ds, "Table")
-        Dim counter As Integer = 0
-        Dim rowcount As Integer = 0
-        Dim row As Integer
+            Dim ds As DataSet
+            Dim d_cmd As SqlCommand
+            Dim DA As SqlDataAdapter
+            Dim Qry As String = String.Empty
+            Qry = "SELECT * from stors"
+            d_cmd = New SqlCommand(Qry, Conn)
+            DA = New SqlDataAdapter(d_cmd)
+            ds = New DataSet
+            DA.Fill(ds, "Table")
+            Dim counter As Integer = 0
+            Dim rowcount As Integer = 0
+            Dim row As Integer
 
-        ' With no rows this is -1, so the loop does not run and the list stays empty.
-        rowcount = ds.Tables(0).Rows.Count - 1
-        For row = 0 To rowcount
+            ' With no rows this is -1, so the loop does not run and the list stays empty.
+            rowcount = ds.Tables(0).Rows.Count - 1
+            For row = 0 To rowcount
 
-            Dim lst(2) As String
-            ' A database null converts to an empty string here. The first value becomes the item
-            ' text and the rest become subitems.
-            lst(0) = ds.Tables(0).Rows(row).Item(0).ToString
-            lst(1) = ds.Tables(0).Rows(row).Item(1).ToString
-            lst(2) = ds.Tables(0).Rows(row).Item(2).ToString
-            Dim itm As New ListViewItem(lst)
-            stors_list.Items.Add(itm)
-        Next
+                Dim lst(2) As String
+                ' A database null converts to an empty string here. The first value becomes the item
+                ' text and the rest become subitems.
+                lst(0) = ds.Tables(0).Rows(row).Item(0).ToString
+                lst(1) = ds.Tables(0).Rows(row).Item(1).ToString
+                lst(2) = ds.Tables(0).Rows(row).Item(2).ToString
+                Dim itm As New ListViewItem(lst)
+                stors_list.Items.Add(itm)
+            Next
         Finally
-        Conn.Close()
+            Conn.Close()
         End Try
 
     End Sub
@@ -129,32 +129,32 @@ Partial Public Class props
         ' Same precondition as in stors_list_fill: Conn must be closed before this call.
         Conn.Open()
         Try
-        Dim ds As DataSet
-        Dim d_cmd As SqlCommand
-        Dim DA As SqlDataAdapter
-        Dim Qry As String = String.Empty
-        ' The aliases do not affect the display. Columns are read by position, so id_nom goes to
-        ' the first column and ac_name to the second.
-        Qry = "SELECT id_nom as oto, ac_name as id FROM acounts  where ac_kind='صندوق'"
-        d_cmd = New SqlCommand(Qry, Conn)
-        DA = New SqlDataAdapter(d_cmd)
-        ds = New DataSet
-        DA.Fill(ds, "Table")
-        Dim counter As Integer = 0
-        Dim rowcount As Integer = 0
-        Dim row As Integer
+            Dim ds As DataSet
+            Dim d_cmd As SqlCommand
+            Dim DA As SqlDataAdapter
+            Dim Qry As String = String.Empty
+            ' The aliases do not affect the display. Columns are read by position, so id_nom goes to
+            ' the first column and ac_name to the second.
+            Qry = "SELECT id_nom as oto, ac_name as id FROM acounts  where ac_kind='صندوق'"
+            d_cmd = New SqlCommand(Qry, Conn)
+            DA = New SqlDataAdapter(d_cmd)
+            ds = New DataSet
+            DA.Fill(ds, "Table")
+            Dim counter As Integer = 0
+            Dim rowcount As Integer = 0
+            Dim row As Integer
 
-        rowcount = ds.Tables(0).Rows.Count - 1
-        For row = 0 To rowcount
+            rowcount = ds.Tables(0).Rows.Count - 1
+            For row = 0 To rowcount
 
-            Dim lst(1) As String
-            lst(0) = ds.Tables(0).Rows(row).Item(0).ToString
-            lst(1) = ds.Tables(0).Rows(row).Item(1).ToString
-            Dim itm As New ListViewItem(lst)
-            box_list.Items.Add(itm)
-        Next
+                Dim lst(1) As String
+                lst(0) = ds.Tables(0).Rows(row).Item(0).ToString
+                lst(1) = ds.Tables(0).Rows(row).Item(1).ToString
+                Dim itm As New ListViewItem(lst)
+                box_list.Items.Add(itm)
+            Next
         Finally
-        Conn.Close()
+            Conn.Close()
         End Try
 
     End Sub
@@ -167,30 +167,30 @@ Partial Public Class props
         ' Conn must be closed before this call, because Open throws on an open connection.
         Conn.Open()
         Try
-        Dim ds As DataSet
-        Dim d_cmd As SqlCommand
-        Dim DA As SqlDataAdapter
-        Dim Qry As String = String.Empty
-        Qry = "SELECT * from users"
-        d_cmd = New SqlCommand(Qry, Conn)
-        DA = New SqlDataAdapter(d_cmd)
-        ds = New DataSet
-        DA.Fill(ds, "Table")
-        Dim counter As Integer = 0
-        Dim rowcount As Integer = 0
-        Dim row As Integer
+            Dim ds As DataSet
+            Dim d_cmd As SqlCommand
+            Dim DA As SqlDataAdapter
+            Dim Qry As String = String.Empty
+            Qry = "SELECT * from users"
+            d_cmd = New SqlCommand(Qry, Conn)
+            DA = New SqlDataAdapter(d_cmd)
+            ds = New DataSet
+            DA.Fill(ds, "Table")
+            Dim counter As Integer = 0
+            Dim rowcount As Integer = 0
+            Dim row As Integer
 
-        rowcount = ds.Tables(0).Rows.Count - 1
-        For row = 0 To rowcount
+            rowcount = ds.Tables(0).Rows.Count - 1
+            For row = 0 To rowcount
 
-            Dim lst(1) As String
-            lst(0) = ds.Tables(0).Rows(row).Item(0).ToString
-            lst(1) = ds.Tables(0).Rows(row).Item(1).ToString
-            Dim itm As New ListViewItem(lst)
-            users_list.Items.Add(itm)
-        Next
+                Dim lst(1) As String
+                lst(0) = ds.Tables(0).Rows(row).Item(0).ToString
+                lst(1) = ds.Tables(0).Rows(row).Item(1).ToString
+                Dim itm As New ListViewItem(lst)
+                users_list.Items.Add(itm)
+            Next
         Finally
-        Conn.Close()
+            Conn.Close()
         End Try
 
     End Sub

@@ -8,17 +8,17 @@ Partial Public Class userscontrol
         yr_List.Items.Clear()
         Conn.Open()
         Try
-        Dim SQL As String = String.Empty
+            Dim SQL As String = String.Empty
 
-        SQL = "SELECT * from user_year WHERE U_username=@U_username"
-        Dim cmd As New SqlClient.SqlCommand(SQL, Conn)
-        cmd.Parameters.Add("@U_username", SqlDbType.NVarChar).Value = U_username.Text
-        Dim da As New SqlClient.SqlDataAdapter(cmd)
-        Dim ds As New DataSet
-        da.Fill(ds, "Table")
-        For i = 0 To ds.Tables(0).Rows.Count - 1
-            yr_List.Items.Add(ds.Tables(0).Rows(i).Item("yr").ToString)
-        Next
+            SQL = "SELECT * from user_year WHERE U_username=@U_username"
+            Dim cmd As New SqlClient.SqlCommand(SQL, Conn)
+            cmd.Parameters.Add("@U_username", SqlDbType.NVarChar).Value = U_username.Text
+            Dim da As New SqlClient.SqlDataAdapter(cmd)
+            Dim ds As New DataSet
+            da.Fill(ds, "Table")
+            For i = 0 To ds.Tables(0).Rows.Count - 1
+                yr_List.Items.Add(ds.Tables(0).Rows(i).Item("yr").ToString)
+            Next
         Finally
             Conn.Close()
         End Try
