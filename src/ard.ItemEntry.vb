@@ -67,7 +67,7 @@ Partial Public Class ard
             Dim bc As String = k_n_nom.Text.Replace("'", "''")
             ' LIKE with % on both sides accepts any stored barcode that contains the typed digits,
             ' not only an exact match.
-            If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & bc & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & bc & "%'"))) <> "0" Then
                 k_n_nom0.Text = DLookup("k_code", "f_in", "k_unit_barcode like '%" & bc & "%'")
                 k_name0.Text = DLookup("k_name", "f_in", "k_unit_barcode like '%" & bc & "%'")
                 k_unit_name0.Text = DLookup("k_unit_name", "f_in", "k_unit_barcode like '%" & bc & "%'")

@@ -34,7 +34,7 @@ Partial Public Class entag
             ' The barcode is matched anywhere inside k_unit_barcode, so typed digits can match a
             ' longer stored barcode. Code, name, unit and stock are each looked up separately with
             ' the same pattern.
-            If NZ(DLookup("k_code", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom.Text) & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom.Text) & "%'"))) <> "0" Then
                 ' Stock is filled only when the store has a non-null balance for the item. An item
                 ' flagged k_nosale shows 0 whatever the balance.
                 If Not IsDBNull(DLookup("raseed", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom.Text) & "%' and stor_name='" & SqlLiteral(stor_name_ent.Text) & "'")) = True Then
@@ -157,7 +157,7 @@ Partial Public Class entag
         ElseIf IsNumeric(k_n_nom_ent.Text) = True And k_n_nom0_ent.Text.Length = 0 And k_n_nom_ent.Text.Length < 8 Then
             k_n_nom_ent.Focus()
         ElseIf IsNumeric(k_n_nom_ent.Text) = True And k_n_nom_ent.Text.Length > 8 Then ' اعتماد البحث بالباركود
-            If NZ(DLookup("k_code", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%'"))) <> "0" Then
                 If Not IsDBNull(DLookup("raseed", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%' and stor_name='" & SqlLiteral(stor_name_ent.Text) & "'")) = True Then
                     If DLookup("k_nosale", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%' ") = True Then
                         s_raseed_ent.Text = 0

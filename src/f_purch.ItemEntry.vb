@@ -64,7 +64,7 @@ Partial Public Class f_purch
             k_n_nom.Focus()
 
         ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
-            If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'"))) <> "0" Then
                 k_n_nom0.Text = DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")
                 k_name0.Text = DLookup("k_name", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")
                 k_unit_name0.Text = DLookup("k_unit_name", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")

@@ -137,7 +137,7 @@ Partial Public Class f_re_purch
             k_n_nom.Focus()
         ElseIf IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
             Dim crit As String = "k_unit_barcode like '%' + @p0 + '%'", b As String = k_n_nom.Text
-            If NZ(DLookup("k_code", "f_in", crit, b)) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in", crit, b))) <> "0" Then
                 k_n_nom0.Text = DLookup("k_code", "f_in", crit, b)
                 k_name0.Text = DLookup("k_name", "f_in", crit, b)
                 k_unit_name0.Text = DLookup("k_unit_name", "f_in", crit, b)

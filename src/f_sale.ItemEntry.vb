@@ -135,7 +135,7 @@ Partial Public Class f_sale
 
             ' LIKE with % on both sides matches the typed text anywhere in k_unit_barcode. Quotes
             ' are doubled to keep the SQL literal intact. No match gives 0.
-            If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & Replace(k_n_nom.Text, "'", "''") & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & Replace(k_n_nom.Text, "'", "''") & "%'"))) <> "0" Then
 
                 k_nosale.Checked = CBool(DLookup("k_nosale", "f_in", "k_unit_barcode like '%" & Replace(k_n_nom.Text, "'", "''") & "%'"))
                 'sale availablity

@@ -21,7 +21,7 @@ Partial Public Class gard
 
             ' The barcode is matched anywhere inside k_unit_barcode, not as an exact value.
             ' sql_str doubles quotes so the text can sit inside the literal.
-            If NZ(DLookup("k_code", "f_in_2", "k_unit_barcode like '%" & sql_str(k_n_nom.Text) & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in_2", "k_unit_barcode like '%" & sql_str(k_n_nom.Text) & "%'"))) <> "0" Then
                 ' The balance is filled in only when this store has a balance row. Otherwise
                 ' s_raseed keeps its previous value.
                 If Not IsDBNull(DLookup("raseed", "f_in_2", "k_unit_barcode like '%" & sql_str(k_n_nom.Text) & "%' and stor_name='" & sql_str(stor_name.Text) & "'")) Then

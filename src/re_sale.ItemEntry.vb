@@ -67,7 +67,7 @@ Partial Public Class re_sale
             ' below.
             Dim barcode As String = k_n_nom.Text.Replace("'", "''")
             ' The LIKE pattern matches the scanned code anywhere inside k_unit_barcode.
-            If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & barcode & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & barcode & "%'"))) <> "0" Then
                 k_n_nom0.Text = DLookup("k_code", "f_in", "k_unit_barcode like '%" & barcode & "%'")
                 k_name0.Text = DLookup("k_name", "f_in", "k_unit_barcode like '%" & barcode & "%'")
                 k_unit_name0.Text = DLookup("k_unit_name", "f_in", "k_unit_barcode like '%" & barcode & "%'")

@@ -228,7 +228,7 @@ Partial Public Class stor_trans
         If IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length > 8 Then
             ' The barcode is matched with LIKE '%text%', so a partial barcode can match a longer
             ' one.
-            If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'"))) <> "0" Then
 
                 ' When there is no balance row for this store, s_raseed keeps its previous text.
                 If IsDBNull(DLookup("raseed", "f_in_2", "k_unit_barcode like '%" & k_n_nom.Text & "%' and stor_name='" & stor_name.Text.Replace("'", "''") & "'")) = False Then

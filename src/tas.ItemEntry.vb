@@ -188,7 +188,7 @@ Partial Public Class tas
 
             ' The barcode is matched with LIKE and wildcards on both sides, so any stored barcode
             ' containing the typed digits matches.
-            If NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & SqlText(k_n_nom.Text) & "%'")) <> 0 Then
+            If CStr(NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & SqlText(k_n_nom.Text) & "%'"))) <> "0" Then
                 ' The balance is set only when the store has a row for this barcode; otherwise
                 ' s_raseed keeps its previous value.
                 If Not IsDBNull(DLookup("raseed", "f_in_2", "k_unit_barcode like '%" & SqlText(k_n_nom.Text) & "%' and stor_name='" & SqlText(stor_name.Text) & "'")) Then
