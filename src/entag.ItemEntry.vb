@@ -23,14 +23,13 @@ Partial Public Class entag
         ' previous text.
         kind_in.Close()
         ' Non-numeric text with no resolved code keeps focus here. Numeric text shorter than 8
-        ' characters does the same. Only more than 8 digits is treated as a barcode, so exactly 8
-        ' digits takes none of these branches.
+        ' characters does the same. 8 digits or more are treated as a barcode.
         If IsNumeric(k_n_nom.Text) = False And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length <> 0 Then
             k_n_nom.Focus()
 
         ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
-        ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom.Text.Length > 8 Then ' اعتماد البحث بالباركود
+        ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom.Text.Length >= 8 Then ' اعتماد البحث بالباركود
             ' The barcode is matched anywhere inside k_unit_barcode, so typed digits can match a
             ' longer stored barcode. Code, name, unit and stock are each looked up separately with
             ' the same pattern.
@@ -156,7 +155,7 @@ Partial Public Class entag
 
         ElseIf IsNumeric(k_n_nom_ent.Text) = True And k_n_nom0_ent.Text.Length = 0 And k_n_nom_ent.Text.Length < 8 Then
             k_n_nom_ent.Focus()
-        ElseIf IsNumeric(k_n_nom_ent.Text) = True And k_n_nom_ent.Text.Length > 8 Then ' اعتماد البحث بالباركود
+        ElseIf IsNumeric(k_n_nom_ent.Text) = True And k_n_nom_ent.Text.Length >= 8 Then ' اعتماد البحث بالباركود
             If CStr(NZ(DLookup("k_code", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%'"))) <> "0" Then
                 If Not IsDBNull(DLookup("raseed", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%' and stor_name='" & SqlLiteral(stor_name_ent.Text) & "'")) = True Then
                     If DLookup("k_nosale", "f_in_2", "k_unit_barcode like '%" & SqlLiteral(k_n_nom_ent.Text) & "%' ") = True Then

@@ -10,14 +10,14 @@ Partial Public Class gard
 
 
         ' Non-numeric text with no resolved item, or a numeric code under 8 digits, keeps the
-        ' focus in the box. Only codes longer than 8 digits are looked up.
+        ' focus in the box. Codes of 8 digits or more are looked up.
         If IsNumeric(k_n_nom.Text) = False And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length <> 0 Then
             k_n_nom.Focus()
             Exit Sub
         ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
             Exit Sub
-        ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom.Text.Length > 8 Then
+        ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom.Text.Length >= 8 Then
 
             ' The barcode is matched anywhere inside k_unit_barcode, not as an exact value.
             ' sql_str doubles quotes so the text can sit inside the literal.

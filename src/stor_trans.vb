@@ -219,13 +219,12 @@ Partial Public Class stor_trans
             k_n_nom.Focus()
             Exit Sub
         End If
-        ' A numeric entry shorter than 8 is not treated as a barcode. An entry of exactly 8
-        ' characters matches none of these branches and returns without any action.
+        ' A numeric entry shorter than 8 is not treated as a barcode.
         If IsNumeric(k_n_nom.Text) And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
             Exit Sub
         End If
-        If IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length > 8 Then
+        If IsNumeric(k_n_nom.Text) And k_n_nom.Text.Length >= 8 Then
             ' The barcode is matched with LIKE '%text%', so a partial barcode can match a longer
             ' one.
             If CStr(NZ(DLookup("k_code", "f_in", "k_unit_barcode like '%" & k_n_nom.Text & "%'"))) <> "0" Then

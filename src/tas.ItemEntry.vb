@@ -177,14 +177,12 @@ Partial Public Class tas
 
     Sub leave_code()
         kind_in.Close()
-        ' A numeric entry of exactly 8 characters matches none of these branches, so nothing is
-        ' looked up and the field stays as typed.
         If Not IsNumeric(k_n_nom.Text) And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length <> 0 Then
             k_n_nom.Focus()
 
         ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom0.Text.Length = 0 And k_n_nom.Text.Length < 8 Then
             k_n_nom.Focus()
-        ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom.Text.Length > 8 Then
+        ElseIf IsNumeric(k_n_nom.Text) = True And k_n_nom.Text.Length >= 8 Then
 
             ' The barcode is matched with LIKE and wildcards on both sides, so any stored barcode
             ' containing the typed digits matches.

@@ -14,6 +14,12 @@ Friend Module Stores
         Fm.g_mainform.Show()
     End Sub
 
+    ''' <summary>Item K33 ملح, coded with letters, with the 8-digit barcode 62833004.</summary>
+    Sub SeedLetterCodedItem()
+        Exec("INSERT INTO kinds (k_code, k_name, k_kind1, k_kind2, k_kind3, k_kind4, kham01, k_tax_valu, tax) VALUES ('K33', @p0, '', '', '', '', '', 0, 0)", "ملح")
+        Exec("INSERT INTO kinds_units (k_code, k_unit_nom, k_unit_name, k_unit_shad, k_unit_barcode, k_unit_price1, k_unit_price2, k_unit_price3, k_uint_puy, k_khasm, k_mainsale, k_unit_pasic, touch) VALUES ('K33', 1, @p0, 1, '62833004', 2, 2, 2, 1, 0, 0, @p1, '0')", "حبة", "نعم")
+    End Sub
+
     ''' <summary>An item's stock in the main and the second store, as the stock view f_in_2 shows it.</summary>
     Function Balances(ByVal code As String) As String
         Return Vals(String.Format("SELECT (SELECT ISNULL(SUM(raseed), 0) FROM f_in_2 WHERE k_code='{0}' AND stor_name=N'{1}'), (SELECT ISNULL(SUM(raseed), 0) FROM f_in_2 WHERE k_code='{0}' AND stor_name=N'{2}')", code, Main, Second))
@@ -119,6 +125,9 @@ Public Class StockCountTests
     Public Sub SettlementAddsAndRemovesStockAndIsPrinted()
         repet = True
         Dim t = NewSettlement()
+        SeedLetterCodedItem()
+        Scan(t.k_n_nom, "62833004")
+        Assert.Equal("K33", t.k_n_nom0.Text)
         ScanLine(t.k_n_nom, t.countt, t.Button1, "628300011", 2)
         ScanLine(t.k_n_nom, t.countt, t.Button1, "628310022", -3)
         ScanLine(t.k_n_nom, t.countt, t.Button1, "628300011", 1)
