@@ -73,7 +73,8 @@ Partial Public Class f_purch
             Conn.Open()
             Dim DA2 As New SqlDataAdapter(SQLstr_sub_purch, Conn)
             DA2.SelectCommand.Parameters.AddWithValue("@id_ky", id_ky.Text)
-            ' Fill adds to any rows already held in DSet2's sub_purch table.
+            ' Fill adds to the rows already held, so those of an invoice opened before are cleared.
+            DSet2.Clear()
             DA2.Fill(DSet2, "sub_purch")
             Conn.Close()
             ' Set before DataSource so that only the designed columns appear. Columns 0, 19 and 20

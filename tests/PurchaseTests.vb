@@ -257,6 +257,11 @@ Public Class PurchaseTests
         Assert.Equal("60 60 admin", Vals("SELECT fs_total, fs_safi_a, user_mod FROM f_purch"))
         Assert.Equal("2 8 60", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sub_purch"))
         Assert.Equal("56 52", Stock())
+        ' New, then the invoice opened into the same screen again, as the journal opens an entry's document.
+        Answer(Sub() p.Button6.PerformClick())
+        p.id_ky.Text = "1-1-" & Now.Year : p.hala.Text = "view"
+        Answer(Sub() p.t_Open_f_purch())
+        Assert.Equal(2, p.dg.RowCount)
     End Sub
 
     ''' <summary>Item 2 قلم (code inside 20 and 21) bought free: its own description, and a discount percent of 0.</summary>
