@@ -379,7 +379,9 @@ Partial Public Class touch
                     DSet2.AcceptChanges()
                 End If
             Catch ex As Exception
+                msgbox_f0("حدث خطأ 02 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
                 Conn.Close()
+                Return
             End Try
             msgbox_f0("تم حفظ الفاتورة بنجاح ")
         End If
