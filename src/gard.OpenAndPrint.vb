@@ -282,6 +282,7 @@ Partial Public Class gard
             ' Fill leaves an already open connection open.
             Conn.Open()
             sda2 = New SqlDataAdapter(SQLstr_sub_gard, Conn)
+            DSet2.Clear()
             sda2.Fill(DSet2, "sub_gard")
             Conn.Close()
 

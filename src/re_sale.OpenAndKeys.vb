@@ -81,6 +81,7 @@ Partial Public Class re_sale
             ' DSet2 is also the set the save handler writes back, so grid edits land in the table
             ' that gets saved.
             Try
+                DSet2.Clear()
                 Adapter2.Fill(DSet2, "sub_re_sale")
             Finally
                 Conn.Close()
