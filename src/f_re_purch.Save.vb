@@ -159,6 +159,7 @@ Partial Public Class f_re_purch
             Catch ex As Exception
                 msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
                 Conn.Close()
+                Return
             End Try
 
             Try

@@ -16,7 +16,7 @@ Partial Public Class touch
         TotalAmount.Text = (Val(gerTotal(dg, 12)) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
         fs_safi_a.Text = (Val(TotalAmount.Text)).ToString("#.00")
         fs_reph.Text = (Val(gerTotal(dg, 14)) - Val(NZ(fs_khasm_c.Text))).ToString("#.00")
-        fs_madfo.Text = Val(NZ(fs_safi_a.Text) - NZ(fs_madfo.Text)).ToString("#.00")
+        fs_madfo.Text = Val(NZ(fs_safi_a.Text)).ToString("#.00")
         fs_baki.Text = 0
 
 
@@ -350,6 +350,7 @@ Partial Public Class touch
             Catch ex As Exception
                 msgbox_f0("حدث خطأ 01 غير معروف أثناء تخزين البيانات يرجى التدقيق والمحاوله مره أخرى ")
                 Conn.Close()
+                Return
             End Try
             Try
 

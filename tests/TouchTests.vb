@@ -65,5 +65,9 @@ Public Class TouchTests
         Assert.Equal("2 5 159", Vals("SELECT count(*), sum(sf_count), sum(sf_total) FROM sf_sale"))
         Assert.Equal("98 97", MainStock())
         Assert.Equal({"new", "2", "0"}, {t.hala.Text, t.fs_code.Text, t.dg.RowCount.ToString})
+        u_cash = False
+        Touch(t.tuch2, "3")
+        Touch(t.tuch1, "2")
+        Assert.Equal("159", Val(t.fs_madfo.Text).ToString)
     End Sub
 End Class
