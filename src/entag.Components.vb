@@ -80,17 +80,16 @@ Partial Public Class entag
                         .Rows(.Rows.Count - 1).Cells.Item("sf_k_name_ent").Value = k_name0_ent.Text
                         .Rows(.Rows.Count - 1).Cells.Item("sf_k_unit_name_ent").Value = k_unit_name0_ent.Text
                         .Rows(.Rows.Count - 1).Cells.Item("sf_raseed_ent").Value = s_raseed_ent.Text
-                        .Rows(.Rows.Count - 1).Cells.Item("sf_count_ent").Value = countt_ent.Text
+                        .Rows(.Rows.Count - 1).Cells.Item("sf_count_ent").Value = Val(countt_ent.Text)
                         ' The difference is the counted quantity minus the recorded balance, so a
-                        ' shortfall is negative. Subtracting the two Text values converts both to
-                        ' Double under Option Strict Off.
-                        .Rows(.Rows.Count - 1).Cells.Item("Added_ent").Value = countt_ent.Text - s_raseed_ent.Text
+                        ' shortfall is negative.
+                        .Rows(.Rows.Count - 1).Cells.Item("Added_ent").Value = Val(countt_ent.Text) - Val(s_raseed_ent.Text)
                         .Rows(.Rows.Count - 1).Cells.Item("sf_cost_ent").Value = sale_p_ent.Text
                         ' Before any cost-mode override, sf_total_ent is the difference times the
                         ' price and sf_total_rel_ent is the full count times the price. With a
                         ' difference of -3, a count of 12 and a price of 2.50, they are "-7.50"
                         ' and "30.00". With "#.00", a zero renders as ".00".
-                        .Rows(.Rows.Count - 1).Cells.Item("sf_total_ent").Value = (Val(countt_ent.Text - s_raseed_ent.Text) * Val(sale_p_ent.Text)).ToString("#.00")
+                        .Rows(.Rows.Count - 1).Cells.Item("sf_total_ent").Value = ((Val(countt_ent.Text) - Val(s_raseed_ent.Text)) * Val(sale_p_ent.Text)).ToString("#.00")
                         .Rows(.Rows.Count - 1).Cells.Item("sf_total_rel_ent").Value = (Val(countt_ent.Text) * Val(sale_p_ent.Text)).ToString("#.00")
                         .Rows(.Rows.Count - 1).Cells.Item("serials_ent").Value = ""
                         .Rows(.Rows.Count - 1).Cells.Item("shohna_ent").Value = ""
@@ -179,7 +178,7 @@ Partial Public Class entag
                     ' is added to its count.
                     Dim x As New DataGridViewRow
                     x = dg_ent.Rows(cd)
-                    x.Cells("sf_count_ent").Value = countt_ent.Text + CDbl(x.Cells("sf_count_ent").Value)
+                    x.Cells("sf_count_ent").Value = Val(countt_ent.Text) + CDbl(x.Cells("sf_count_ent").Value)
                     x.Cells("Added_ent").Value = CDbl(x.Cells("sf_count_ent").Value) - Val(x.Cells("sf_raseed_ent").Value)
                     x.Cells("sf_total_ent").Value = (CDbl(x.Cells("sf_count_ent").Value) * Val(x.Cells("sf_cost_ent").Value)).ToString("#.00")
                     x.Cells("sf_total_rel_ent").Value = x.Cells("sf_total_ent").Value
@@ -212,9 +211,9 @@ Partial Public Class entag
                     row("sf_k_unit_name_ent") = k_unit_name0_ent.Text
                     row("sf_raseed_ent") = Val(s_raseed_ent.Text).ToString("#.00")
                     row("sf_count_ent") = Val(countt_ent.Text).ToString("#.00")
-                    row("added_ent") = Val(countt_ent.Text - s_raseed_ent.Text).ToString("#.00")
+                    row("added_ent") = (Val(countt_ent.Text) - Val(s_raseed_ent.Text)).ToString("#.00")
                     row("sf_cost_ent") = Val(sale_p_ent.Text).ToString("#.00")
-                    row("sf_total_ent") = (Val(Val(countt_ent.Text - s_raseed_ent.Text)) * Val(sale_p_ent.Text)).ToString("#.00")
+                    row("sf_total_ent") = ((Val(countt_ent.Text) - Val(s_raseed_ent.Text)) * Val(sale_p_ent.Text)).ToString("#.00")
                     row("sf_total_rel_ent") = (Val(countt_ent.Text) * Val(sale_p_ent.Text)).ToString("#.00")
                     row("serials_ent") = 0
                     row("shohna_ent") = 0

@@ -24,7 +24,7 @@ Partial Public Class entag
             ' uses fs_code as that call leaves it.
             id_ky.Text = fs_code.Text & "-1-" & Year(CDate(s_date.EditValue))
             Try
-                Dim sql As String = "INSERT INTO entag (fs_code,fs_date,fs_time,stor_name,fs_ref,fs_total,fs_total_ent,fs_tak,fs_reph,fs_memo,user_add,date_add,to_stor,yr,branch_id,id_ky,gor_id,gor_id_ky,lok,fs_safi,entag_kind,fs_code_sale,fs_date_sale,stor_name_ent,ac_code,ac_name)values (@fs_code,@fs_date,@fs_time,@stor_name,@fs_ref,@fs_total,@fs_total_ent,@fs_tak,@fs_reph,@fs_memo,@user_add,@date_add,@to_stor,@yr,@branch_id,@id_ky,@gor_id,@gor_id_ky,@lok,@fs_safi,@entag_kind,@fs_code_sale,@fs_date_sale,@stor_name_ent,@ac_code,@ac_name)"
+                Dim sql As String = "INSERT INTO entag (fs_code,fs_date,fs_time,stor_name,fs_ref,fs_total,fs_total_ent,fs_khasm_p,fs_tak,fs_reph,fs_memo,user_add,date_add,to_stor,yr,branch_id,id_ky,gor_id,gor_id_ky,lok,fs_safi,entag_kind,fs_code_sale,fs_date_sale,stor_name_ent,ac_code,ac_name)values (@fs_code,@fs_date,@fs_time,@stor_name,@fs_ref,@fs_total,@fs_total_ent,@fs_khasm_p,@fs_tak,@fs_reph,@fs_memo,@user_add,@date_add,@to_stor,@yr,@branch_id,@id_ky,@gor_id,@gor_id_ky,@lok,@fs_safi,@entag_kind,@fs_code_sale,@fs_date_sale,@stor_name_ent,@ac_code,@ac_name)"
                 Dim cmd As New SqlCommand(sql, Conn)
                 Conn.Open()
                 cmd.Parameters.Add("@fs_code", SqlDbType.Int).Value = fs_code.Text
@@ -81,12 +81,13 @@ Partial Public Class entag
                 Dim cmd As SqlCommand = New SqlCommand()
                 cmd.Connection = Conn
                 cmd.CommandType = CommandType.Text
-                ' The UPDATE leaves fs_code, fs_date, id_ky, yr, branch_id and fs_total_ent as
-                ' they were saved.
-                cmd.CommandText = "UPDATE entag SET stor_name=@stor_name,fs_ref=@fs_ref,fs_total=@fs_total,fs_khasm_p=@fs_khasm_p,fs_tak=@fs_tak,entag_kind=@entag_kind,fs_safi=@fs_safi,fs_reph=@fs_reph,fs_memo=@fs_memo,user_mod=@user_mod,fs_code_sale=@fs_code_sale,fs_date_sale=@fs_date_sale,stor_name_ent=@stor_name_ent,ac_code=@ac_code,ac_name=@ac_name WHERE oto=@oto"
+                ' The UPDATE leaves fs_code, fs_date, id_ky, yr and branch_id as they were saved.
+                cmd.CommandText = "UPDATE entag SET stor_name=@stor_name,fs_ref=@fs_ref,fs_total=@fs_total,fs_total_ent=@fs_total_ent,to_stor=@to_stor,fs_khasm_p=@fs_khasm_p,fs_tak=@fs_tak,entag_kind=@entag_kind,fs_safi=@fs_safi,fs_reph=@fs_reph,fs_memo=@fs_memo,user_mod=@user_mod,fs_code_sale=@fs_code_sale,fs_date_sale=@fs_date_sale,stor_name_ent=@stor_name_ent,ac_code=@ac_code,ac_name=@ac_name WHERE oto=@oto"
                 cmd.Parameters.AddWithValue("@stor_name", stor_name.Text)
                 cmd.Parameters.AddWithValue("@fs_ref", fs_ref.Text)
                 cmd.Parameters.AddWithValue("@fs_total", fs_total.Text)
+                cmd.Parameters.AddWithValue("@fs_total_ent", fs_total_ent.Text)
+                cmd.Parameters.AddWithValue("@to_stor", stor_name_ent.Text)
                 cmd.Parameters.AddWithValue("@fs_khasm_p", fs_khasm_p.Text)
                 cmd.Parameters.AddWithValue("@fs_tak", fs_tak.Text)
                 cmd.Parameters.AddWithValue("@entag_kind", entag_kind.Text)

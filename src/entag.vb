@@ -230,14 +230,14 @@ Partial Class entag
                         .Rows(.Rows.Count - 1).Cells("sf_k_name").Value = k_name0.Text
                         .Rows(.Rows.Count - 1).Cells("sf_k_unit_name").Value = k_unit_name0.Text
                         .Rows(.Rows.Count - 1).Cells("sf_raseed").Value = s_raseed.Text
-                        .Rows(.Rows.Count - 1).Cells("sf_count").Value = countt.Text
+                        .Rows(.Rows.Count - 1).Cells("sf_count").Value = Val(countt.Text)
                         ' Added is the quantity still to produce: count minus stock balance, e.g.
                         ' count 10 with balance 4 gives 6.
-                        .Rows(.Rows.Count - 1).Cells("Added").Value = countt.Text - s_raseed.Text
+                        .Rows(.Rows.Count - 1).Cells("Added").Value = Val(countt.Text) - Val(s_raseed.Text)
                         .Rows(.Rows.Count - 1).Cells("sf_cost").Value = sale_p.Text
                         ' The cost total covers only the added quantity, e.g. (10 - 4) * 2.5 =
                         ' "15.00". Under "#.00" a zero result shows as ".00".
-                        .Rows(.Rows.Count - 1).Cells("sf_total").Value = (Val(countt.Text - s_raseed.Text) * Val(sale_p.Text)).ToString("#.00")
+                        .Rows(.Rows.Count - 1).Cells("sf_total").Value = ((Val(countt.Text) - Val(s_raseed.Text)) * Val(sale_p.Text)).ToString("#.00")
                         ' The full-quantity total ignores the balance, e.g. 10 * 2.5 = "25.00".
                         .Rows(.Rows.Count - 1).Cells("sf_total_rel").Value = (Val(countt.Text) * Val(sale_p.Text)).ToString("#.00")
                         .Rows(.Rows.Count - 1).Cells("serials").Value = ""
@@ -283,9 +283,9 @@ Partial Class entag
                     ' Numbers are stored as "#.00" strings, the same form the new-order grid uses.
                     New_sub_sale.Item("sf_raseed") = (Val(s_raseed.Text)).ToString("#.00")
                     New_sub_sale.Item("sf_count") = (Val(countt.Text)).ToString("#.00")
-                    New_sub_sale.Item("added") = (Val(countt.Text - s_raseed.Text)).ToString("#.00")
+                    New_sub_sale.Item("added") = (Val(countt.Text) - Val(s_raseed.Text)).ToString("#.00")
                     New_sub_sale.Item("sf_cost") = (Val(sale_p.Text)).ToString("#.00")
-                    New_sub_sale.Item("sf_total") = ((Val(Val(countt.Text - s_raseed.Text)) * Val(sale_p.Text))).ToString("#.00")
+                    New_sub_sale.Item("sf_total") = (((Val(countt.Text) - Val(s_raseed.Text)) * Val(sale_p.Text))).ToString("#.00")
                     New_sub_sale.Item("sf_total_rel") = ((Val(countt.Text) * Val(sale_p.Text))).ToString("#.00")
                     New_sub_sale.Item("serials") = 0
                     New_sub_sale.Item("shohna") = 0

@@ -33,9 +33,11 @@ Public Class ProductionTests
         Assert.Equal("3 4 12", Cells(e.dg_ent, 1, "sf_count_ent", "sf_cost_ent", "sf_total_ent"))
         Assert.Equal("4 4 7 28 28", Cells(e.dg, 0, "sf_count", "added", "sf_cost", "sf_total", "sf_total_rel"))
         Assert.Equal({"28.00", "28.00"}, {e.fs_total.Text, e.fs_total_ent.Text})
+        e.fs_khasm_p.Text = "5"
         Assert.Equal({"تم حفظ امر انتاج بنجاح "}, Answer(Sub() Key(e, Keys.F9)))
         Assert.Equal("edit", e.hala.Text)
         Assert.Equal("1 المخزن الفرعي المخزن الرئيسي 28 28 admin 1-1-" & Now.Year, Vals("SELECT fs_code, stor_name, stor_name_ent, fs_total, fs_total_ent, user_add, id_ky FROM entag"))
+        Assert.Equal("5", Vals("SELECT fs_khasm_p FROM entag"))
         Assert.Equal("4 7 28", Vals("SELECT sf_count, sf_cost, sf_total FROM sub_entag1"))
         Assert.Equal("2 5 28", Vals("SELECT count(*), sum(sf_count_ent), sum(sf_total_ent) FROM sub_entag2"))
         Assert.Equal({"38 0", "22 0", "0 4"}, {Balances("30"), Balances("31"), Balances("32")})
@@ -64,7 +66,7 @@ Public Class ProductionTests
         ScanLine(e.k_n_nom_ent, e.countt_ent, e.Button1_ent, "628300011", 1)
         Assert.Equal({"تم حفظ امر انتاج بنجاح "}, Answer(Sub() Key(e, Keys.F9)))
         Assert.Equal("2 3", Vals("SELECT count(*), sum(sf_count_ent) FROM sub_entag2"))
-        Assert.Equal("6 24 24", Vals("SELECT s.sf_cost, s.sf_total, h.fs_total FROM sub_entag1 s INNER JOIN entag h ON h.id_ky = s.id_ky"))
+        Assert.Equal("6 24 24 24", Vals("SELECT s.sf_cost, s.sf_total, h.fs_total, h.fs_total_ent FROM sub_entag1 s INNER JOIN entag h ON h.id_ky = s.id_ky"))
         Assert.Equal({"37 0", "25 0"}, {Balances("30"), Balances("31")})
     End Sub
 
@@ -94,6 +96,8 @@ Public Class ProductionTests
         ScanLine(e.k_n_nom, e.countt, e.Button1, "628320033", 4)
         Assert.Equal({"لا يمكن أن يحتوي أمر الإنتاج على أكثر من صنف"}, Answer(Sub() ScanLine(e.k_n_nom, e.countt, e.Button1, "628310022", 1)))
         Assert.Equal(1, e.dg.RowCount)
+        Scan(e.k_n_nom_ent, "628300011") : e.countt_ent.Text = "" : e.Button1_ent.PerformClick()
+        Assert.Equal("1 0", e.dg_ent.RowCount & " " & Cells(e.dg_ent, 0, "sf_count_ent"))
         Assert.Equal({"new", "0"}, {e.hala.Text, Vals("SELECT count(*) FROM entag")})
     End Sub
 
