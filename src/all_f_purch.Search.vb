@@ -350,8 +350,11 @@ Partial Public Class all_f_purch
             Case "الشهر الحالي"
                 date_from.Text = New Date(t.Year, t.Month, 1)
                 date_to.Text = New Date(t.Year, t.Month, Date.DaysInMonth(t.Year, t.Month))
-            Case "العام الحالي", "من البداية"
+            Case "العام الحالي"
                 date_from.Text = New Date(t.Year, 1, 1)
+                date_to.Text = New Date(t.Year, 12, 31)
+            Case "من البداية"
+                date_from.Text = DateTimePicker.MinimumDateTime
                 date_to.Text = New Date(t.Year, 12, 31)
             Case "العام السابق"
                 date_from.Text = New Date(t.Year - 1, 1, 1)

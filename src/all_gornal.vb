@@ -389,7 +389,7 @@ Public Class all_gornal
                 date_from.Text = CDate("01" & "/" & "01" & "/" & Year(Date.Today) - 1)
                 date_to.Text = CDate("31" & "/" & "12" & "/" & Year(Date.Today) - 1)
             Case "من البداية"
-                date_from.Text = CDate("01" & "/" & "01" & "/" & Year(Date.Today))
+                date_from.Text = DateTimePicker.MinimumDateTime
                 date_to.Text = CDate("31" & "/" & "12" & "/" & Year(Date.Today))
 
         End Select

@@ -248,8 +248,8 @@ Public Class re_sl
 
     Private Sub reng_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles reng.SelectedIndexChanged
 
-        ' "الأسبوع الحالي" has no case, so the dates stay as they are. "من البداية" sets the same
-        ' range as the current year.
+        ' "الأسبوع الحالي" has no case, so the dates stay as they are. "من البداية" starts at the
+        ' earliest date a DateTimePicker takes.
         Select Case reng.Text
             Case "من تاريخ"
                 reng.Focus()
@@ -271,7 +271,7 @@ Public Class re_sl
                 date_from.Text = CDate("01/01/" & Year(Date.Today) - 1)
                 date_to.Text = CDate("31/12/" & Year(Date.Today) - 1)
             Case "من البداية"
-                date_from.Text = CDate("01/01/" & Year(Date.Today))
+                date_from.Text = DateTimePicker.MinimumDateTime
                 date_to.Text = CDate("31/12/" & Year(Date.Today))
         End Select
 

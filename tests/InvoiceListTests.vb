@@ -74,6 +74,9 @@ Public Class InvoiceListTests
         PickAccount(p.btn_k, "مورد الأقلام")
         p.Button9.PerformClick()
         Assert.Equal({"مورد الأقلام", "30"}, {Column(p.ListView1, 6), p.g1.Text})
+        Sql("UPDATE f_purch SET fs_date=@p0", Date.Today.AddYears(-2))
+        p.reng.Text = "من البداية" : p.Button9.PerformClick()
+        Assert.Equal("مورد الأقلام", Column(p.ListView1, 6))
         p.reng.Text = "اليوم"
         p.Button9.PerformClick()
         Assert.Equal(0, p.ListView1.Items.Count)

@@ -50,6 +50,9 @@ Public Class SalesReturnTests
         Assert.Equal("10 1 50 5 45 0 45", Cells(r.dg, 0, "sf_k_code", "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
         Assert.Equal("1 1 20 0 20 3 23", Cells(r.dg, 1, "sf_k_code", "sf_count", "sf_sale", "sf_khasm_c", "sf_a_total", "sf_tax", "sf_total"))
         Assert.Equal({"65.00", "3.00", "68.00", "2"}, {r.fs_total.Text, r.f_tax.Text, r.fs_safi_a.Text, r.unit_count.Text})
+        Sql("UPDATE f_sale SET fs_date=@p0", Date.Today.AddYears(-2))
+        p.reng.Text = "من البداية" : p.Button9.PerformClick()
+        Assert.Equal(1, p.ListView1.Items.Count)
     End Sub
 
     <Fact>
