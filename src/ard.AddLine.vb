@@ -176,13 +176,13 @@ Partial Public Class ard
                 kind_in.Close()
                 dg.ClearSelection()
 
-                ' The setting is compared as the text "True". The dialog always reads the
-                ' grid's last row, which after a merge may not be the line just changed.
+                ' The setting is compared as the text "True".
+                If s_code = -1 Then s_code = dg.RowCount - 1
                 If GlobalVariables.v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = (dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value)
-                    kind_prop.serials.Text = (dg.Rows(dg.RowCount - 1).Cells("serials").Value)
-                    kind_prop.shohna.Text = (dg.Rows(dg.RowCount - 1).Cells("shohna").Value)
-                    kind_prop.wasf.Text = (dg.Rows(dg.RowCount - 1).Cells("wasf").Value)
+                    kind_prop.Lbl1.Text = (dg.Rows(s_code).Cells("sf_k_name").Value)
+                    kind_prop.serials.Text = (dg.Rows(s_code).Cells("serials").Value)
+                    kind_prop.shohna.Text = (dg.Rows(s_code).Cells("shohna").Value)
+                    kind_prop.wasf.Text = (dg.Rows(s_code).Cells("wasf").Value)
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "ard"
 
@@ -325,11 +325,12 @@ Partial Public Class ard
                 kind_in.Close()
                 dg.ClearSelection()
 
+                If k_code = -1 Then k_code = dg.RowCount - 1
                 If GlobalVariables.v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = (dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value)
-                    kind_prop.serials.Text = (dg.Rows(dg.RowCount - 1).Cells("serials").Value)
-                    kind_prop.shohna.Text = (dg.Rows(dg.RowCount - 1).Cells("shohna").Value)
-                    kind_prop.wasf.Text = (dg.Rows(dg.RowCount - 1).Cells("wasf").Value)
+                    kind_prop.Lbl1.Text = (dg.Rows(k_code).Cells("sf_k_name").Value)
+                    kind_prop.serials.Text = (dg.Rows(k_code).Cells("serials").Value)
+                    kind_prop.shohna.Text = (dg.Rows(k_code).Cells("shohna").Value)
+                    kind_prop.wasf.Text = (dg.Rows(k_code).Cells("wasf").Value)
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "ard"
 

@@ -83,10 +83,10 @@ Partial Public Class gard
         kind_in.Close()
         dg.ClearSelection()
         If v_chk2 = "True" Then
-            kind_prop.Lbl1.Text = dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value
-            kind_prop.serials.Text = dg.Rows(dg.RowCount - 1).Cells("serials").Value
-            kind_prop.shohna.Text = dg.Rows(dg.RowCount - 1).Cells("shohna").Value
-            kind_prop.wasf.Text = dg.Rows(dg.RowCount - 1).Cells("wasf").Value
+            kind_prop.Lbl1.Text = dg.Rows(c).Cells("sf_k_name").Value
+            kind_prop.serials.Text = dg.Rows(c).Cells("serials").Value
+            kind_prop.shohna.Text = dg.Rows(c).Cells("shohna").Value
+            kind_prop.wasf.Text = dg.Rows(c).Cells("wasf").Value
             kind_prop.frm.Text = "new"
             kind_prop.f.Text = "gard"
             kind_prop.ShowDialog()

@@ -244,13 +244,12 @@ Partial Public Class re_sale
                 sum_all_invoice()
                 kind_in.Close()
                 dg.ClearSelection()
-                ' The dialog always shows the last grid row. After a merge, that may not be the
-                ' line just changed.
+                If id = -1 Then id = dg.RowCount - 1
                 If GlobalVariables.v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value
-                    kind_prop.serials.Text = dg.Rows(dg.RowCount - 1).Cells("serials").Value
-                    kind_prop.shohna.Text = dg.Rows(dg.RowCount - 1).Cells("shohna").Value
-                    kind_prop.wasf.Text = dg.Rows(dg.RowCount - 1).Cells("wasf").Value
+                    kind_prop.Lbl1.Text = dg.Rows(id).Cells("sf_k_name").Value
+                    kind_prop.serials.Text = dg.Rows(id).Cells("serials").Value
+                    kind_prop.shohna.Text = dg.Rows(id).Cells("shohna").Value
+                    kind_prop.wasf.Text = dg.Rows(id).Cells("wasf").Value
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "re_sale"
                     kind_prop.ShowDialog()
@@ -457,11 +456,12 @@ Partial Public Class re_sale
                 sum_all_invoice()
                 kind_in.Close()
                 dg.ClearSelection()
+                If id = -1 Then id = dg.RowCount - 1
                 If GlobalVariables.v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value
-                    kind_prop.serials.Text = dg.Rows(dg.RowCount - 1).Cells("serials").Value
-                    kind_prop.shohna.Text = dg.Rows(dg.RowCount - 1).Cells("shohna").Value
-                    kind_prop.wasf.Text = dg.Rows(dg.RowCount - 1).Cells("wasf").Value
+                    kind_prop.Lbl1.Text = dg.Rows(id).Cells("sf_k_name").Value
+                    kind_prop.serials.Text = dg.Rows(id).Cells("serials").Value
+                    kind_prop.shohna.Text = dg.Rows(id).Cells("shohna").Value
+                    kind_prop.wasf.Text = dg.Rows(id).Cells("wasf").Value
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "re_sale"
 

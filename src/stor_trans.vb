@@ -88,11 +88,10 @@ Partial Public Class stor_trans
                     'زيادة عدد الأصناف
                     newRow = New DataGridViewRow
                     newRow = dg.Rows(i)
-                    ' The merged total adds the new quantity at the current price, while the cost
-                    ' cell keeps the old price. For example, 2 at 10 (20) plus 3 at 12 gives a
-                    ' count of 5 and a total of 56, with cost still showing 10.
-                    newRow.Cells("sf_count").Value = CDbl(countt.Text) + CDbl(newRow.Cells("sf_count").Value)
-                    newRow.Cells("sf_total").Value = (Val(countt.Text) * CDbl(sale_p.Text) + CDbl(newRow.Cells("sf_total").Value)).ToString("#.00")
+                    ' The merged total adds the new quantity at the line's cost. For example, 2 at
+                    ' 10 (20) plus 3 gives a count of 5 and a total of 50.
+                    newRow.Cells("sf_count").Value = Val(countt.Text) + Val(newRow.Cells("sf_count").Value)
+                    newRow.Cells("sf_total").Value = (Val(countt.Text) * Val(newRow.Cells("sf_cost").Value) + Val(newRow.Cells("sf_total").Value)).ToString("#.00")
 
                 End If
                 ' The totals below are read back from the grid, not from the input boxes, so
@@ -105,11 +104,12 @@ Partial Public Class stor_trans
                 unit_count.Text = Val(gerTotal(dg, 5))
                 kind_in.Close()
                 dg.ClearSelection()
+                If i = -1 Then i = dg.RowCount - 1
                 If GlobalVariables.v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value
-                    kind_prop.serials.Text = dg.Rows(dg.RowCount - 1).Cells("serials").Value
-                    kind_prop.shohna.Text = dg.Rows(dg.RowCount - 1).Cells("shohna").Value
-                    kind_prop.wasf.Text = dg.Rows(dg.RowCount - 1).Cells("wasf").Value
+                    kind_prop.Lbl1.Text = dg.Rows(i).Cells("sf_k_name").Value
+                    kind_prop.serials.Text = dg.Rows(i).Cells("serials").Value
+                    kind_prop.shohna.Text = dg.Rows(i).Cells("shohna").Value
+                    kind_prop.wasf.Text = dg.Rows(i).Cells("wasf").Value
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "stor_trans"
                     kind_prop.ShowDialog()
@@ -156,7 +156,7 @@ Partial Public Class stor_trans
                     newRow = dg.Rows(i)
 
                     newRow.Cells("sf_count").Value = Val(countt.Text) + Val(newRow.Cells("sf_count").Value)
-                    newRow.Cells("sf_total").Value = Val(Val(countt.Text) * Val(sale_p.Text)) + Val(newRow.Cells("sf_total").Value)
+                    newRow.Cells("sf_total").Value = Val(Val(countt.Text) * Val(newRow.Cells("sf_cost").Value)) + Val(newRow.Cells("sf_total").Value)
 
 
                 End If
@@ -169,11 +169,12 @@ Partial Public Class stor_trans
                 unit_count.Text = Val(gerTotal(dg, 5))
                 kind_in.Close()
                 dg.ClearSelection()
+                If i = -1 Then i = dg.RowCount - 1
                 If GlobalVariables.v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value
-                    kind_prop.serials.Text = dg.Rows(dg.RowCount - 1).Cells("serials").Value
-                    kind_prop.shohna.Text = dg.Rows(dg.RowCount - 1).Cells("shohna").Value
-                    kind_prop.wasf.Text = dg.Rows(dg.RowCount - 1).Cells("wasf").Value
+                    kind_prop.Lbl1.Text = dg.Rows(i).Cells("sf_k_name").Value
+                    kind_prop.serials.Text = dg.Rows(i).Cells("serials").Value
+                    kind_prop.shohna.Text = dg.Rows(i).Cells("shohna").Value
+                    kind_prop.wasf.Text = dg.Rows(i).Cells("wasf").Value
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "stor_trans"
                     kind_prop.ShowDialog()

@@ -60,10 +60,9 @@ Partial Public Class tas
                     Dim db1 As New DataGridViewRow
                     db1 = dg.Rows(c)
                     ' A merge adds the new quantity to the line and adds quantity times the
-                    ' current price to its total; the line's cost cell keeps its first price. CDbl
-                    ' raises an exception on an empty or non-numeric quantity.
-                    db1.Cells("sf_count").Value = CDbl(countt.Text) + CDbl(db1.Cells("sf_count").Value)
-                    db1.Cells("sf_total").Value = ((Val(countt.Text) * sale_p.Text) + CDbl(db1.Cells("sf_total").Value)).ToString("#.00")
+                    ' line's cost to its total.
+                    db1.Cells("sf_count").Value = Val(countt.Text) + Val(db1.Cells("sf_count").Value)
+                    db1.Cells("sf_total").Value = ((Val(countt.Text) * Val(db1.Cells("sf_cost").Value)) + Val(db1.Cells("sf_total").Value)).ToString("#.00")
                 End If
                 cleartxt()
                 fs_total.Text = (Val(gerTotal(dg, 7))).ToString("#.00")
@@ -71,11 +70,12 @@ Partial Public Class tas
                 unit_count.Text = Val(gerTotal(dg, 5))
                 kind_in.Close()
                 dg.ClearSelection()
+                If c = -1 Then c = dg.RowCount - 1
                 If v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value
-                    kind_prop.serials.Text = dg.Rows(dg.RowCount - 1).Cells("serials").Value
-                    kind_prop.shohna.Text = dg.Rows(dg.RowCount - 1).Cells("shohna").Value
-                    kind_prop.wasf.Text = dg.Rows(dg.RowCount - 1).Cells("wasf").Value
+                    kind_prop.Lbl1.Text = dg.Rows(c).Cells("sf_k_name").Value
+                    kind_prop.serials.Text = dg.Rows(c).Cells("serials").Value
+                    kind_prop.shohna.Text = dg.Rows(c).Cells("shohna").Value
+                    kind_prop.wasf.Text = dg.Rows(c).Cells("wasf").Value
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "tas"
                     kind_prop.ShowDialog()
@@ -112,7 +112,7 @@ Partial Public Class tas
                     Dim db1 As New DataGridViewRow
                     db1 = dg.Rows(c)
                     db1.Cells("sf_count").Value = Val(countt.Text) + Val(db1.Cells("sf_count").Value)
-                    db1.Cells("sf_total").Value = (Val(Val(countt.Text) * Val(sale_p.Text)) + Val(db1.Cells("sf_total").Value))
+                    db1.Cells("sf_total").Value = (Val(Val(countt.Text) * Val(db1.Cells("sf_cost").Value)) + Val(db1.Cells("sf_total").Value))
                 End If
                 cleartxt()
                 fs_total.Text = Val(gerTotal(dg, 7))
@@ -120,11 +120,12 @@ Partial Public Class tas
                 unit_count.Text = Val(gerTotal(dg, 5))
                 kind_in.Close()
                 dg.ClearSelection()
+                If c = -1 Then c = dg.RowCount - 1
                 If v_chk2 = "True" Then
-                    kind_prop.Lbl1.Text = dg.Rows(dg.RowCount - 1).Cells("sf_k_name").Value
-                    kind_prop.serials.Text = dg.Rows(dg.RowCount - 1).Cells("serials").Value
-                    kind_prop.shohna.Text = dg.Rows(dg.RowCount - 1).Cells("shohna").Value
-                    kind_prop.wasf.Text = dg.Rows(dg.RowCount - 1).Cells("wasf").Value
+                    kind_prop.Lbl1.Text = dg.Rows(c).Cells("sf_k_name").Value
+                    kind_prop.serials.Text = dg.Rows(c).Cells("serials").Value
+                    kind_prop.shohna.Text = dg.Rows(c).Cells("shohna").Value
+                    kind_prop.wasf.Text = dg.Rows(c).Cells("wasf").Value
                     kind_prop.frm.Text = "new"
                     kind_prop.f.Text = "tas"
                     kind_prop.ShowDialog()

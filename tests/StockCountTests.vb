@@ -133,6 +133,14 @@ Public Class StockCountTests
         ScanLine(t.k_n_nom, t.countt, t.Button1, "628300011", 1)
         Assert.Equal(2, t.dg.RowCount)
         Assert.Equal("3 8 24", Cells(t.dg, 0, "sf_count", "sf_cost", "sf_total"))
+        v_chk2 = True
+        Dim shown = ""
+        Scan(t.k_n_nom, "628300011") : t.countt.Text = ""
+        Answer(Sub() t.Button1.PerformClick(), Sub(f As kind_prop)
+                                                   shown = f.Lbl1.Text
+                                                   f.Button1.PerformClick()
+                                               End Sub)
+        Assert.Equal("سكر 3 8 24", shown & " " & Cells(t.dg, 0, "sf_count", "sf_cost", "sf_total"))
         Assert.Equal({"12.00", "0"}, {t.fs_total.Text, t.unit_count.Text})
         Assert.Equal({"تم حفظ الكشف بنجاح "}, Answer(Sub() Key(t, Keys.F9)))
         Assert.Equal("1 المخزن الرئيسي 12 admin", Vals("SELECT fs_code, stor_name, fs_total, user_add FROM tas"))

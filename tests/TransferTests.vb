@@ -72,11 +72,16 @@ Public Class TransferTests
         Dim s = NewTransfer()
         Assert.Equal({"لا يمكن حفظ تحويل لا تحتوي على أصناف"}, Answer(Sub() Key(s, Keys.F9)))
         ScanLine(s.k_n_nom, s.countt, s.Button1, "628300011", 10)
+        repet = True
+        For Each n In {"", "2"}
+            Scan(s.k_n_nom, "628300011") : s.sale_p.Text = "9" : s.countt.Text = n : s.Button1.PerformClick()
+        Next
+        Assert.Equal("12 8 96", Cells(s.dg, 0, "sf_count", "sf_cost", "sf_total"))
         Assert.Equal({"لا يمكن حفظ تحويل لا تحتوي على المخون المحول منه والمحول إليه"}, Answer(Sub() Key(s, Keys.F9)))
         Assert.Equal({"new", "0"}, {s.hala.Text, Vals("SELECT count(*) FROM stor_trans")})
         s.to_stor.Text = Second
         Assert.Equal({"تم حفظ التحويل بنجاح "}, Answer(Sub() Key(s, Keys.F9)))
-        Assert.Equal("30 10", Balances("30"))
+        Assert.Equal("28 12", Balances("30"))
     End Sub
 
     <Fact>
