@@ -176,8 +176,8 @@ Partial Public Class ard
                 kind_in.Close()
                 dg.ClearSelection()
 
-                ' The setting is compared as the text "True".
                 If s_code = -1 Then s_code = dg.RowCount - 1
+                ' The setting is compared as the text "True".
                 If GlobalVariables.v_chk2 = "True" Then
                     kind_prop.Lbl1.Text = (dg.Rows(s_code).Cells("sf_k_name").Value)
                     kind_prop.serials.Text = (dg.Rows(s_code).Cells("serials").Value)
